@@ -1,0 +1,13 @@
+Imports DC.Shared.v1
+
+Partial Public Class SACV10x21RectPTIMP
+    Inherits Distech.Gpl.Model.Shapes.Blocks.CompositeBlock
+
+    Public Overrides Function Clone() As Distech.Gpl.Model.Shapes.Shape
+        ' Created as this concrete type so the copy stays an SACV10x21RectPTIMP.
+        Dim sh As New SACV10x21RectPTIMP
+        CopyShapeProperties(sh)
+        Return sh
+    End Function
+
+End Class

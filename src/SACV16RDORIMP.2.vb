@@ -1,0 +1,33 @@
+Option Explicit On
+Option Strict On
+Option Infer Off
+
+Imports Distech.Gpl.Model.Common
+Imports Distech.Gpl.Model.Shapes
+Imports Distech.Gpl.Model.Types
+Imports Distech.Gpl.Model.Common.Compilation
+Imports Distech.Gpl.Model.Shapes.Blocks
+Imports DC.Shared.HVAC_Catalog
+Imports DC.Shared
+
+
+Partial Public Class SACV16RDORIMP
+
+    Inherits CompositeBlock
+#Region "Clone"
+
+    ''' <summary>
+    ''' Overridden so a copy is created as this concrete block type rather than a plain
+    ''' CompositeBlock.
+    ''' </summary>
+    Public Overrides Function Clone() As Shape
+        Dim c As New SACV16RDORIMP
+        ' The new instance starts fresh; settings reach it only through this call.
+        Me.CopyShapeProperties(c)
+        Return c
+    End Function
+
+#End Region
+
+
+End Class
