@@ -149,17 +149,17 @@ Partial Public Class SACV10x15RectPTIMP
             Dim B125 As New InternalConstantNumeric
 
             'Create Exported Inputs and Outputs
-            .CreateExportedInput("Velocity Pressure", PortType.Value, New System.Drawing.Point(60, 12))
+            .CreateExportedInput("Velocity Pressure", PortType.Numeric, New System.Drawing.Point(60, 12))
             ' Damper Position is used raw, with no scaling. It feeds B20, B27, B25 and B33
             ' directly and the Power blocks B47, B69, B82, B93 and B96.
-            .CreateExportedInput("Damper Position", PortType.Value, New System.Drawing.Point(60, 36))
+            .CreateExportedInput("Damper Position", PortType.Numeric, New System.Drawing.Point(60, 36))
             ' This is fed only by multiplexer B123, so it always carries either the full
             ' polynomial or B125's value.
-            .CreateExportedOutput("Airflow Calculation", PortType.Value, New System.Drawing.Point(996, 1380))
+            .CreateExportedOutput("Airflow Calculation", PortType.Numeric, New System.Drawing.Point(996, 1380))
 
             '------------------------------------------------------
             B1.Bounds = New System.Drawing.Rectangle(576, 84, 96, 48)
-            T1.CornerStyle = CornerStyle.Rectangle
+            T1.CornerStyle = CornerStyle.Square
             T1.Text = "1"
             T1.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T1.BorderVisible = True
@@ -172,7 +172,7 @@ Partial Public Class SACV10x15RectPTIMP
             ' 682.1768 - 324.8091 = 142.73071.
             B61.SingleValue = 24.09061
             B61.Bounds = New System.Drawing.Rectangle(12, 144, 96, 12)
-            T14.CornerStyle = CornerStyle.Rectangle
+            T14.CornerStyle = CornerStyle.Square
             T14.Text = "2"
             T14.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T14.BorderVisible = True
@@ -182,7 +182,7 @@ Partial Public Class SACV10x15RectPTIMP
             ' Term 2 is the coefficient on s alone. It reaches the sum through B373 = B378 * s.
             B378.SingleValue = -238.7276
             B378.Bounds = New System.Drawing.Rectangle(12, 180, 96, 12)
-            T49.CornerStyle = CornerStyle.Rectangle
+            T49.CornerStyle = CornerStyle.Square
             T49.Text = "3"
             T49.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T49.BorderVisible = True
@@ -193,7 +193,7 @@ Partial Public Class SACV10x15RectPTIMP
             ' Pressure itself for non-negative input, this term is linear in pressure.
             B13.SingleValue = 682.1768
             B13.Bounds = New System.Drawing.Rectangle(12, 216, 96, 12)
-            T2.CornerStyle = CornerStyle.Rectangle
+            T2.CornerStyle = CornerStyle.Square
             T2.Text = "4"
             T2.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T2.BorderVisible = True
@@ -205,7 +205,7 @@ Partial Public Class SACV10x15RectPTIMP
             ' 2598.4728 = -323.13019, which B124 and B123 then replace with B125.
             B8.SingleValue = -324.8091
             B8.Bounds = New System.Drawing.Rectangle(12, 252, 96, 12)
-            T3.CornerStyle = CornerStyle.Rectangle
+            T3.CornerStyle = CornerStyle.Square
             T3.Text = "5"
             T3.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T3.BorderVisible = True
@@ -216,7 +216,7 @@ Partial Public Class SACV10x15RectPTIMP
             B10.Bounds = New System.Drawing.Rectangle(12, 288, 96, 12)
             B14.Bounds = New System.Drawing.Rectangle(444, 288, 96, 60)
             B15.Bounds = New System.Drawing.Rectangle(780, 288, 96, 96)
-            T6.CornerStyle = CornerStyle.Rectangle
+            T6.CornerStyle = CornerStyle.Square
             T6.Text = "6"
             T6.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T6.BorderVisible = True
@@ -228,7 +228,7 @@ Partial Public Class SACV10x15RectPTIMP
             B17.SingleValue = 157.9694
             B17.Bounds = New System.Drawing.Rectangle(12, 324, 96, 12)
             B18.Bounds = New System.Drawing.Rectangle(252, 324, 108, 60)
-            T7.CornerStyle = CornerStyle.Rectangle
+            T7.CornerStyle = CornerStyle.Square
             T7.Text = "7"
             T7.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T7.BorderVisible = True
@@ -242,7 +242,7 @@ Partial Public Class SACV10x15RectPTIMP
             ' 27), so changing this value alters all of them at once.
             B19.SingleValue = 2
             B19.Bounds = New System.Drawing.Rectangle(132, 360, 96, 12)
-            T8.CornerStyle = CornerStyle.Rectangle
+            T8.CornerStyle = CornerStyle.Square
             T8.Text = "8"
             T8.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T8.BorderVisible = True
@@ -256,7 +256,7 @@ Partial Public Class SACV10x15RectPTIMP
             ' and 28.
             B35.SingleValue = 3
             B35.Bounds = New System.Drawing.Rectangle(132, 396, 96, 12)
-            T9.CornerStyle = CornerStyle.Rectangle
+            T9.CornerStyle = CornerStyle.Square
             T9.Text = "9"
             T9.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T9.BorderVisible = True
@@ -269,7 +269,7 @@ Partial Public Class SACV10x15RectPTIMP
             B28.SingleValue = 2.109296
             B28.Bounds = New System.Drawing.Rectangle(12, 432, 96, 12)
             B29.Bounds = New System.Drawing.Rectangle(240, 432, 108, 60)
-            T10.CornerStyle = CornerStyle.Rectangle
+            T10.CornerStyle = CornerStyle.Square
             T10.Text = "10"
             T10.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T10.BorderVisible = True
@@ -279,7 +279,7 @@ Partial Public Class SACV10x15RectPTIMP
             B32.SingleValue = -16.54255
             B32.Bounds = New System.Drawing.Rectangle(12, 468, 96, 12)
             B25.Bounds = New System.Drawing.Rectangle(444, 468, 96, 60)
-            T11.CornerStyle = CornerStyle.Rectangle
+            T11.CornerStyle = CornerStyle.Square
             T11.Text = "11"
             T11.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T11.BorderVisible = True
@@ -288,7 +288,7 @@ Partial Public Class SACV10x15RectPTIMP
             B34.SingleValue = 34.22001
             B34.Bounds = New System.Drawing.Rectangle(12, 504, 96, 12)
             B26.Bounds = New System.Drawing.Rectangle(600, 504, 96, 60)
-            T12.CornerStyle = CornerStyle.Rectangle
+            T12.CornerStyle = CornerStyle.Square
             T12.Text = "12"
             T12.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T12.BorderVisible = True
@@ -297,7 +297,7 @@ Partial Public Class SACV10x15RectPTIMP
             B33.Bounds = New System.Drawing.Rectangle(444, 528, 96, 60)
             B37.SingleValue = -14.67998
             B37.Bounds = New System.Drawing.Rectangle(12, 540, 96, 12)
-            T13.CornerStyle = CornerStyle.Rectangle
+            T13.CornerStyle = CornerStyle.Square
             T13.Text = "13"
             T13.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T13.BorderVisible = True
@@ -307,7 +307,7 @@ Partial Public Class SACV10x15RectPTIMP
             ' no s factor.
             B39.SingleValue = -0.09039594
             B39.Bounds = New System.Drawing.Rectangle(12, 576, 96, 12)
-            T16.CornerStyle = CornerStyle.Rectangle
+            T16.CornerStyle = CornerStyle.Square
             T16.Text = "14"
             T16.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T16.BorderVisible = True
@@ -318,7 +318,7 @@ Partial Public Class SACV10x15RectPTIMP
             ' For example, at d = 10, term 14 alone is 0.6858742 * 1000 * s = 685.8742 * s.
             B46.SingleValue = 0.6858742
             B46.Bounds = New System.Drawing.Rectangle(12, 612, 96, 12)
-            T17.CornerStyle = CornerStyle.Rectangle
+            T17.CornerStyle = CornerStyle.Square
             T17.Text = "15"
             T17.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T17.BorderVisible = True
@@ -327,7 +327,7 @@ Partial Public Class SACV10x15RectPTIMP
             B42.Bounds = New System.Drawing.Rectangle(600, 624, 96, 60)
             B52.SingleValue = -1.325809
             B52.Bounds = New System.Drawing.Rectangle(12, 648, 96, 12)
-            T22.CornerStyle = CornerStyle.Rectangle
+            T22.CornerStyle = CornerStyle.Square
             T22.Text = "16"
             T22.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T22.BorderVisible = True
@@ -337,7 +337,7 @@ Partial Public Class SACV10x15RectPTIMP
             B57.SingleValue = 0.5488618
             B57.Bounds = New System.Drawing.Rectangle(12, 684, 96, 12)
             B45.Bounds = New System.Drawing.Rectangle(600, 684, 96, 60)
-            T24.CornerStyle = CornerStyle.Rectangle
+            T24.CornerStyle = CornerStyle.Square
             T24.Text = "17"
             T24.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T24.BorderVisible = True
@@ -349,7 +349,7 @@ Partial Public Class SACV10x15RectPTIMP
             B55.SingleValue = 0.001746135
             B55.Bounds = New System.Drawing.Rectangle(12, 720, 96, 12)
             B48.Bounds = New System.Drawing.Rectangle(444, 720, 96, 60)
-            T29.CornerStyle = CornerStyle.Rectangle
+            T29.CornerStyle = CornerStyle.Square
             T29.Text = "18"
             T29.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T29.BorderVisible = True
@@ -362,7 +362,7 @@ Partial Public Class SACV10x15RectPTIMP
             B65.Bounds = New System.Drawing.Rectangle(600, 744, 96, 60)
             B64.SingleValue = -0.01267508
             B64.Bounds = New System.Drawing.Rectangle(12, 756, 96, 12)
-            T26.CornerStyle = CornerStyle.Rectangle
+            T26.CornerStyle = CornerStyle.Square
             T26.Text = "19"
             T26.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T26.BorderVisible = True
@@ -371,7 +371,7 @@ Partial Public Class SACV10x15RectPTIMP
             B67.Bounds = New System.Drawing.Rectangle(444, 780, 96, 60)
             B66.SingleValue = 0.0236177
             B66.Bounds = New System.Drawing.Rectangle(12, 792, 96, 12)
-            T27.CornerStyle = CornerStyle.Rectangle
+            T27.CornerStyle = CornerStyle.Square
             T27.Text = "20"
             T27.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T27.BorderVisible = True
@@ -380,7 +380,7 @@ Partial Public Class SACV10x15RectPTIMP
             B69.Bounds = New System.Drawing.Rectangle(264, 816, 108, 60)
             B75.SingleValue = -0.009416123
             B75.Bounds = New System.Drawing.Rectangle(12, 828, 96, 12)
-            T30.CornerStyle = CornerStyle.Rectangle
+            T30.CornerStyle = CornerStyle.Square
             T30.Text = "21"
             T30.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T30.BorderVisible = True
@@ -397,7 +397,7 @@ Partial Public Class SACV10x15RectPTIMP
             B73.Bounds = New System.Drawing.Rectangle(12, 864, 96, 12)
             B79.Bounds = New System.Drawing.Rectangle(600, 864, 96, 60)
             B74.Bounds = New System.Drawing.Rectangle(756, 864, 96, 96)
-            T31.CornerStyle = CornerStyle.Rectangle
+            T31.CornerStyle = CornerStyle.Square
             T31.Text = "22"
             T31.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T31.BorderVisible = True
@@ -407,7 +407,7 @@ Partial Public Class SACV10x15RectPTIMP
             B81.SingleValue = 0.0001080559
             B81.Bounds = New System.Drawing.Rectangle(12, 900, 96, 12)
             B83.Bounds = New System.Drawing.Rectangle(444, 900, 96, 60)
-            T32.CornerStyle = CornerStyle.Rectangle
+            T32.CornerStyle = CornerStyle.Square
             T32.Text = "23"
             T32.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T32.BorderVisible = True
@@ -419,7 +419,7 @@ Partial Public Class SACV10x15RectPTIMP
             B90.Bounds = New System.Drawing.Rectangle(600, 924, 96, 60)
             B86.SingleValue = -0.0001941577
             B86.Bounds = New System.Drawing.Rectangle(12, 936, 96, 12)
-            T34.CornerStyle = CornerStyle.Rectangle
+            T34.CornerStyle = CornerStyle.Square
             T34.Text = "24"
             T34.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T34.BorderVisible = True
@@ -429,7 +429,7 @@ Partial Public Class SACV10x15RectPTIMP
             B91.SingleValue = 0.0000742983
             B91.Bounds = New System.Drawing.Rectangle(12, 972, 96, 12)
             B93.Bounds = New System.Drawing.Rectangle(276, 972, 108, 60)
-            T35.CornerStyle = CornerStyle.Rectangle
+            T35.CornerStyle = CornerStyle.Square
             T35.Text = "25"
             T35.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T35.BorderVisible = True
@@ -443,7 +443,7 @@ Partial Public Class SACV10x15RectPTIMP
             ' This exponent sets B93 to d^5, which feeds B115, B116, B117 and B118.
             B80.SingleValue = 5
             B80.Bounds = New System.Drawing.Rectangle(156, 1008, 96, 12)
-            T36.CornerStyle = CornerStyle.Rectangle
+            T36.CornerStyle = CornerStyle.Square
             T36.Text = "26"
             T36.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T36.BorderVisible = True
@@ -453,7 +453,7 @@ Partial Public Class SACV10x15RectPTIMP
             B96.Bounds = New System.Drawing.Rectangle(276, 1032, 108, 60)
             B94.SingleValue = -0.0000003455426
             B94.Bounds = New System.Drawing.Rectangle(12, 1044, 96, 12)
-            T37.CornerStyle = CornerStyle.Rectangle
+            T37.CornerStyle = CornerStyle.Square
             T37.Text = "27"
             T37.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T37.BorderVisible = True
@@ -465,7 +465,7 @@ Partial Public Class SACV10x15RectPTIMP
             B59.SingleValue = 0.000000597116
             B59.Bounds = New System.Drawing.Rectangle(12, 1080, 96, 12)
             B3.Bounds = New System.Drawing.Rectangle(444, 1080, 96, 60)
-            T41.CornerStyle = CornerStyle.Rectangle
+            T41.CornerStyle = CornerStyle.Square
             T41.Text = "28"
             T41.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T41.BorderVisible = True

@@ -148,11 +148,11 @@ Partial Public Class SACV10x21RectPTSI
 
         ' Velocity pressure reaches the fit only through Divide1 and the square root. No term uses
         ' it directly.
-        Me.CreateExportedInput("Velocity Pressure", Distech.Gpl.Model.Shapes.Blocks.PortType.Input, New System.Drawing.Point(60, 12))
+        Me.CreateExportedInput("Velocity Pressure", Distech.Gpl.Model.Shapes.Blocks.PortType.Numeric, New System.Drawing.Point(60, 12))
         ' Damper position enters nine places: the four D^1 multiplies and Power3..Power7.
-        Me.CreateExportedInput("Damper Position", Distech.Gpl.Model.Shapes.Blocks.PortType.Input, New System.Drawing.Point(60, 36))
+        Me.CreateExportedInput("Damper Position", Distech.Gpl.Model.Shapes.Blocks.PortType.Numeric, New System.Drawing.Point(60, 36))
         ' This port receives Divide2's result, the floored fit after division by Const37.
-        Me.CreateExportedOutput("Airflow Calculation", Distech.Gpl.Model.Shapes.Blocks.PortType.Input, New System.Drawing.Point(996, 1380))
+        Me.CreateExportedOutput("Airflow Calculation", Distech.Gpl.Model.Shapes.Blocks.PortType.Numeric, New System.Drawing.Point(996, 1380))
 
         Divide1.Bounds = New System.Drawing.Rectangle(384, 36, 96, 60)
         ' Const1 scales velocity pressure before the square root: s = sqrt(VP / 248.84). For

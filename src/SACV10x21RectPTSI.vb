@@ -38,7 +38,7 @@ Partial Public Class SACV10x21RectPTSI
 
     Public Overrides ReadOnly Property Category() As Distech.Gpl.Model.Shapes.Blocks.BlockCategory
         Get
-            Return CType(BlockCategory.Custom, Distech.Gpl.Model.Shapes.Blocks.BlockCategory)
+            Return CType(1000, Distech.Gpl.Model.Shapes.Blocks.BlockCategory)
         End Get
     End Property
 

@@ -153,11 +153,11 @@ Partial Public Class SACV12RDORIMP
         ' These port names also serve as lookup keys in Me.InputPorts and Me.OutputPorts further
         ' down. A rename here must be repeated in every CreateLink that uses the name, or the
         ' lookup will not find the port.
-        Me.CreateExportedInput("Velocity Pressure", Distech.Gpl.Model.Shapes.Blocks.PortType.Signal, New Point(60, 12))
-        Me.CreateExportedInput("Damper Position", Distech.Gpl.Model.Shapes.Blocks.PortType.Signal, New Point(60, 36))
+        Me.CreateExportedInput("Velocity Pressure", Distech.Gpl.Model.Shapes.Blocks.PortType.Numeric, New Point(60, 12))
+        Me.CreateExportedInput("Damper Position", Distech.Gpl.Model.Shapes.Blocks.PortType.Numeric, New Point(60, 36))
         ' The exported output is driven only by the multiplexer, never directly by the polynomial
         ' sum.
-        Me.CreateExportedOutput("Airflow Calculation", Distech.Gpl.Model.Shapes.Blocks.PortType.Signal, New Point(996, 1380))
+        Me.CreateExportedOutput("Airflow Calculation", Distech.Gpl.Model.Shapes.Blocks.PortType.Numeric, New Point(996, 1380))
         m_Element1.Bounds = New Rectangle(576, 84, 96, 48)
         m_ElementText1.CornerStyle = Nothing
         ' This caption sits 24 units above its constant (y 120 against y 144). The same offset

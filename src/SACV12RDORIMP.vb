@@ -39,7 +39,7 @@ Partial Public Class SACV12RDORIMP
 
     Public Overrides ReadOnly Property Category() As BlockCategory
         Get
-            Return BlockCategory.VendorSpecific
+            Return CType(1000, BlockCategory)
         End Get
     End Property
 

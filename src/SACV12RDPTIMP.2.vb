@@ -140,11 +140,11 @@ Partial Public Class SACV12RDPTIMP
 
         ' The port names are looked up by string in the links at the end of this method. Renaming
         ' a port here without renaming it there breaks those lookups.
-        Me.CreateExportedInput("Velocity Pressure", Distech.Gpl.Model.Shapes.Blocks.PortType.Hvac, New System.Drawing.Point(60, 12))
-        Me.CreateExportedInput("Damper Position", Distech.Gpl.Model.Shapes.Blocks.PortType.Hvac, New System.Drawing.Point(60, 36))
+        Me.CreateExportedInput("Velocity Pressure", Distech.Gpl.Model.Shapes.Blocks.PortType.Numeric, New System.Drawing.Point(60, 12))
+        Me.CreateExportedInput("Damper Position", Distech.Gpl.Model.Shapes.Blocks.PortType.Numeric, New System.Drawing.Point(60, 36))
         ' The only output. It carries the multiplexer result, so it is the floored sum and never
         ' the raw polynomial.
-        Me.CreateExportedOutput("Airflow Calculation", Distech.Gpl.Model.Shapes.Blocks.PortType.Hvac, New System.Drawing.Point(996, 1380))
+        Me.CreateExportedOutput("Airflow Calculation", Distech.Gpl.Model.Shapes.Blocks.PortType.Numeric, New System.Drawing.Point(996, 1380))
 
         ' Velocity Pressure is used only through this square root. s feeds nine places: the
         ' coefficient products for s, the s^2 and s^3 power blocks, and one final multiply in each

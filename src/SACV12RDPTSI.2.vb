@@ -177,7 +177,7 @@ Partial Public Class SACV12RDPTSI
         ' marks. For example, label "1" is at y = 120 and its constant at y = 144. Moving a
         ' constant means moving its label too, or the numbering on the page points at the
         ' wrong value. The labels are not linked and take no part in the calculation.
-        _Block004.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block004.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block004.Text = "1"
         _Block004.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block004.BorderVisible = True
@@ -189,7 +189,7 @@ Partial Public Class SACV12RDPTSI
         ' so the output is 2.380929 / 2.11888 ≈ 1.124.
         _Block005.SingleValue = CType(2.380929, Single)
         _Block005.Bounds = New Rectangle(12, 144, 96, 12)
-        _Block006.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block006.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block006.Text = "2"
         _Block006.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block006.BorderVisible = True
@@ -202,7 +202,7 @@ Partial Public Class SACV12RDPTSI
         ' output is then 6.083039 / 2.11888 ≈ 2.871.
         _Block008.SingleValue = CType(-16.65776, Single)
         _Block008.Bounds = New Rectangle(12, 180, 96, 12)
-        _Block009.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block009.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block009.Text = "3"
         _Block009.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block009.BorderVisible = True
@@ -211,7 +211,7 @@ Partial Public Class SACV12RDPTSI
         _Block010.Bounds = New Rectangle(648, 204, 96, 84)
         _Block011.SingleValue = CType(32.48442, Single)
         _Block011.Bounds = New Rectangle(12, 216, 96, 12)
-        _Block012.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block012.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block012.Text = "4"
         _Block012.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block012.BorderVisible = True
@@ -220,7 +220,7 @@ Partial Public Class SACV12RDPTSI
         _Block013.Bounds = New Rectangle(444, 228, 96, 60)
         _Block014.SingleValue = CType(-12.12455, Single)
         _Block014.Bounds = New Rectangle(12, 252, 96, 12)
-        _Block015.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block015.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block015.Text = "5"
         _Block015.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block015.BorderVisible = True
@@ -235,7 +235,7 @@ Partial Public Class SACV12RDPTSI
         _Block016.Bounds = New Rectangle(12, 288, 96, 12)
         _Block017.Bounds = New Rectangle(444, 288, 96, 60)
         _Block018.Bounds = New Rectangle(780, 288, 96, 96)
-        _Block019.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block019.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block019.Text = "6"
         _Block019.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block019.BorderVisible = True
@@ -244,7 +244,7 @@ Partial Public Class SACV12RDPTSI
         _Block020.SingleValue = CType(4.93837, Single)
         _Block020.Bounds = New Rectangle(12, 324, 96, 12)
         _Block021.Bounds = New Rectangle(252, 324, 108, 60)
-        _Block022.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block022.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block022.Text = "7"
         _Block022.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block022.BorderVisible = True
@@ -258,7 +258,7 @@ Partial Public Class SACV12RDPTSI
         ' therefore shifts a whole column of seven terms, not one.
         _Block025.SingleValue = CType(2, Single)
         _Block025.Bounds = New Rectangle(132, 360, 96, 12)
-        _Block026.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block026.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block026.Text = "8"
         _Block026.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block026.BorderVisible = True
@@ -269,7 +269,7 @@ Partial Public Class SACV12RDPTSI
         _Block028.Bounds = New Rectangle(12, 396, 96, 12)
         _Block029.SingleValue = CType(3, Single)
         _Block029.Bounds = New Rectangle(132, 396, 96, 12)
-        _Block030.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block030.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block030.Text = "9"
         _Block030.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block030.BorderVisible = True
@@ -281,7 +281,7 @@ Partial Public Class SACV12RDPTSI
         _Block032.SingleValue = CType(-0.07017589, Single)
         _Block032.Bounds = New Rectangle(12, 432, 96, 12)
         _Block033.Bounds = New Rectangle(240, 432, 108, 60)
-        _Block034.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block034.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block034.Text = "10"
         _Block034.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block034.BorderVisible = True
@@ -291,7 +291,7 @@ Partial Public Class SACV12RDPTSI
         _Block036.SingleValue = CType(0.2670155, Single)
         _Block036.Bounds = New Rectangle(12, 468, 96, 12)
         _Block037.Bounds = New Rectangle(444, 468, 96, 60)
-        _Block038.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block038.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block038.Text = "11"
         _Block038.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block038.BorderVisible = True
@@ -300,7 +300,7 @@ Partial Public Class SACV12RDPTSI
         _Block039.SingleValue = CType(-1.909047, Single)
         _Block039.Bounds = New Rectangle(12, 504, 96, 12)
         _Block040.Bounds = New Rectangle(600, 504, 96, 60)
-        _Block041.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block041.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block041.Text = "12"
         _Block041.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block041.BorderVisible = True
@@ -309,7 +309,7 @@ Partial Public Class SACV12RDPTSI
         _Block042.Bounds = New Rectangle(444, 528, 96, 60)
         _Block043.SingleValue = CType(1.29145, Single)
         _Block043.Bounds = New Rectangle(12, 540, 96, 12)
-        _Block044.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block044.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block044.Text = "13"
         _Block044.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block044.BorderVisible = True
@@ -318,7 +318,7 @@ Partial Public Class SACV12RDPTSI
         ' Coefficients 13 to 16 form the D^3 row, built on _Block069.
         _Block045.SingleValue = CType(0.005649658, Single)
         _Block045.Bounds = New Rectangle(12, 576, 96, 12)
-        _Block046.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block046.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block046.Text = "14"
         _Block046.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block046.BorderVisible = True
@@ -328,7 +328,7 @@ Partial Public Class SACV12RDPTSI
         _Block048.Bounds = New Rectangle(756, 600, 96, 96)
         _Block049.SingleValue = CType(-0.02626923, Single)
         _Block049.Bounds = New Rectangle(12, 612, 96, 12)
-        _Block050.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block050.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block050.Text = "15"
         _Block050.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block050.BorderVisible = True
@@ -337,7 +337,7 @@ Partial Public Class SACV12RDPTSI
         _Block051.Bounds = New Rectangle(600, 624, 96, 60)
         _Block052.SingleValue = CType(0.1288241, Single)
         _Block052.Bounds = New Rectangle(12, 648, 96, 12)
-        _Block053.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block053.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block053.Text = "16"
         _Block053.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block053.BorderVisible = True
@@ -347,7 +347,7 @@ Partial Public Class SACV12RDPTSI
         _Block055.SingleValue = CType(-0.078756, Single)
         _Block055.Bounds = New Rectangle(12, 684, 96, 12)
         _Block056.Bounds = New Rectangle(600, 684, 96, 60)
-        _Block057.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block057.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block057.Text = "17"
         _Block057.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block057.BorderVisible = True
@@ -358,7 +358,7 @@ Partial Public Class SACV12RDPTSI
         _Block059.SingleValue = CType(-0.000159971, Single)
         _Block059.Bounds = New Rectangle(12, 720, 96, 12)
         _Block060.Bounds = New Rectangle(444, 720, 96, 60)
-        _Block061.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block061.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block061.Text = "18"
         _Block061.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block061.BorderVisible = True
@@ -372,7 +372,7 @@ Partial Public Class SACV12RDPTSI
         _Block063.Bounds = New Rectangle(600, 744, 96, 60)
         _Block064.SingleValue = CType(0.001056268, Single)
         _Block064.Bounds = New Rectangle(12, 756, 96, 12)
-        _Block065.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block065.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block065.Text = "19"
         _Block065.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block065.BorderVisible = True
@@ -381,7 +381,7 @@ Partial Public Class SACV12RDPTSI
         _Block066.Bounds = New Rectangle(444, 780, 96, 60)
         _Block067.SingleValue = CType(-0.003447913, Single)
         _Block067.Bounds = New Rectangle(12, 792, 96, 12)
-        _Block068.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block068.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block068.Text = "20"
         _Block068.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block068.BorderVisible = True
@@ -390,7 +390,7 @@ Partial Public Class SACV12RDPTSI
         _Block069.Bounds = New Rectangle(264, 816, 108, 60)
         _Block070.SingleValue = CType(0.00200346, Single)
         _Block070.Bounds = New Rectangle(12, 828, 96, 12)
-        _Block071.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block071.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block071.Text = "21"
         _Block071.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block071.BorderVisible = True
@@ -405,7 +405,7 @@ Partial Public Class SACV12RDPTSI
         _Block074.Bounds = New Rectangle(12, 864, 96, 12)
         _Block075.Bounds = New Rectangle(600, 864, 96, 60)
         _Block076.Bounds = New Rectangle(756, 864, 96, 96)
-        _Block077.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block077.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block077.Text = "22"
         _Block077.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block077.BorderVisible = True
@@ -415,7 +415,7 @@ Partial Public Class SACV12RDPTSI
         _Block079.SingleValue = CType(-1.413711E-05, Single)
         _Block079.Bounds = New Rectangle(12, 900, 96, 12)
         _Block080.Bounds = New Rectangle(444, 900, 96, 60)
-        _Block081.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block081.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block081.Text = "23"
         _Block081.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block081.BorderVisible = True
@@ -426,7 +426,7 @@ Partial Public Class SACV12RDPTSI
         _Block083.Bounds = New Rectangle(600, 924, 96, 60)
         _Block084.SingleValue = CType(3.940074E-05, Single)
         _Block084.Bounds = New Rectangle(12, 936, 96, 12)
-        _Block085.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block085.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block085.Text = "24"
         _Block085.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block085.BorderVisible = True
@@ -436,7 +436,7 @@ Partial Public Class SACV12RDPTSI
         _Block087.SingleValue = CType(-2.229167E-05, Single)
         _Block087.Bounds = New Rectangle(12, 972, 96, 12)
         _Block088.Bounds = New Rectangle(276, 972, 108, 60)
-        _Block089.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block089.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block089.Text = "25"
         _Block089.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block089.BorderVisible = True
@@ -454,7 +454,7 @@ Partial Public Class SACV12RDPTSI
         _Block091.Bounds = New Rectangle(12, 1008, 96, 12)
         _Block092.SingleValue = CType(5, Single)
         _Block092.Bounds = New Rectangle(156, 1008, 96, 12)
-        _Block093.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block093.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block093.Text = "26"
         _Block093.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block093.BorderVisible = True
@@ -464,7 +464,7 @@ Partial Public Class SACV12RDPTSI
         _Block095.Bounds = New Rectangle(276, 1032, 108, 60)
         _Block096.SingleValue = CType(6.161329E-08, Single)
         _Block096.Bounds = New Rectangle(12, 1044, 96, 12)
-        _Block097.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block097.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block097.Text = "27"
         _Block097.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block097.BorderVisible = True
@@ -475,7 +475,7 @@ Partial Public Class SACV12RDPTSI
         _Block099.SingleValue = CType(-1.601369E-07, Single)
         _Block099.Bounds = New Rectangle(12, 1080, 96, 12)
         _Block100.Bounds = New Rectangle(444, 1080, 96, 60)
-        _Block101.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Sharp
+        _Block101.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block101.Text = "28"
         _Block101.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block101.BorderVisible = True

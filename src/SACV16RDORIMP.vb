@@ -36,7 +36,7 @@ Partial Public Class SACV16RDORIMP
 
     Public Overrides ReadOnly Property Category() As BlockCategory
         Get
-            Return BlockCategory.IxteTo_SACV
+            Return CType(1000, BlockCategory)
         End Get
     End Property
 

@@ -150,17 +150,17 @@ Partial Public Class SACV16RDPTIMP
 
         ' These port names are looked up again as strings in the links at the end of the method.
         ' Renaming a port here without renaming it there leaves those links unresolved.
-        Me.CreateExportedInput("Velocity Pressure", PortType.AnyNumeric, New Point(60, 12))
-        Me.CreateExportedInput("Damper Position", PortType.AnyNumeric, New Point(60, 36))
+        Me.CreateExportedInput("Velocity Pressure", PortType.Numeric, New Point(60, 12))
+        Me.CreateExportedInput("Damper Position", PortType.Numeric, New Point(60, 36))
         ' The only link into this output comes from Multiplexer1, so every value leaving the block
         ' has passed the final comparison.
-        Me.CreateExportedOutput("Airflow Calculation", PortType.AnyNumeric, New Point(996, 1380))
+        Me.CreateExportedOutput("Airflow Calculation", PortType.Numeric, New Point(996, 1380))
 
         ' Layout columns: coefficients at x = 12, exponent constants at x = 132 to 156, Power
         ' blocks at x = 240 to 276, and coefficient-by-d products at x = 444. Products by a power
         ' of s sit at x = 600 and the running adders at x = 648 to 780.
         SqRoot1.Bounds = New Rectangle(576, 84, 96, 48)
-        Text1.CornerStyle = CornerStyle.Square1
+        Text1.CornerStyle = CornerStyle.Square
         Text1.Text = "1"
         Text1.Alignment = HorizontalAlignment.Center
         Text1.BorderVisible = True
@@ -170,7 +170,7 @@ Partial Public Class SACV16RDPTIMP
         ' count: 2.380929 - 16.65776 + 32.48442 - 12.12455 = 6.083039.
         Konstant1.SingleValue = 2.380929
         Konstant1.Bounds = New Rectangle(12, 144, 96, 12)
-        Text2.CornerStyle = CornerStyle.Square1
+        Text2.CornerStyle = CornerStyle.Square
         Text2.Text = "2"
         Text2.Alignment = HorizontalAlignment.Center
         Text2.BorderVisible = True
@@ -180,7 +180,7 @@ Partial Public Class SACV16RDPTIMP
         ' c(2), multiplied by s through Multiply1.
         Konstant2.SingleValue = -16.65776
         Konstant2.Bounds = New Rectangle(12, 180, 96, 12)
-        Text3.CornerStyle = CornerStyle.Square1
+        Text3.CornerStyle = CornerStyle.Square
         Text3.Text = "3"
         Text3.Alignment = HorizontalAlignment.Center
         Text3.BorderVisible = True
@@ -191,7 +191,7 @@ Partial Public Class SACV16RDPTIMP
         ' velocity pressure itself.
         Konstant3.SingleValue = 32.48442
         Konstant3.Bounds = New Rectangle(12, 216, 96, 12)
-        Text4.CornerStyle = CornerStyle.Square1
+        Text4.CornerStyle = CornerStyle.Square
         Text4.Text = "4"
         Text4.Alignment = HorizontalAlignment.Center
         Text4.BorderVisible = True
@@ -200,7 +200,7 @@ Partial Public Class SACV16RDPTIMP
         Multiply2.Bounds = New Rectangle(444, 228, 96, 60)
         Konstant4.SingleValue = -12.12455
         Konstant4.Bounds = New Rectangle(12, 252, 96, 12)
-        Text5.CornerStyle = CornerStyle.Square1
+        Text5.CornerStyle = CornerStyle.Square
         Text5.Text = "5"
         Text5.Alignment = HorizontalAlignment.Center
         Text5.BorderVisible = True
@@ -212,7 +212,7 @@ Partial Public Class SACV16RDPTIMP
         Konstant5.Bounds = New Rectangle(12, 288, 96, 12)
         Multiply3.Bounds = New Rectangle(444, 288, 96, 60)
         Add2.Bounds = New Rectangle(780, 288, 96, 96)
-        Text6.CornerStyle = CornerStyle.Square1
+        Text6.CornerStyle = CornerStyle.Square
         Text6.Text = "6"
         Text6.Alignment = HorizontalAlignment.Center
         Text6.BorderVisible = True
@@ -221,7 +221,7 @@ Partial Public Class SACV16RDPTIMP
         Konstant6.SingleValue = 4.93837
         Konstant6.Bounds = New Rectangle(12, 324, 96, 12)
         Power1.Bounds = New Rectangle(252, 324, 108, 60)
-        Text7.CornerStyle = CornerStyle.Square1
+        Text7.CornerStyle = CornerStyle.Square
         Text7.Text = "7"
         Text7.Alignment = HorizontalAlignment.Center
         Text7.BorderVisible = True
@@ -233,7 +233,7 @@ Partial Public Class SACV16RDPTIMP
         ' An exponent, not a coefficient, so it has no numbered label. It turns Power1 into s^2.
         Konstant8.SingleValue = 2
         Konstant8.Bounds = New Rectangle(132, 360, 96, 12)
-        Text8.CornerStyle = CornerStyle.Square1
+        Text8.CornerStyle = CornerStyle.Square
         Text8.Text = "8"
         Text8.Alignment = HorizontalAlignment.Center
         Text8.BorderVisible = True
@@ -246,7 +246,7 @@ Partial Public Class SACV16RDPTIMP
         ' row has exactly four terms.
         Konstant10.SingleValue = 3
         Konstant10.Bounds = New Rectangle(132, 396, 96, 12)
-        Text9.CornerStyle = CornerStyle.Square1
+        Text9.CornerStyle = CornerStyle.Square
         Text9.Text = "9"
         Text9.Alignment = HorizontalAlignment.Center
         Text9.BorderVisible = True
@@ -256,7 +256,7 @@ Partial Public Class SACV16RDPTIMP
         Konstant11.SingleValue = -0.07017589
         Konstant11.Bounds = New Rectangle(12, 432, 96, 12)
         Power2.Bounds = New Rectangle(240, 432, 108, 60)
-        Text10.CornerStyle = CornerStyle.Square1
+        Text10.CornerStyle = CornerStyle.Square
         Text10.Text = "10"
         Text10.Alignment = HorizontalAlignment.Center
         Text10.BorderVisible = True
@@ -266,7 +266,7 @@ Partial Public Class SACV16RDPTIMP
         Konstant12.SingleValue = 0.2670155
         Konstant12.Bounds = New Rectangle(12, 468, 96, 12)
         Multiply8.Bounds = New Rectangle(444, 468, 96, 60)
-        Text11.CornerStyle = CornerStyle.Square1
+        Text11.CornerStyle = CornerStyle.Square
         Text11.Text = "11"
         Text11.Alignment = HorizontalAlignment.Center
         Text11.BorderVisible = True
@@ -275,7 +275,7 @@ Partial Public Class SACV16RDPTIMP
         Konstant13.SingleValue = -1.909047
         Konstant13.Bounds = New Rectangle(12, 504, 96, 12)
         Multiply9.Bounds = New Rectangle(600, 504, 96, 60)
-        Text12.CornerStyle = CornerStyle.Square1
+        Text12.CornerStyle = CornerStyle.Square
         Text12.Text = "12"
         Text12.Alignment = HorizontalAlignment.Center
         Text12.BorderVisible = True
@@ -284,7 +284,7 @@ Partial Public Class SACV16RDPTIMP
         Multiply10.Bounds = New Rectangle(444, 528, 96, 60)
         Konstant14.SingleValue = 1.29145
         Konstant14.Bounds = New Rectangle(12, 540, 96, 12)
-        Text13.CornerStyle = CornerStyle.Square1
+        Text13.CornerStyle = CornerStyle.Square
         Text13.Text = "13"
         Text13.Alignment = HorizontalAlignment.Center
         Text13.BorderVisible = True
@@ -292,7 +292,7 @@ Partial Public Class SACV16RDPTIMP
         Text13.Bounds = New Rectangle(12, 552, 48, 26)
         Konstant15.SingleValue = 0.005649658
         Konstant15.Bounds = New Rectangle(12, 576, 96, 12)
-        Text14.CornerStyle = CornerStyle.Square1
+        Text14.CornerStyle = CornerStyle.Square
         Text14.Text = "14"
         Text14.Alignment = HorizontalAlignment.Center
         Text14.BorderVisible = True
@@ -302,7 +302,7 @@ Partial Public Class SACV16RDPTIMP
         Add3.Bounds = New Rectangle(756, 600, 96, 96)
         Konstant16.SingleValue = -0.02626923
         Konstant16.Bounds = New Rectangle(12, 612, 96, 12)
-        Text15.CornerStyle = CornerStyle.Square1
+        Text15.CornerStyle = CornerStyle.Square
         Text15.Text = "15"
         Text15.Alignment = HorizontalAlignment.Center
         Text15.BorderVisible = True
@@ -311,7 +311,7 @@ Partial Public Class SACV16RDPTIMP
         Multiply12.Bounds = New Rectangle(600, 624, 96, 60)
         Konstant17.SingleValue = 0.1288241
         Konstant17.Bounds = New Rectangle(12, 648, 96, 12)
-        Text16.CornerStyle = CornerStyle.Square1
+        Text16.CornerStyle = CornerStyle.Square
         Text16.Text = "16"
         Text16.Alignment = HorizontalAlignment.Center
         Text16.BorderVisible = True
@@ -321,7 +321,7 @@ Partial Public Class SACV16RDPTIMP
         Konstant18.SingleValue = -0.078756
         Konstant18.Bounds = New Rectangle(12, 684, 96, 12)
         Multiply14.Bounds = New Rectangle(600, 684, 96, 60)
-        Text17.CornerStyle = CornerStyle.Square1
+        Text17.CornerStyle = CornerStyle.Square
         Text17.Text = "17"
         Text17.Alignment = HorizontalAlignment.Center
         Text17.BorderVisible = True
@@ -331,7 +331,7 @@ Partial Public Class SACV16RDPTIMP
         Konstant19.SingleValue = -0.000159971
         Konstant19.Bounds = New Rectangle(12, 720, 96, 12)
         Multiply15.Bounds = New Rectangle(444, 720, 96, 60)
-        Text18.CornerStyle = CornerStyle.Square1
+        Text18.CornerStyle = CornerStyle.Square
         Text18.Text = "18"
         Text18.Alignment = HorizontalAlignment.Center
         Text18.BorderVisible = True
@@ -344,7 +344,7 @@ Partial Public Class SACV16RDPTIMP
         Multiply16.Bounds = New Rectangle(600, 744, 96, 60)
         Konstant21.SingleValue = 0.001056268
         Konstant21.Bounds = New Rectangle(12, 756, 96, 12)
-        Text19.CornerStyle = CornerStyle.Square1
+        Text19.CornerStyle = CornerStyle.Square
         Text19.Text = "19"
         Text19.Alignment = HorizontalAlignment.Center
         Text19.BorderVisible = True
@@ -353,7 +353,7 @@ Partial Public Class SACV16RDPTIMP
         Multiply17.Bounds = New Rectangle(444, 780, 96, 60)
         Konstant22.SingleValue = -0.003447913
         Konstant22.Bounds = New Rectangle(12, 792, 96, 12)
-        Text20.CornerStyle = CornerStyle.Square1
+        Text20.CornerStyle = CornerStyle.Square
         Text20.Text = "20"
         Text20.Alignment = HorizontalAlignment.Center
         Text20.BorderVisible = True
@@ -362,7 +362,7 @@ Partial Public Class SACV16RDPTIMP
         Power4.Bounds = New Rectangle(264, 816, 108, 60)
         Konstant23.SingleValue = 0.00200346
         Konstant23.Bounds = New Rectangle(12, 828, 96, 12)
-        Text21.CornerStyle = CornerStyle.Square1
+        Text21.CornerStyle = CornerStyle.Square
         Text21.Text = "21"
         Text21.Alignment = HorizontalAlignment.Center
         Text21.BorderVisible = True
@@ -377,7 +377,7 @@ Partial Public Class SACV16RDPTIMP
         Konstant25.Bounds = New Rectangle(12, 864, 96, 12)
         Multiply19.Bounds = New Rectangle(600, 864, 96, 60)
         Add4.Bounds = New Rectangle(756, 864, 96, 96)
-        Text22.CornerStyle = CornerStyle.Square1
+        Text22.CornerStyle = CornerStyle.Square
         Text22.Text = "22"
         Text22.Alignment = HorizontalAlignment.Center
         Text22.BorderVisible = True
@@ -387,7 +387,7 @@ Partial Public Class SACV16RDPTIMP
         Konstant26.SingleValue = -1.413711E-05
         Konstant26.Bounds = New Rectangle(12, 900, 96, 12)
         Multiply20.Bounds = New Rectangle(444, 900, 96, 60)
-        Text23.CornerStyle = CornerStyle.Square1
+        Text23.CornerStyle = CornerStyle.Square
         Text23.Text = "23"
         Text23.Alignment = HorizontalAlignment.Center
         Text23.BorderVisible = True
@@ -399,7 +399,7 @@ Partial Public Class SACV16RDPTIMP
         Multiply21.Bounds = New Rectangle(600, 924, 96, 60)
         Konstant28.SingleValue = 3.940074E-05
         Konstant28.Bounds = New Rectangle(12, 936, 96, 12)
-        Text24.CornerStyle = CornerStyle.Square1
+        Text24.CornerStyle = CornerStyle.Square
         Text24.Text = "24"
         Text24.Alignment = HorizontalAlignment.Center
         Text24.BorderVisible = True
@@ -409,7 +409,7 @@ Partial Public Class SACV16RDPTIMP
         Konstant29.SingleValue = -2.229167E-05
         Konstant29.Bounds = New Rectangle(12, 972, 96, 12)
         Power6.Bounds = New Rectangle(276, 972, 108, 60)
-        Text25.CornerStyle = CornerStyle.Square1
+        Text25.CornerStyle = CornerStyle.Square
         Text25.Text = "25"
         Text25.Alignment = HorizontalAlignment.Center
         Text25.BorderVisible = True
@@ -423,7 +423,7 @@ Partial Public Class SACV16RDPTIMP
         ' The exponent for Power6, d^5.
         Konstant31.SingleValue = 5
         Konstant31.Bounds = New Rectangle(156, 1008, 96, 12)
-        Text26.CornerStyle = CornerStyle.Square1
+        Text26.CornerStyle = CornerStyle.Square
         Text26.Text = "26"
         Text26.Alignment = HorizontalAlignment.Center
         Text26.BorderVisible = True
@@ -433,7 +433,7 @@ Partial Public Class SACV16RDPTIMP
         Power7.Bounds = New Rectangle(276, 1032, 108, 60)
         Konstant32.SingleValue = 6.161329E-08
         Konstant32.Bounds = New Rectangle(12, 1044, 96, 12)
-        Text27.CornerStyle = CornerStyle.Square1
+        Text27.CornerStyle = CornerStyle.Square
         Text27.Text = "27"
         Text27.Alignment = HorizontalAlignment.Center
         Text27.BorderVisible = True
@@ -445,7 +445,7 @@ Partial Public Class SACV16RDPTIMP
         Konstant34.SingleValue = -1.601369E-07
         Konstant34.Bounds = New Rectangle(12, 1080, 96, 12)
         Multiply25.Bounds = New Rectangle(444, 1080, 96, 60)
-        Text28.CornerStyle = CornerStyle.Square1
+        Text28.CornerStyle = CornerStyle.Square
         Text28.Text = "28"
         Text28.Alignment = HorizontalAlignment.Center
         Text28.BorderVisible = True

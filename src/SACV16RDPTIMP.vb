@@ -40,7 +40,7 @@ Partial Public Class SACV16RDPTIMP
 
   Public Overrides ReadOnly Property Category As BlockCategory
     Get
-      Return Distech.Shapes.BlockCategoryValue.Custom1
+      Return CType(1000, BlockCategory)
     End Get
   End Property
 

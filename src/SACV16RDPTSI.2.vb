@@ -161,11 +161,11 @@ Partial Public Class SACV16RDPTSI
         ' Port names are matched by string in the link section ("Velocity Pressure", "Damper
         ' Position", "Airflow Calculation"). A rename here must be made there too, or the links
         ' will not resolve to these ports.
-        Me.CreateExportedInput("Velocity Pressure", PortType.Float, New Point(60, 12))
-        Me.CreateExportedInput("Damper Position", PortType.Float, New Point(60, 36))
+        Me.CreateExportedInput("Velocity Pressure", PortType.Numeric, New Point(60, 12))
+        Me.CreateExportedInput("Damper Position", PortType.Numeric, New Point(60, 36))
         ' The output is the only exported value. Only divide1 drives it, so every result passes
         ' through the floor and then the divide by 2.11888.
-        Me.CreateExportedOutput("Airflow Calculation", PortType.Float, New Point(996, 1380))
+        Me.CreateExportedOutput("Airflow Calculation", PortType.Numeric, New Point(996, 1380))
 
 
         'divide Settings
@@ -181,7 +181,7 @@ Partial Public Class SACV16RDPTSI
         squareRoot.Bounds = New Rectangle(576, 84, 96, 48)
 
         'tc1 Settings
-        tc1.CornerStyle = CornerStyle.Squared
+        tc1.CornerStyle = CornerStyle.Square
         ' The numbered boxes label the 28 coefficients in order. Each label sits just above its
         ' constant. The label text gives the coefficient number; the variable name does not.
         tc1.Text = "1"
@@ -198,7 +198,7 @@ Partial Public Class SACV16RDPTSI
         me53.Bounds = New Rectangle(12, 144, 96, 12)
 
         'tc2 Settings
-        tc2.CornerStyle = CornerStyle.Squared
+        tc2.CornerStyle = CornerStyle.Square
         tc2.Text = "2"
         tc2.Alignment = HorizontalAlignment.Center
         tc2.BorderVisible = True
@@ -215,7 +215,7 @@ Partial Public Class SACV16RDPTSI
         me3.Bounds = New Rectangle(12, 180, 96, 12)
 
         'tc3 Settings
-        tc3.CornerStyle = CornerStyle.Squared
+        tc3.CornerStyle = CornerStyle.Square
         tc3.Text = "3"
         tc3.Alignment = HorizontalAlignment.Center
         tc3.BorderVisible = True
@@ -230,7 +230,7 @@ Partial Public Class SACV16RDPTSI
         me4.Bounds = New Rectangle(12, 216, 96, 12)
 
         'tc4 Settings
-        tc4.CornerStyle = CornerStyle.Squared
+        tc4.CornerStyle = CornerStyle.Square
         tc4.Text = "4"
         tc4.Alignment = HorizontalAlignment.Center
         tc4.BorderVisible = True
@@ -245,7 +245,7 @@ Partial Public Class SACV16RDPTSI
         me5.Bounds = New Rectangle(12, 252, 96, 12)
 
         'tc5 Settings
-        tc5.CornerStyle = CornerStyle.Squared
+        tc5.CornerStyle = CornerStyle.Square
         tc5.Text = "5"
         tc5.Alignment = HorizontalAlignment.Center
         tc5.BorderVisible = True
@@ -265,7 +265,7 @@ Partial Public Class SACV16RDPTSI
         add5.Bounds = New Rectangle(780, 288, 96, 96)
 
         'tc6 Settings
-        tc6.CornerStyle = CornerStyle.Squared
+        tc6.CornerStyle = CornerStyle.Square
         tc6.Text = "6"
         tc6.Alignment = HorizontalAlignment.Center
         tc6.BorderVisible = True
@@ -280,7 +280,7 @@ Partial Public Class SACV16RDPTSI
         power6.Bounds = New Rectangle(252, 324, 108, 60)
 
         'tc7 Settings
-        tc7.CornerStyle = CornerStyle.Squared
+        tc7.CornerStyle = CornerStyle.Square
         tc7.Text = "7"
         tc7.Alignment = HorizontalAlignment.Center
         tc7.BorderVisible = True
@@ -301,7 +301,7 @@ Partial Public Class SACV16RDPTSI
         me77.Bounds = New Rectangle(132, 360, 96, 12)
 
         'tc16 Settings
-        tc16.CornerStyle = CornerStyle.Squared
+        tc16.CornerStyle = CornerStyle.Square
         ' This label reads 8 even though the variable is tc16. Go by the text when matching a
         ' coefficient to its number.
         tc16.Text = "8"
@@ -323,7 +323,7 @@ Partial Public Class SACV16RDPTSI
         me21.Bounds = New Rectangle(132, 396, 96, 12)
 
         'tc91 Settings
-        tc91.CornerStyle = CornerStyle.Squared
+        tc91.CornerStyle = CornerStyle.Square
         tc91.Text = "9"
         tc91.Alignment = HorizontalAlignment.Center
         tc91.BorderVisible = True
@@ -343,7 +343,7 @@ Partial Public Class SACV16RDPTSI
         power24.Bounds = New Rectangle(240, 432, 108, 60)
 
         'tc18 Settings
-        tc18.CornerStyle = CornerStyle.Squared
+        tc18.CornerStyle = CornerStyle.Square
         tc18.Text = "10"
         tc18.Alignment = HorizontalAlignment.Center
         tc18.BorderVisible = True
@@ -363,7 +363,7 @@ Partial Public Class SACV16RDPTSI
         multiply4.Bounds = New Rectangle(444, 468, 96, 60)
 
         'tc25 Settings
-        tc25.CornerStyle = CornerStyle.Squared
+        tc25.CornerStyle = CornerStyle.Square
         tc25.Text = "11"
         tc25.Alignment = HorizontalAlignment.Center
         tc25.BorderVisible = True
@@ -378,7 +378,7 @@ Partial Public Class SACV16RDPTSI
         multiply3.Bounds = New Rectangle(600, 504, 96, 60)
 
         'tc10 Settings
-        tc10.CornerStyle = CornerStyle.Squared
+        tc10.CornerStyle = CornerStyle.Square
         tc10.Text = "12"
         tc10.Alignment = HorizontalAlignment.Center
         tc10.BorderVisible = True
@@ -393,7 +393,7 @@ Partial Public Class SACV16RDPTSI
         me87.Bounds = New Rectangle(12, 540, 96, 12)
 
         'tc26 Settings
-        tc26.CornerStyle = CornerStyle.Squared
+        tc26.CornerStyle = CornerStyle.Square
         tc26.Text = "13"
         tc26.Alignment = HorizontalAlignment.Center
         tc26.BorderVisible = True
@@ -406,7 +406,7 @@ Partial Public Class SACV16RDPTSI
         me81.Bounds = New Rectangle(12, 576, 96, 12)
 
         'tc39 Settings
-        tc39.CornerStyle = CornerStyle.Squared
+        tc39.CornerStyle = CornerStyle.Square
         tc39.Text = "14"
         tc39.Alignment = HorizontalAlignment.Center
         tc39.BorderVisible = True
@@ -424,7 +424,7 @@ Partial Public Class SACV16RDPTSI
         me84.Bounds = New Rectangle(12, 612, 96, 12)
 
         'tc41 Settings
-        tc41.CornerStyle = CornerStyle.Squared
+        tc41.CornerStyle = CornerStyle.Square
         tc41.Text = "15"
         tc41.Alignment = HorizontalAlignment.Center
         tc41.BorderVisible = True
@@ -439,7 +439,7 @@ Partial Public Class SACV16RDPTSI
         me88.Bounds = New Rectangle(12, 648, 96, 12)
 
         'tc42 Settings
-        tc42.CornerStyle = CornerStyle.Squared
+        tc42.CornerStyle = CornerStyle.Square
         tc42.Text = "16"
         tc42.Alignment = HorizontalAlignment.Center
         tc42.BorderVisible = True
@@ -457,7 +457,7 @@ Partial Public Class SACV16RDPTSI
         multiply35.Bounds = New Rectangle(600, 684, 96, 60)
 
         'tc68 Settings
-        tc68.CornerStyle = CornerStyle.Squared
+        tc68.CornerStyle = CornerStyle.Square
         tc68.Text = "17"
         tc68.Alignment = HorizontalAlignment.Center
         tc68.BorderVisible = True
@@ -476,7 +476,7 @@ Partial Public Class SACV16RDPTSI
         multiply60.Bounds = New Rectangle(444, 720, 96, 60)
 
         'tc69 Settings
-        tc69.CornerStyle = CornerStyle.Squared
+        tc69.CornerStyle = CornerStyle.Square
         tc69.Text = "18"
         tc69.Alignment = HorizontalAlignment.Center
         tc69.BorderVisible = True
@@ -496,7 +496,7 @@ Partial Public Class SACV16RDPTSI
         me15.Bounds = New Rectangle(12, 756, 96, 12)
 
         'tc70 Settings
-        tc70.CornerStyle = CornerStyle.Squared
+        tc70.CornerStyle = CornerStyle.Square
         tc70.Text = "19"
         tc70.Alignment = HorizontalAlignment.Center
         tc70.BorderVisible = True
@@ -511,7 +511,7 @@ Partial Public Class SACV16RDPTSI
         me115.Bounds = New Rectangle(12, 792, 96, 12)
 
         'tc81 Settings
-        tc81.CornerStyle = CornerStyle.Squared
+        tc81.CornerStyle = CornerStyle.Square
         tc81.Text = "20"
         tc81.Alignment = HorizontalAlignment.Center
         tc81.BorderVisible = True
@@ -526,7 +526,7 @@ Partial Public Class SACV16RDPTSI
         me90.Bounds = New Rectangle(12, 828, 96, 12)
 
         'tc98 Settings
-        tc98.CornerStyle = CornerStyle.Squared
+        tc98.CornerStyle = CornerStyle.Square
         tc98.Text = "21"
         tc98.Alignment = HorizontalAlignment.Center
         tc98.BorderVisible = True
@@ -554,7 +554,7 @@ Partial Public Class SACV16RDPTSI
         add12.Bounds = New Rectangle(756, 864, 96, 96)
 
         'tc99 Settings
-        tc99.CornerStyle = CornerStyle.Squared
+        tc99.CornerStyle = CornerStyle.Square
         tc99.Text = "22"
         tc99.Alignment = HorizontalAlignment.Center
         tc99.BorderVisible = True
@@ -572,7 +572,7 @@ Partial Public Class SACV16RDPTSI
         multiply42.Bounds = New Rectangle(444, 900, 96, 60)
 
         'tc85 Settings
-        tc85.CornerStyle = CornerStyle.Squared
+        tc85.CornerStyle = CornerStyle.Square
         tc85.Text = "23"
         tc85.Alignment = HorizontalAlignment.Center
         tc85.BorderVisible = True
@@ -592,7 +592,7 @@ Partial Public Class SACV16RDPTSI
         me13.Bounds = New Rectangle(12, 936, 96, 12)
 
         'tc47 Settings
-        tc47.CornerStyle = CornerStyle.Squared
+        tc47.CornerStyle = CornerStyle.Square
         tc47.Text = "24"
         tc47.Alignment = HorizontalAlignment.Center
         tc47.BorderVisible = True
@@ -610,7 +610,7 @@ Partial Public Class SACV16RDPTSI
         power34.Bounds = New Rectangle(276, 972, 108, 60)
 
         'tc48 Settings
-        tc48.CornerStyle = CornerStyle.Squared
+        tc48.CornerStyle = CornerStyle.Square
         tc48.Text = "25"
         tc48.Alignment = HorizontalAlignment.Center
         tc48.BorderVisible = True
@@ -634,7 +634,7 @@ Partial Public Class SACV16RDPTSI
         me110.Bounds = New Rectangle(156, 1008, 96, 12)
 
         'tc100 Settings
-        tc100.CornerStyle = CornerStyle.Squared
+        tc100.CornerStyle = CornerStyle.Square
         tc100.Text = "26"
         tc100.Alignment = HorizontalAlignment.Center
         tc100.BorderVisible = True
@@ -652,7 +652,7 @@ Partial Public Class SACV16RDPTSI
         me103.Bounds = New Rectangle(12, 1044, 96, 12)
 
         'tc49 Settings
-        tc49.CornerStyle = CornerStyle.Squared
+        tc49.CornerStyle = CornerStyle.Square
         tc49.Text = "27"
         tc49.Alignment = HorizontalAlignment.Center
         tc49.BorderVisible = True
@@ -672,7 +672,7 @@ Partial Public Class SACV16RDPTSI
         multiply58.Bounds = New Rectangle(444, 1080, 96, 60)
 
         'tc24 Settings
-        tc24.CornerStyle = CornerStyle.Squared
+        tc24.CornerStyle = CornerStyle.Square
         tc24.Text = "28"
         tc24.Alignment = HorizontalAlignment.Center
         tc24.BorderVisible = True
