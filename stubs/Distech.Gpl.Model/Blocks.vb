@@ -142,7 +142,7 @@ Namespace Distech.Gpl.Model.Shapes.Blocks
         End Sub
 
         Protected Sub CreateExportedInput(ByVal name As String, ByVal type As PortType, ByVal location As Point)
-            InputPorts.Add(name, New Port())
+            AddInputs(name)
         End Sub
 
         Protected Sub CreateExportedOutput(ByVal name As String, ByVal type As PortType, ByVal location As Point)
