@@ -9,6 +9,11 @@ Namespace Distech.Gpl.Model.Shapes.Blocks
         Public Sub New()
             AddOutput(Function() SingleValue)
         End Sub
+
+        Protected Overrides Sub CopyShapeProperties(ByVal target As Shape)
+            MyBase.CopyShapeProperties(target)
+            CType(target, InternalConstantNumeric).SingleValue = SingleValue
+        End Sub
     End Class
 
     ''' <summary>
