@@ -163,9 +163,7 @@ Partial Public Class SACV10x15RectPTIMP
             T1.Text = "1"
             T1.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T1.BorderVisible = True
-            ' Parsing "0" as a FontStyle gives FontStyle.Regular. Every label uses the same plain
-            ' Arial 16.
-            T1.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T1.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T1.Bounds = New System.Drawing.Rectangle(12, 120, 48, 26)
             ' Term 1 is the constant term, so with Velocity Pressure = 0 and Damper Position = 0
             ' the sum is 24.09061, not zero. At VP = 1 and d = 0 the sum is 24.09061 - 238.7276 +
@@ -176,7 +174,7 @@ Partial Public Class SACV10x15RectPTIMP
             T14.Text = "2"
             T14.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T14.BorderVisible = True
-            T14.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T14.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T14.Bounds = New System.Drawing.Rectangle(12, 156, 48, 26)
             B373.Bounds = New System.Drawing.Rectangle(444, 168, 96, 60)
             ' Term 2 is the coefficient on s alone. It reaches the sum through B373 = B378 * s.
@@ -186,7 +184,7 @@ Partial Public Class SACV10x15RectPTIMP
             T49.Text = "3"
             T49.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T49.BorderVisible = True
-            T49.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T49.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T49.Bounds = New System.Drawing.Rectangle(12, 192, 48, 26)
             B5.Bounds = New System.Drawing.Rectangle(648, 204, 96, 84)
             ' Term 3 is the coefficient on s^2, applied in B7. Because s^2 equals Velocity
@@ -197,7 +195,7 @@ Partial Public Class SACV10x15RectPTIMP
             T2.Text = "4"
             T2.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T2.BorderVisible = True
-            T2.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T2.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T2.Bounds = New System.Drawing.Rectangle(12, 228, 48, 26)
             B7.Bounds = New System.Drawing.Rectangle(444, 228, 96, 60)
             ' Term 4 is the coefficient on s^3, applied in B14. At large pressure this negative
@@ -209,7 +207,7 @@ Partial Public Class SACV10x15RectPTIMP
             T3.Text = "5"
             T3.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T3.BorderVisible = True
-            T3.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T3.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T3.Bounds = New System.Drawing.Rectangle(12, 264, 48, 26)
             ' Term 5 is the coefficient on d, applied in B20 as d * -18.23639.
             B10.SingleValue = -18.23639
@@ -220,7 +218,7 @@ Partial Public Class SACV10x15RectPTIMP
             T6.Text = "6"
             T6.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T6.BorderVisible = True
-            T6.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T6.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T6.Bounds = New System.Drawing.Rectangle(12, 300, 48, 26)
             ' Term 6 is the coefficient on d*s. Here the product d*s is formed first in B27 and
             ' then scaled in B23, the reverse of the d^2..d^6 groups. The product is the same
@@ -232,7 +230,7 @@ Partial Public Class SACV10x15RectPTIMP
             T7.Text = "7"
             T7.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T7.BorderVisible = True
-            T7.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T7.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T7.Bounds = New System.Drawing.Rectangle(12, 336, 48, 26)
             B20.Bounds = New System.Drawing.Rectangle(444, 348, 96, 60)
             ' Term 7 is the coefficient on d*s^2. B25 forms d*s^2 and B30 scales it.
@@ -246,7 +244,7 @@ Partial Public Class SACV10x15RectPTIMP
             T8.Text = "8"
             T8.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T8.BorderVisible = True
-            T8.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T8.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T8.Bounds = New System.Drawing.Rectangle(12, 372, 48, 26)
             B23.Bounds = New System.Drawing.Rectangle(600, 384, 96, 60)
             ' Term 8 is the coefficient on d*s^3. B33 forms d*s^3 and B26 scales it.
@@ -260,7 +258,7 @@ Partial Public Class SACV10x15RectPTIMP
             T9.Text = "9"
             T9.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T9.BorderVisible = True
-            T9.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T9.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T9.Bounds = New System.Drawing.Rectangle(12, 408, 48, 26)
             B27.Bounds = New System.Drawing.Rectangle(444, 408, 96, 60)
             ' Terms 9 to 12 are the d^2 group. Here and in every higher group, the coefficient
@@ -273,7 +271,7 @@ Partial Public Class SACV10x15RectPTIMP
             T10.Text = "10"
             T10.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T10.BorderVisible = True
-            T10.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T10.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T10.Bounds = New System.Drawing.Rectangle(12, 444, 48, 26)
             B30.Bounds = New System.Drawing.Rectangle(600, 444, 96, 60)
             B32.SingleValue = -16.54255
@@ -283,7 +281,7 @@ Partial Public Class SACV10x15RectPTIMP
             T11.Text = "11"
             T11.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T11.BorderVisible = True
-            T11.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T11.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T11.Bounds = New System.Drawing.Rectangle(12, 480, 48, 26)
             B34.SingleValue = 34.22001
             B34.Bounds = New System.Drawing.Rectangle(12, 504, 96, 12)
@@ -292,7 +290,7 @@ Partial Public Class SACV10x15RectPTIMP
             T12.Text = "12"
             T12.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T12.BorderVisible = True
-            T12.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T12.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T12.Bounds = New System.Drawing.Rectangle(12, 516, 48, 26)
             B33.Bounds = New System.Drawing.Rectangle(444, 528, 96, 60)
             B37.SingleValue = -14.67998
@@ -301,7 +299,7 @@ Partial Public Class SACV10x15RectPTIMP
             T13.Text = "13"
             T13.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T13.BorderVisible = True
-            T13.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T13.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T13.Bounds = New System.Drawing.Rectangle(12, 552, 48, 26)
             ' Terms 13 to 16 are the d^3 group, summed in B74. Term 13 is coefficient * d^3 with
             ' no s factor.
@@ -311,7 +309,7 @@ Partial Public Class SACV10x15RectPTIMP
             T16.Text = "14"
             T16.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T16.BorderVisible = True
-            T16.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T16.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T16.Bounds = New System.Drawing.Rectangle(12, 588, 48, 26)
             B43.Bounds = New System.Drawing.Rectangle(444, 600, 96, 60)
             B31.Bounds = New System.Drawing.Rectangle(756, 600, 96, 96)
@@ -322,7 +320,7 @@ Partial Public Class SACV10x15RectPTIMP
             T17.Text = "15"
             T17.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T17.BorderVisible = True
-            T17.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T17.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T17.Bounds = New System.Drawing.Rectangle(12, 624, 48, 26)
             B42.Bounds = New System.Drawing.Rectangle(600, 624, 96, 60)
             B52.SingleValue = -1.325809
@@ -331,7 +329,7 @@ Partial Public Class SACV10x15RectPTIMP
             T22.Text = "16"
             T22.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T22.BorderVisible = True
-            T22.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T22.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T22.Bounds = New System.Drawing.Rectangle(12, 660, 48, 26)
             B44.Bounds = New System.Drawing.Rectangle(444, 660, 96, 60)
             B57.SingleValue = 0.5488618
@@ -341,7 +339,7 @@ Partial Public Class SACV10x15RectPTIMP
             T24.Text = "17"
             T24.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T24.BorderVisible = True
-            T24.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T24.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T24.Bounds = New System.Drawing.Rectangle(12, 696, 48, 26)
             B47.Bounds = New System.Drawing.Rectangle(252, 696, 108, 60)
             ' Terms 17 to 20 are the d^4 group, summed in B4. Term 17 is coefficient * d^4 with no
@@ -353,7 +351,7 @@ Partial Public Class SACV10x15RectPTIMP
             T29.Text = "18"
             T29.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T29.BorderVisible = True
-            T29.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T29.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T29.Bounds = New System.Drawing.Rectangle(12, 732, 48, 26)
             ' This exponent sets B47 to d^2. B47 feeds the four d^2 terms through B43, B44, B48
             ' and B67.
@@ -366,7 +364,7 @@ Partial Public Class SACV10x15RectPTIMP
             T26.Text = "19"
             T26.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T26.BorderVisible = True
-            T26.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T26.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T26.Bounds = New System.Drawing.Rectangle(12, 768, 48, 26)
             B67.Bounds = New System.Drawing.Rectangle(444, 780, 96, 60)
             B66.SingleValue = 0.0236177
@@ -375,7 +373,7 @@ Partial Public Class SACV10x15RectPTIMP
             T27.Text = "20"
             T27.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T27.BorderVisible = True
-            T27.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T27.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T27.Bounds = New System.Drawing.Rectangle(12, 804, 48, 26)
             B69.Bounds = New System.Drawing.Rectangle(264, 816, 108, 60)
             B75.SingleValue = -0.009416123
@@ -384,7 +382,7 @@ Partial Public Class SACV10x15RectPTIMP
             T30.Text = "21"
             T30.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T30.BorderVisible = True
-            T30.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T30.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T30.Bounds = New System.Drawing.Rectangle(12, 840, 48, 26)
             B77.Bounds = New System.Drawing.Rectangle(444, 840, 96, 60)
             ' This exponent sets B69 to d^3. B69 feeds the four d^3 terms through B77, B83, B92
@@ -401,7 +399,7 @@ Partial Public Class SACV10x15RectPTIMP
             T31.Text = "22"
             T31.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T31.BorderVisible = True
-            T31.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T31.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T31.Bounds = New System.Drawing.Rectangle(12, 876, 48, 26)
             B82.Bounds = New System.Drawing.Rectangle(264, 876, 108, 60)
             B81.SingleValue = 0.0001080559
@@ -411,7 +409,7 @@ Partial Public Class SACV10x15RectPTIMP
             T32.Text = "23"
             T32.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T32.BorderVisible = True
-            T32.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T32.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T32.Bounds = New System.Drawing.Rectangle(12, 912, 48, 26)
             ' This exponent sets B82 to d^4, which feeds B3, B113, B114 and B105.
             B85.SingleValue = 4
@@ -423,7 +421,7 @@ Partial Public Class SACV10x15RectPTIMP
             T34.Text = "24"
             T34.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T34.BorderVisible = True
-            T34.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T34.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T34.Bounds = New System.Drawing.Rectangle(12, 948, 48, 26)
             B92.Bounds = New System.Drawing.Rectangle(444, 960, 96, 60)
             B91.SingleValue = 0.0000742983
@@ -433,7 +431,7 @@ Partial Public Class SACV10x15RectPTIMP
             T35.Text = "25"
             T35.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T35.BorderVisible = True
-            T35.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T35.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T35.Bounds = New System.Drawing.Rectangle(12, 984, 48, 26)
             B87.Bounds = New System.Drawing.Rectangle(600, 984, 96, 60)
             ' Terms 25 to 28 are the d^6 group, summed in B110. At d = 10, d^6 = 1000000, so term
@@ -447,7 +445,7 @@ Partial Public Class SACV10x15RectPTIMP
             T36.Text = "26"
             T36.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T36.BorderVisible = True
-            T36.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T36.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T36.Bounds = New System.Drawing.Rectangle(12, 1020, 48, 26)
             B97.Bounds = New System.Drawing.Rectangle(444, 1020, 96, 60)
             B96.Bounds = New System.Drawing.Rectangle(276, 1032, 108, 60)
@@ -457,7 +455,7 @@ Partial Public Class SACV10x15RectPTIMP
             T37.Text = "27"
             T37.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T37.BorderVisible = True
-            T37.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T37.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T37.Bounds = New System.Drawing.Rectangle(12, 1056, 48, 26)
             ' This exponent sets B96 to d^6, which feeds B111, B104, B106 and B98.
             B56.SingleValue = 6
@@ -469,7 +467,7 @@ Partial Public Class SACV10x15RectPTIMP
             T41.Text = "28"
             T41.Alignment = System.Windows.Forms.HorizontalAlignment.Center
             T41.BorderVisible = True
-            T41.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+            T41.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
             T41.Bounds = New System.Drawing.Rectangle(12, 1092, 48, 26)
             B2.Bounds = New System.Drawing.Rectangle(600, 1104, 96, 60)
             B63.SingleValue = -0.0000002185463

@@ -183,8 +183,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_1.Text = "1"
         TextShape_1.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_1.BorderVisible = True
-        ' Parsing "0" as a FontStyle yields the enum's zero value, Regular.
-        TextShape_1.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_1.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         ' Each label sits 12 units below the constant it tags, at the same x. Move both
         ' together or the pairing on the drawing is lost.
         TextShape_1.Bounds = New Drawing.Rectangle(12, 120, 48, 26)
@@ -197,7 +196,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_2.Text = "2"
         TextShape_2.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_2.BorderVisible = True
-        TextShape_2.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_2.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_2.Bounds = New Drawing.Rectangle(12, 156, 48, 26)
         AdvancedMultiply.Bounds = New Drawing.Rectangle(444, 168, 96, 60)
         AdvancedConstant_3.SingleValue = 682.1768F
@@ -206,7 +205,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_3.Text = "3"
         TextShape_3.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_3.BorderVisible = True
-        TextShape_3.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_3.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_3.Bounds = New Drawing.Rectangle(12, 192, 48, 26)
         AdvancedAdd.Bounds = New Drawing.Rectangle(648, 204, 96, 84)
         AdvancedConstant_4.SingleValue = -324.8091F
@@ -215,7 +214,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_4.Text = "4"
         TextShape_4.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_4.BorderVisible = True
-        TextShape_4.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_4.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_4.Bounds = New Drawing.Rectangle(12, 228, 48, 26)
         AdvancedMultiply_1.Bounds = New Drawing.Rectangle(444, 228, 96, 60)
         ' Labels 5 to 8 are this constant and AdvancedConstant_6, _7 and _8. They multiply D
@@ -228,7 +227,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_5.Text = "5"
         TextShape_5.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_5.BorderVisible = True
-        TextShape_5.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_5.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_5.Bounds = New Drawing.Rectangle(12, 264, 48, 26)
         AdvancedConstant_6.SingleValue = 157.9694F
         AdvancedConstant_6.Bounds = New Drawing.Rectangle(12, 288, 96, 12)
@@ -238,7 +237,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_6.Text = "6"
         TextShape_6.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_6.BorderVisible = True
-        TextShape_6.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_6.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_6.Bounds = New Drawing.Rectangle(12, 300, 48, 26)
         AdvancedConstant_7.SingleValue = -343.5538F
         AdvancedConstant_7.Bounds = New Drawing.Rectangle(12, 324, 96, 12)
@@ -247,7 +246,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_7.Text = "7"
         TextShape_7.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_7.BorderVisible = True
-        TextShape_7.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_7.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_7.Bounds = New Drawing.Rectangle(12, 336, 48, 26)
         AdvancedMultiply_3.Bounds = New Drawing.Rectangle(444, 348, 96, 60)
         AdvancedConstant_8.SingleValue = 152.9693F
@@ -261,7 +260,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_8.Text = "8"
         TextShape_8.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_8.BorderVisible = True
-        TextShape_8.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_8.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_8.Bounds = New Drawing.Rectangle(12, 372, 48, 26)
         AdvancedMultiply_4.Bounds = New Drawing.Rectangle(600, 384, 96, 60)
         ' Label 9 is the D^2 coefficient. AdvancedConstant_12, _13 and _14 follow as labels 10
@@ -274,7 +273,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_9.Text = "9"
         TextShape_9.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_9.BorderVisible = True
-        TextShape_9.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_9.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_9.Bounds = New Drawing.Rectangle(12, 408, 48, 26)
         AdvancedMultiply_5.Bounds = New Drawing.Rectangle(444, 408, 96, 60)
         AdvancedConstant_12.SingleValue = -16.54255F
@@ -284,7 +283,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_10.Text = "10"
         TextShape_10.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_10.BorderVisible = True
-        TextShape_10.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_10.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_10.Bounds = New Drawing.Rectangle(12, 444, 48, 26)
         AdvancedMultiply_6.Bounds = New Drawing.Rectangle(600, 444, 96, 60)
         AdvancedConstant_13.SingleValue = 34.22001F
@@ -294,7 +293,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_11.Text = "11"
         TextShape_11.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_11.BorderVisible = True
-        TextShape_11.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_11.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_11.Bounds = New Drawing.Rectangle(12, 480, 48, 26)
         AdvancedConstant_14.SingleValue = -14.67998F
         AdvancedConstant_14.Bounds = New Drawing.Rectangle(12, 504, 96, 12)
@@ -303,7 +302,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_12.Text = "12"
         TextShape_12.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_12.BorderVisible = True
-        TextShape_12.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_12.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_12.Bounds = New Drawing.Rectangle(12, 516, 48, 26)
         AdvancedMultiply_9.Bounds = New Drawing.Rectangle(444, 528, 96, 60)
         ' Label 13 is the D^3 coefficient. AdvancedConstant_16, _17 and _18 follow as labels
@@ -314,7 +313,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_13.Text = "13"
         TextShape_13.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_13.BorderVisible = True
-        TextShape_13.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_13.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_13.Bounds = New Drawing.Rectangle(12, 552, 48, 26)
         AdvancedConstant_16.SingleValue = 0.6858742F
         AdvancedConstant_16.Bounds = New Drawing.Rectangle(12, 576, 96, 12)
@@ -322,7 +321,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_14.Text = "14"
         TextShape_14.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_14.BorderVisible = True
-        TextShape_14.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_14.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_14.Bounds = New Drawing.Rectangle(12, 588, 48, 26)
         AdvancedMultiply_10.Bounds = New Drawing.Rectangle(444, 600, 96, 60)
         AdvancedAdd_2.Bounds = New Drawing.Rectangle(756, 600, 96, 96)
@@ -332,7 +331,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_15.Text = "15"
         TextShape_15.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_15.BorderVisible = True
-        TextShape_15.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_15.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_15.Bounds = New Drawing.Rectangle(12, 624, 48, 26)
         AdvancedMultiply_11.Bounds = New Drawing.Rectangle(600, 624, 96, 60)
         AdvancedConstant_18.SingleValue = 0.5488618F
@@ -341,7 +340,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_16.Text = "16"
         TextShape_16.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_16.BorderVisible = True
-        TextShape_16.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_16.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_16.Bounds = New Drawing.Rectangle(12, 660, 48, 26)
         AdvancedMultiply_12.Bounds = New Drawing.Rectangle(444, 660, 96, 60)
         ' Label 17 is the D^4 coefficient. AdvancedConstant_20, _22 and _23 follow as labels
@@ -353,7 +352,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_17.Text = "17"
         TextShape_17.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_17.BorderVisible = True
-        TextShape_17.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_17.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_17.Bounds = New Drawing.Rectangle(12, 696, 48, 26)
         AdvancedPower_2.Bounds = New Drawing.Rectangle(252, 696, 108, 60)
         AdvancedConstant_20.SingleValue = -0.01267508F
@@ -363,7 +362,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_18.Text = "18"
         TextShape_18.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_18.BorderVisible = True
-        TextShape_18.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_18.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_18.Bounds = New Drawing.Rectangle(12, 732, 48, 26)
         AdvancedConstant_21.SingleValue = 2.0F
         AdvancedConstant_21.Bounds = New Drawing.Rectangle(132, 732, 96, 12)
@@ -374,7 +373,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_19.Text = "19"
         TextShape_19.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_19.BorderVisible = True
-        TextShape_19.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_19.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_19.Bounds = New Drawing.Rectangle(12, 768, 48, 26)
         AdvancedMultiply_16.Bounds = New Drawing.Rectangle(444, 780, 96, 60)
         AdvancedConstant_23.SingleValue = -0.009416123F
@@ -383,7 +382,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_20.Text = "20"
         TextShape_20.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_20.BorderVisible = True
-        TextShape_20.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_20.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_20.Bounds = New Drawing.Rectangle(12, 804, 48, 26)
         AdvancedPower_3.Bounds = New Drawing.Rectangle(264, 816, 108, 60)
         ' Label 21 is the D^5 coefficient, even though it is declared after
@@ -395,7 +394,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_21.Text = "21"
         TextShape_21.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_21.BorderVisible = True
-        TextShape_21.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_21.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_21.Bounds = New Drawing.Rectangle(12, 840, 48, 26)
         AdvancedMultiply_17.Bounds = New Drawing.Rectangle(444, 840, 96, 60)
         AdvancedConstant_25.SingleValue = 3.0F
@@ -408,7 +407,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_22.Text = "22"
         TextShape_22.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_22.BorderVisible = True
-        TextShape_22.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_22.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_22.Bounds = New Drawing.Rectangle(12, 876, 48, 26)
         AdvancedPower_4.Bounds = New Drawing.Rectangle(264, 876, 108, 60)
         AdvancedConstant_27.SingleValue = -0.0001941577F
@@ -418,7 +417,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_23.Text = "23"
         TextShape_23.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_23.BorderVisible = True
-        TextShape_23.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_23.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_23.Bounds = New Drawing.Rectangle(12, 912, 48, 26)
         AdvancedConstant_28.SingleValue = 4.0F
         AdvancedConstant_28.Bounds = New Drawing.Rectangle(156, 912, 96, 12)
@@ -429,7 +428,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_24.Text = "24"
         TextShape_24.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_24.BorderVisible = True
-        TextShape_24.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_24.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_24.Bounds = New Drawing.Rectangle(12, 948, 48, 26)
         AdvancedMultiply_21.Bounds = New Drawing.Rectangle(444, 960, 96, 60)
         ' Label 25 is the D^6 coefficient. AdvancedConstant_31, _33 and _35 follow as labels
@@ -441,7 +440,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_25.Text = "25"
         TextShape_25.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_25.BorderVisible = True
-        TextShape_25.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_25.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_25.Bounds = New Drawing.Rectangle(12, 984, 48, 26)
         AdvancedMultiply_22.Bounds = New Drawing.Rectangle(600, 984, 96, 60)
         AdvancedConstant_31.SingleValue = -3.455426E-07F
@@ -452,7 +451,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_26.Text = "26"
         TextShape_26.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_26.BorderVisible = True
-        TextShape_26.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_26.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_26.Bounds = New Drawing.Rectangle(12, 1020, 48, 26)
         AdvancedMultiply_23.Bounds = New Drawing.Rectangle(444, 1020, 96, 60)
         AdvancedPower_6.Bounds = New Drawing.Rectangle(276, 1032, 108, 60)
@@ -462,7 +461,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_27.Text = "27"
         TextShape_27.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_27.BorderVisible = True
-        TextShape_27.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_27.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_27.Bounds = New Drawing.Rectangle(12, 1056, 48, 26)
         AdvancedConstant_34.SingleValue = 6.0F
         AdvancedConstant_34.Bounds = New Drawing.Rectangle(156, 1068, 96, 12)
@@ -473,7 +472,7 @@ Partial Public Class SACV10x15RectPTSI
         TextShape_28.Text = "28"
         TextShape_28.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         TextShape_28.BorderVisible = True
-        TextShape_28.Font = New Drawing.Font("Arial", 16.0F, CType(System.Enum.Parse(GetType(Drawing.FontStyle), "0"), Drawing.FontStyle))
+        TextShape_28.Font = New Drawing.Font("Arial", 16.0F, Drawing.FontStyle.Regular)
         TextShape_28.Bounds = New Drawing.Rectangle(12, 1092, 48, 26)
         AdvancedMultiply_25.Bounds = New Drawing.Rectangle(600, 1104, 96, 60)
         AdvancedAdd_4.Bounds = New Drawing.Rectangle(780, 1128, 96, 96)

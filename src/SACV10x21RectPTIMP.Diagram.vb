@@ -171,9 +171,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextOne.Text = "1"
     pTextOne.Alignment = HorizontalAlignment.Center
     pTextOne.BorderVisible = True
-    ' Parsing "0" as a FontStyle gives FontStyle.Regular, whose value is 0. Every label repeats
-    ' this font.
-    pTextOne.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextOne.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextOne.Bounds = New Rectangle(12, 120, 48, 26)
     ' Constant 1 is the D^0 * s^0 term and is added unchanged. With both inputs at zero the total
     ' is 7.494749, so zero velocity pressure alone does not make the airflow zero. All
@@ -185,7 +183,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextTwo.Text = "2"
     pTextTwo.Alignment = HorizontalAlignment.Center
     pTextTwo.BorderVisible = True
-    pTextTwo.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextTwo.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextTwo.Bounds = New Rectangle(12, 156, 48, 26)
     termTwo.Bounds = New Rectangle(444, 168, 96, 60)
     ' Constant 2 multiplies s directly. With D at zero the total is c1 + c2*s + c3*s^2 + c4*s^3.
@@ -197,7 +195,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextThree.Text = "3"
     pTextThree.Alignment = HorizontalAlignment.Center
     pTextThree.BorderVisible = True
-    pTextThree.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextThree.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextThree.Bounds = New Rectangle(12, 192, 48, 26)
     sumOne.Bounds = New Rectangle(648, 204, 96, 84)
     pConstThree.SingleValue = 476.9089F
@@ -207,7 +205,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextFour.Text = "4"
     pTextFour.Alignment = HorizontalAlignment.Center
     pTextFour.BorderVisible = True
-    pTextFour.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextFour.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextFour.Bounds = New Rectangle(12, 228, 48, 26)
     termThree.Bounds = New Rectangle(444, 228, 96, 60)
     pConstFour.SingleValue = -286.7536F
@@ -217,7 +215,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextFive.Text = "5"
     pTextFive.Alignment = HorizontalAlignment.Center
     pTextFive.BorderVisible = True
-    pTextFive.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextFive.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextFive.Bounds = New Rectangle(12, 264, 48, 26)
     pConstFive.SingleValue = -5.800554F
     pConstFive.Bounds = New Rectangle(12, 288, 96, 12)
@@ -228,7 +226,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextSix.Text = "6"
     pTextSix.Alignment = HorizontalAlignment.Center
     pTextSix.BorderVisible = True
-    pTextSix.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextSix.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextSix.Bounds = New Rectangle(12, 300, 48, 26)
     pConstSix.SingleValue = 56.5605F
     pConstSix.Bounds = New Rectangle(12, 324, 96, 12)
@@ -238,7 +236,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextSeven.Text = "7"
     pTextSeven.Alignment = HorizontalAlignment.Center
     pTextSeven.BorderVisible = True
-    pTextSeven.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextSeven.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextSeven.Bounds = New Rectangle(12, 336, 48, 26)
     termFive.Bounds = New Rectangle(444, 348, 96, 60)
     pConstSeven.SingleValue = -193.5352F
@@ -253,7 +251,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextEight.Text = "8"
     pTextEight.Alignment = HorizontalAlignment.Center
     pTextEight.BorderVisible = True
-    pTextEight.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextEight.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextEight.Bounds = New Rectangle(12, 372, 48, 26)
     termSix.Bounds = New Rectangle(600, 384, 96, 60)
     pConstEight.SingleValue = 106.3506F
@@ -265,7 +263,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextNine.Text = "9"
     pTextNine.Alignment = HorizontalAlignment.Center
     pTextNine.BorderVisible = True
-    pTextNine.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextNine.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextNine.Bounds = New Rectangle(12, 408, 48, 26)
     termSixA.Bounds = New Rectangle(444, 408, 96, 60)
     pConstNine.SingleValue = 0.8016402F
@@ -276,7 +274,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextTen.Text = "10"
     pTextTen.Alignment = HorizontalAlignment.Center
     pTextTen.BorderVisible = True
-    pTextTen.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextTen.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextTen.Bounds = New Rectangle(12, 444, 48, 26)
     termSeven.Bounds = New Rectangle(600, 444, 96, 60)
     pConstTen.SingleValue = -6.774459F
@@ -287,7 +285,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextEleven.Text = "11"
     pTextEleven.Alignment = HorizontalAlignment.Center
     pTextEleven.BorderVisible = True
-    pTextEleven.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextEleven.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextEleven.Bounds = New Rectangle(12, 480, 48, 26)
     pConstEleven.SingleValue = 21.41429F
     pConstEleven.Bounds = New Rectangle(12, 504, 96, 12)
@@ -297,7 +295,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextTwelve.Text = "12"
     pTextTwelve.Alignment = HorizontalAlignment.Center
     pTextTwelve.BorderVisible = True
-    pTextTwelve.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextTwelve.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextTwelve.Bounds = New Rectangle(12, 516, 48, 26)
     termEightA.Bounds = New Rectangle(444, 528, 96, 60)
     pConstTwelve.SingleValue = -11.21345F
@@ -307,7 +305,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextThirteen.Text = "13"
     pTextThirteen.Alignment = HorizontalAlignment.Center
     pTextThirteen.BorderVisible = True
-    pTextThirteen.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextThirteen.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextThirteen.Bounds = New Rectangle(12, 552, 48, 26)
     pConstThirteen.SingleValue = -0.04019945F
     pConstThirteen.Bounds = New Rectangle(12, 576, 96, 12)
@@ -316,7 +314,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextFourteen.Text = "14"
     pTextFourteen.Alignment = HorizontalAlignment.Center
     pTextFourteen.BorderVisible = True
-    pTextFourteen.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextFourteen.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextFourteen.Bounds = New Rectangle(12, 588, 48, 26)
     termNine.Bounds = New Rectangle(444, 600, 96, 60)
     sumThree.Bounds = New Rectangle(756, 600, 96, 96)
@@ -327,7 +325,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextFifteen.Text = "15"
     pTextFifteen.Alignment = HorizontalAlignment.Center
     pTextFifteen.BorderVisible = True
-    pTextFifteen.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextFifteen.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextFifteen.Bounds = New Rectangle(12, 624, 48, 26)
     termTen.Bounds = New Rectangle(600, 624, 96, 60)
     pConstFifteen.SingleValue = -0.9343175F
@@ -337,7 +335,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextSixteen.Text = "16"
     pTextSixteen.Alignment = HorizontalAlignment.Center
     pTextSixteen.BorderVisible = True
-    pTextSixteen.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextSixteen.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextSixteen.Bounds = New Rectangle(12, 660, 48, 26)
     termTenA.Bounds = New Rectangle(444, 660, 96, 60)
     pConstSixteen.SingleValue = 0.4751766F
@@ -348,7 +346,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextSeventeen.Text = "17"
     pTextSeventeen.Alignment = HorizontalAlignment.Center
     pTextSeventeen.BorderVisible = True
-    pTextSeventeen.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextSeventeen.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextSeventeen.Bounds = New Rectangle(12, 696, 48, 26)
     dpSquared.Bounds = New Rectangle(252, 696, 108, 60)
     pConstSeventeen.SingleValue = 0.0009070472F
@@ -359,7 +357,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextEighteen.Text = "18"
     pTextEighteen.Alignment = HorizontalAlignment.Center
     pTextEighteen.BorderVisible = True
-    pTextEighteen.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextEighteen.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextEighteen.Bounds = New Rectangle(12, 732, 48, 26)
     dpSquaredExponent.SingleValue = 2.0F
     dpSquaredExponent.Bounds = New Rectangle(132, 732, 96, 12)
@@ -371,7 +369,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextNineteen.Text = "19"
     pTextNineteen.Alignment = HorizontalAlignment.Center
     pTextNineteen.BorderVisible = True
-    pTextNineteen.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextNineteen.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextNineteen.Bounds = New Rectangle(12, 768, 48, 26)
     termTwelveA.Bounds = New Rectangle(444, 780, 96, 60)
     pConstNineteen.SingleValue = 0.01891009F
@@ -381,7 +379,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextTwenty.Text = "20"
     pTextTwenty.Alignment = HorizontalAlignment.Center
     pTextTwenty.BorderVisible = True
-    pTextTwenty.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextTwenty.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextTwenty.Bounds = New Rectangle(12, 804, 48, 26)
     dpCubed.Bounds = New Rectangle(264, 816, 108, 60)
     pConstTwenty.SingleValue = -0.009420341F
@@ -391,7 +389,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextTwentyOne.Text = "21"
     pTextTwentyOne.Alignment = HorizontalAlignment.Center
     pTextTwentyOne.BorderVisible = True
-    pTextTwentyOne.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextTwentyOne.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextTwentyOne.Bounds = New Rectangle(12, 840, 48, 26)
     termThirteen.Bounds = New Rectangle(444, 840, 96, 60)
     dpCubedExponent.SingleValue = 3.0F
@@ -407,7 +405,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextTwentyTwo.Text = "22"
     pTextTwentyTwo.Alignment = HorizontalAlignment.Center
     pTextTwentyTwo.BorderVisible = True
-    pTextTwentyTwo.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextTwentyTwo.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextTwentyTwo.Bounds = New Rectangle(12, 876, 48, 26)
     dpFourth.Bounds = New Rectangle(264, 876, 108, 60)
     pConstTwentyTwo.SingleValue = 7.251529E-05F
@@ -418,7 +416,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextTwentyThree.Text = "23"
     pTextTwentyThree.Alignment = HorizontalAlignment.Center
     pTextTwentyThree.BorderVisible = True
-    pTextTwentyThree.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextTwentyThree.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextTwentyThree.Bounds = New Rectangle(12, 912, 48, 26)
     dpFourthExponent.SingleValue = 4.0F
     dpFourthExponent.Bounds = New Rectangle(156, 912, 96, 12)
@@ -430,7 +428,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextTwentyFour.Text = "24"
     pTextTwentyFour.Alignment = HorizontalAlignment.Center
     pTextTwentyFour.BorderVisible = True
-    pTextTwentyFour.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextTwentyFour.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextTwentyFour.Bounds = New Rectangle(12, 948, 48, 26)
     termFifteenA.Bounds = New Rectangle(444, 960, 96, 60)
     pConstTwentyFour.SingleValue = 8.732066E-05F
@@ -441,7 +439,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextTwentyFive.Text = "25"
     pTextTwentyFive.Alignment = HorizontalAlignment.Center
     pTextTwentyFive.BorderVisible = True
-    pTextTwentyFive.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextTwentyFive.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextTwentyFive.Bounds = New Rectangle(12, 984, 48, 26)
     termSixteen.Bounds = New Rectangle(600, 984, 96, 60)
     ' The high-order coefficients are small, but they multiply large powers of D. With zero
@@ -458,7 +456,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextTwentySix.Text = "26"
     pTextTwentySix.Alignment = HorizontalAlignment.Center
     pTextTwentySix.BorderVisible = True
-    pTextTwentySix.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextTwentySix.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextTwentySix.Bounds = New Rectangle(12, 1020, 48, 26)
     termSixteenA.Bounds = New Rectangle(444, 1020, 96, 60)
     dpSixth.Bounds = New Rectangle(276, 1032, 108, 60)
@@ -469,7 +467,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextTwentySeven.Text = "27"
     pTextTwentySeven.Alignment = HorizontalAlignment.Center
     pTextTwentySeven.BorderVisible = True
-    pTextTwentySeven.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextTwentySeven.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextTwentySeven.Bounds = New Rectangle(12, 1056, 48, 26)
     dpSixthExponent.SingleValue = 6.0F
     dpSixthExponent.Bounds = New Rectangle(156, 1068, 96, 12)
@@ -481,7 +479,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextTwentyEight.Text = "28"
     pTextTwentyEight.Alignment = HorizontalAlignment.Center
     pTextTwentyEight.BorderVisible = True
-    pTextTwentyEight.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+    pTextTwentyEight.Font = New Font("Arial", 16.0F, FontStyle.Regular)
     pTextTwentyEight.Bounds = New Rectangle(12, 1092, 48, 26)
     termEighteen.Bounds = New Rectangle(600, 1104, 96, 60)
     pConstTwentyEight.SingleValue = -3.057189E-07F

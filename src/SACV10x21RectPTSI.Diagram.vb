@@ -171,8 +171,7 @@ Partial Public Class SACV10x21RectPTSI
         shape1.Text = "1"
         shape1.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape1.BorderVisible = True
-        ' Parsing "0" as FontStyle gives Regular, the zero member.
-        shape1.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape1.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape1.Bounds = New System.Drawing.Rectangle(12, 120, 48, 26)
         ' Const2 is the constant term of the fit. With VP = 0 and damper 0, Q = 7.494749, not
         ' zero, and the output is about 7.494749 / 2.11888 ≈ 3.54 unless Const38 is higher.
@@ -182,7 +181,7 @@ Partial Public Class SACV10x21RectPTSI
         shape2.Text = "2"
         shape2.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape2.BorderVisible = True
-        shape2.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape2.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape2.Bounds = New System.Drawing.Rectangle(12, 156, 48, 26)
         Multiply1.Bounds = New System.Drawing.Rectangle(444, 168, 96, 60)
         ' Const3, Const4 and Const5 are the s, s^2 and s^3 coefficients of the D^0 row. With D = 0
@@ -194,7 +193,7 @@ Partial Public Class SACV10x21RectPTSI
         shape3.Text = "3"
         shape3.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape3.BorderVisible = True
-        shape3.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape3.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape3.Bounds = New System.Drawing.Rectangle(12, 192, 48, 26)
         ' Add1 has four inputs: the constant term plus the s, s^2 and s^3 terms of the D^0 row.
         Add1.Bounds = New System.Drawing.Rectangle(648, 204, 96, 84)
@@ -204,7 +203,7 @@ Partial Public Class SACV10x21RectPTSI
         shape4.Text = "4"
         shape4.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape4.BorderVisible = True
-        shape4.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape4.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape4.Bounds = New System.Drawing.Rectangle(12, 228, 48, 26)
         Multiply2.Bounds = New System.Drawing.Rectangle(444, 228, 96, 60)
         Const5.SingleValue = -286.7536F
@@ -213,7 +212,7 @@ Partial Public Class SACV10x21RectPTSI
         shape5.Text = "5"
         shape5.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape5.BorderVisible = True
-        shape5.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape5.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape5.Bounds = New System.Drawing.Rectangle(12, 264, 48, 26)
         ' Const6, Const7, Const8 and Const10 form the D^1 row: −5.800554·D, 56.5605·D·s,
         ' −193.5352·D·s^2 and 106.3506·D·s^3. In this row D is multiplied by the s power first and
@@ -229,7 +228,7 @@ Partial Public Class SACV10x21RectPTSI
         shape6.Text = "6"
         shape6.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape6.BorderVisible = True
-        shape6.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape6.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape6.Bounds = New System.Drawing.Rectangle(12, 300, 48, 26)
         Const7.SingleValue = 56.5605F
         Const7.Bounds = New System.Drawing.Rectangle(12, 324, 96, 12)
@@ -240,7 +239,7 @@ Partial Public Class SACV10x21RectPTSI
         shape7.Text = "7"
         shape7.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape7.BorderVisible = True
-        shape7.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape7.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape7.Bounds = New System.Drawing.Rectangle(12, 336, 48, 26)
         Multiply4.Bounds = New System.Drawing.Rectangle(444, 348, 96, 60)
         Const8.SingleValue = -193.5352F
@@ -253,7 +252,7 @@ Partial Public Class SACV10x21RectPTSI
         shape8.Text = "8"
         shape8.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape8.BorderVisible = True
-        shape8.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape8.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape8.Bounds = New System.Drawing.Rectangle(12, 372, 48, 26)
         Multiply5.Bounds = New System.Drawing.Rectangle(600, 384, 96, 60)
         Const10.SingleValue = 106.3506F
@@ -264,7 +263,7 @@ Partial Public Class SACV10x21RectPTSI
         shape9.Text = "9"
         shape9.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape9.BorderVisible = True
-        shape9.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape9.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape9.Bounds = New System.Drawing.Rectangle(12, 408, 48, 26)
         Multiply6.Bounds = New System.Drawing.Rectangle(444, 408, 96, 60)
         ' Const12, Const13, Const14 and Const15 are the s^0..s^3 coefficients of the D^2 row. At s
@@ -277,7 +276,7 @@ Partial Public Class SACV10x21RectPTSI
         shape10.Text = "10"
         shape10.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape10.BorderVisible = True
-        shape10.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape10.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape10.Bounds = New System.Drawing.Rectangle(12, 444, 48, 26)
         Multiply7.Bounds = New System.Drawing.Rectangle(600, 444, 96, 60)
         Const13.SingleValue = -6.774459F
@@ -287,7 +286,7 @@ Partial Public Class SACV10x21RectPTSI
         shape11.Text = "11"
         shape11.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape11.BorderVisible = True
-        shape11.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape11.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape11.Bounds = New System.Drawing.Rectangle(12, 480, 48, 26)
         Const14.SingleValue = 21.41429F
         Const14.Bounds = New System.Drawing.Rectangle(12, 504, 96, 12)
@@ -296,7 +295,7 @@ Partial Public Class SACV10x21RectPTSI
         shape12.Text = "12"
         shape12.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape12.BorderVisible = True
-        shape12.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape12.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape12.Bounds = New System.Drawing.Rectangle(12, 516, 48, 26)
         Multiply10.Bounds = New System.Drawing.Rectangle(444, 528, 96, 60)
         Const15.SingleValue = -11.21345F
@@ -305,7 +304,7 @@ Partial Public Class SACV10x21RectPTSI
         shape13.Text = "13"
         shape13.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape13.BorderVisible = True
-        shape13.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape13.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape13.Bounds = New System.Drawing.Rectangle(12, 552, 48, 26)
         ' Const16, Const17, Const18 and Const19 form the D^3 row. Each is multiplied by Power4
         ' (D^3) and then by s, s^2 or s^3.
@@ -315,7 +314,7 @@ Partial Public Class SACV10x21RectPTSI
         shape14.Text = "14"
         shape14.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape14.BorderVisible = True
-        shape14.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape14.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape14.Bounds = New System.Drawing.Rectangle(12, 588, 48, 26)
         Multiply11.Bounds = New System.Drawing.Rectangle(444, 600, 96, 60)
         Add3.Bounds = New System.Drawing.Rectangle(756, 600, 96, 96)
@@ -325,7 +324,7 @@ Partial Public Class SACV10x21RectPTSI
         shape15.Text = "15"
         shape15.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape15.BorderVisible = True
-        shape15.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape15.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape15.Bounds = New System.Drawing.Rectangle(12, 624, 48, 26)
         Multiply12.Bounds = New System.Drawing.Rectangle(600, 624, 96, 60)
         Const18.SingleValue = -0.9343175F
@@ -334,7 +333,7 @@ Partial Public Class SACV10x21RectPTSI
         shape16.Text = "16"
         shape16.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape16.BorderVisible = True
-        shape16.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape16.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape16.Bounds = New System.Drawing.Rectangle(12, 660, 48, 26)
         Multiply13.Bounds = New System.Drawing.Rectangle(444, 660, 96, 60)
         Const19.SingleValue = 0.4751766F
@@ -344,7 +343,7 @@ Partial Public Class SACV10x21RectPTSI
         shape17.Text = "17"
         shape17.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape17.BorderVisible = True
-        shape17.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape17.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape17.Bounds = New System.Drawing.Rectangle(12, 696, 48, 26)
         ' Power3..Power7 raise damper position to the powers 2..6, taken from Const21, 25, 28, 32
         ' and 34.
@@ -358,7 +357,7 @@ Partial Public Class SACV10x21RectPTSI
         shape18.Text = "18"
         shape18.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape18.BorderVisible = True
-        shape18.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape18.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape18.Bounds = New System.Drawing.Rectangle(12, 732, 48, 26)
         Const21.SingleValue = 2.0F
         Const21.Bounds = New System.Drawing.Rectangle(132, 732, 96, 12)
@@ -369,7 +368,7 @@ Partial Public Class SACV10x21RectPTSI
         shape19.Text = "19"
         shape19.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape19.BorderVisible = True
-        shape19.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape19.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape19.Bounds = New System.Drawing.Rectangle(12, 768, 48, 26)
         Multiply17.Bounds = New System.Drawing.Rectangle(444, 780, 96, 60)
         Const23.SingleValue = 0.01891009F
@@ -378,7 +377,7 @@ Partial Public Class SACV10x21RectPTSI
         shape20.Text = "20"
         shape20.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape20.BorderVisible = True
-        shape20.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape20.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape20.Bounds = New System.Drawing.Rectangle(12, 804, 48, 26)
         Power4.Bounds = New System.Drawing.Rectangle(264, 816, 108, 60)
         Const24.SingleValue = -0.009420341F
@@ -387,7 +386,7 @@ Partial Public Class SACV10x21RectPTSI
         shape21.Text = "21"
         shape21.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape21.BorderVisible = True
-        shape21.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape21.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape21.Bounds = New System.Drawing.Rectangle(12, 840, 48, 26)
         Multiply18.Bounds = New System.Drawing.Rectangle(444, 840, 96, 60)
         Const25.SingleValue = 3.0F
@@ -402,7 +401,7 @@ Partial Public Class SACV10x21RectPTSI
         shape22.Text = "22"
         shape22.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape22.BorderVisible = True
-        shape22.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape22.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape22.Bounds = New System.Drawing.Rectangle(12, 876, 48, 26)
         Power5.Bounds = New System.Drawing.Rectangle(264, 876, 108, 60)
         Const27.SingleValue = 7.251529E-05F
@@ -412,7 +411,7 @@ Partial Public Class SACV10x21RectPTSI
         shape23.Text = "23"
         shape23.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape23.BorderVisible = True
-        shape23.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape23.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape23.Bounds = New System.Drawing.Rectangle(12, 912, 48, 26)
         Const28.SingleValue = 4.0F
         Const28.Bounds = New System.Drawing.Rectangle(156, 912, 96, 12)
@@ -423,7 +422,7 @@ Partial Public Class SACV10x21RectPTSI
         shape24.Text = "24"
         shape24.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape24.BorderVisible = True
-        shape24.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape24.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape24.Bounds = New System.Drawing.Rectangle(12, 948, 48, 26)
         Multiply22.Bounds = New System.Drawing.Rectangle(444, 960, 96, 60)
         Const30.SingleValue = 8.732066E-05F
@@ -433,7 +432,7 @@ Partial Public Class SACV10x21RectPTSI
         shape25.Text = "25"
         shape25.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape25.BorderVisible = True
-        shape25.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape25.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape25.Bounds = New System.Drawing.Rectangle(12, 984, 48, 26)
         Multiply23.Bounds = New System.Drawing.Rectangle(600, 984, 96, 60)
         ' Const31, Const33, Const35 and Const36 form the D^6 row. Their values are near 1e-7, but
@@ -446,7 +445,7 @@ Partial Public Class SACV10x21RectPTSI
         shape26.Text = "26"
         shape26.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape26.BorderVisible = True
-        shape26.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape26.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape26.Bounds = New System.Drawing.Rectangle(12, 1020, 48, 26)
         Multiply24.Bounds = New System.Drawing.Rectangle(444, 1020, 96, 60)
         Power7.Bounds = New System.Drawing.Rectangle(276, 1032, 108, 60)
@@ -456,7 +455,7 @@ Partial Public Class SACV10x21RectPTSI
         shape27.Text = "27"
         shape27.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape27.BorderVisible = True
-        shape27.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape27.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape27.Bounds = New System.Drawing.Rectangle(12, 1056, 48, 26)
         Const34.SingleValue = 6.0F
         Const34.Bounds = New System.Drawing.Rectangle(156, 1068, 96, 12)
@@ -467,7 +466,7 @@ Partial Public Class SACV10x21RectPTSI
         shape28.Text = "28"
         shape28.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         shape28.BorderVisible = True
-        shape28.Font = New System.Drawing.Font("Arial", 16.0!, CType([Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        shape28.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         shape28.Bounds = New System.Drawing.Rectangle(12, 1092, 48, 26)
         Multiply26.Bounds = New System.Drawing.Rectangle(600, 1104, 96, 60)
         Const36.SingleValue = -3.057189E-07F

@@ -165,8 +165,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText1.Text = "1"
         m_ElementText1.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText1.BorderVisible = True
-        ' Parsing "0" into FontStyle gives the Regular style, the enum member whose value is 0.
-        m_ElementText1.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText1.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText1.Bounds = New Rectangle(12, 120, 48, 26)
         ' Coefficient 1, the constant term (d^0 s^0). It goes straight into the first adder with
         ' no multiplier.
@@ -176,7 +175,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText2.Text = "2"
         m_ElementText2.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText2.BorderVisible = True
-        m_ElementText2.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText2.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText2.Bounds = New Rectangle(12, 156, 48, 26)
         m_Element3.Bounds = New Rectangle(444, 168, 96, 60)
         ' Coefficient 2 multiplies s. With d = 0 every term carrying a d factor is zero, so only
@@ -189,7 +188,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText3.Text = "3"
         m_ElementText3.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText3.BorderVisible = True
-        m_ElementText3.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText3.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText3.Bounds = New Rectangle(12, 192, 48, 26)
         m_Element5.Bounds = New Rectangle(648, 204, 96, 84)
         ' Coefficient 3 multiplies s^2, taken from m_Element13.
@@ -199,7 +198,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText4.Text = "4"
         m_ElementText4.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText4.BorderVisible = True
-        m_ElementText4.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText4.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText4.Bounds = New Rectangle(12, 228, 48, 26)
         m_Element7.Bounds = New Rectangle(444, 228, 96, 60)
         ' Coefficient 4 multiplies s^3, taken from m_Element22.
@@ -209,7 +208,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText5.Text = "5"
         m_ElementText5.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText5.BorderVisible = True
-        m_ElementText5.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText5.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText5.Bounds = New Rectangle(12, 264, 48, 26)
         ' Coefficient 5 starts the d^1 row. Damper Position is multiplied by it directly, because
         ' the first power needs no Power block.
@@ -221,7 +220,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText6.Text = "6"
         m_ElementText6.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText6.BorderVisible = True
-        m_ElementText6.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText6.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText6.Bounds = New Rectangle(12, 300, 48, 26)
         ' Coefficient 6 multiplies d*s. The product d*s is formed first in m_Element20.
         m_Element12.SingleValue = -255.854
@@ -231,7 +230,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText7.Text = "7"
         m_ElementText7.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText7.BorderVisible = True
-        m_ElementText7.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText7.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText7.Bounds = New Rectangle(12, 336, 48, 26)
         m_Element14.Bounds = New Rectangle(444, 348, 96, 60)
         ' Coefficient 7 multiplies d*s^2, formed in m_Element25.
@@ -245,7 +244,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText8.Text = "8"
         m_ElementText8.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText8.BorderVisible = True
-        m_ElementText8.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText8.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText8.Bounds = New Rectangle(12, 372, 48, 26)
         m_Element17.Bounds = New Rectangle(600, 384, 96, 60)
         ' Coefficient 8 multiplies d*s^3, formed in m_Element28.
@@ -258,7 +257,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText9.Text = "9"
         m_ElementText9.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText9.BorderVisible = True
-        m_ElementText9.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText9.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText9.Bounds = New Rectangle(12, 408, 48, 26)
         m_Element20.Bounds = New Rectangle(444, 408, 96, 60)
         ' Coefficient 9 starts the d^2 row. Every d^2 term uses m_Element39.
@@ -269,7 +268,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText10.Text = "10"
         m_ElementText10.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText10.BorderVisible = True
-        m_ElementText10.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText10.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText10.Bounds = New Rectangle(12, 444, 48, 26)
         m_Element23.Bounds = New Rectangle(600, 444, 96, 60)
         m_Element24.SingleValue = 30.10268
@@ -279,7 +278,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText11.Text = "11"
         m_ElementText11.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText11.BorderVisible = True
-        m_ElementText11.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText11.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText11.Bounds = New Rectangle(12, 480, 48, 26)
         m_Element26.SingleValue = -63.41072
         m_Element26.Bounds = New Rectangle(12, 504, 96, 12)
@@ -288,7 +287,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText12.Text = "12"
         m_ElementText12.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText12.BorderVisible = True
-        m_ElementText12.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText12.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText12.Bounds = New Rectangle(12, 516, 48, 26)
         m_Element28.Bounds = New Rectangle(444, 528, 96, 60)
         m_Element29.SingleValue = 34.86601
@@ -297,7 +296,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText13.Text = "13"
         m_ElementText13.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText13.BorderVisible = True
-        m_ElementText13.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText13.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText13.Bounds = New Rectangle(12, 552, 48, 26)
         ' Coefficient 13 starts the d^3 row. Every d^3 term uses m_Element47.
         m_Element30.SingleValue = 0.1740067
@@ -306,7 +305,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText14.Text = "14"
         m_ElementText14.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText14.BorderVisible = True
-        m_ElementText14.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText14.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText14.Bounds = New Rectangle(12, 588, 48, 26)
         m_Element31.Bounds = New Rectangle(444, 600, 96, 60)
         m_Element32.Bounds = New Rectangle(756, 600, 96, 96)
@@ -316,7 +315,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText15.Text = "15"
         m_ElementText15.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText15.BorderVisible = True
-        m_ElementText15.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText15.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText15.Bounds = New Rectangle(12, 624, 48, 26)
         m_Element34.Bounds = New Rectangle(600, 624, 96, 60)
         m_Element35.SingleValue = 2.733446
@@ -325,7 +324,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText16.Text = "16"
         m_ElementText16.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText16.BorderVisible = True
-        m_ElementText16.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText16.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText16.Bounds = New Rectangle(12, 660, 48, 26)
         m_Element36.Bounds = New Rectangle(444, 660, 96, 60)
         m_Element37.SingleValue = -1.472098
@@ -335,7 +334,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText17.Text = "17"
         m_ElementText17.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText17.BorderVisible = True
-        m_ElementText17.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText17.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText17.Bounds = New Rectangle(12, 696, 48, 26)
         m_Element39.Bounds = New Rectangle(252, 696, 108, 60)
         ' Coefficient 17 starts the d^4 row. Every d^4 term uses m_Element54.
@@ -346,7 +345,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText18.Text = "18"
         m_ElementText18.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText18.BorderVisible = True
-        m_ElementText18.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText18.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText18.Bounds = New Rectangle(12, 732, 48, 26)
         ' This is the exponent 2 for m_Element39. Its input is Damper Position, not the root, so
         ' the result is d^2.
@@ -359,7 +358,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText19.Text = "19"
         m_ElementText19.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText19.BorderVisible = True
-        m_ElementText19.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText19.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText19.Bounds = New Rectangle(12, 768, 48, 26)
         m_Element45.Bounds = New Rectangle(444, 780, 96, 60)
         m_Element46.SingleValue = -0.05427514
@@ -368,7 +367,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText20.Text = "20"
         m_ElementText20.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText20.BorderVisible = True
-        m_ElementText20.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText20.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText20.Bounds = New Rectangle(12, 804, 48, 26)
         m_Element47.Bounds = New Rectangle(264, 816, 108, 60)
         m_Element48.SingleValue = 0.02872472
@@ -377,7 +376,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText21.Text = "21"
         m_ElementText21.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText21.BorderVisible = True
-        m_ElementText21.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText21.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText21.Bounds = New Rectangle(12, 840, 48, 26)
         m_Element49.Bounds = New Rectangle(444, 840, 96, 60)
         ' This is the exponent 3 for m_Element47, giving d^3.
@@ -392,7 +391,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText22.Text = "22"
         m_ElementText22.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText22.BorderVisible = True
-        m_ElementText22.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText22.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText22.Bounds = New Rectangle(12, 876, 48, 26)
         m_Element54.Bounds = New Rectangle(264, 876, 108, 60)
         m_Element55.SingleValue = -0.0002558063
@@ -402,7 +401,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText23.Text = "23"
         m_ElementText23.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText23.BorderVisible = True
-        m_ElementText23.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText23.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText23.Bounds = New Rectangle(12, 912, 48, 26)
         ' This is the exponent 4 for m_Element54, giving d^4.
         m_Element57.SingleValue = 4
@@ -414,7 +413,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText24.Text = "24"
         m_ElementText24.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText24.BorderVisible = True
-        m_ElementText24.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText24.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText24.Bounds = New Rectangle(12, 948, 48, 26)
         m_Element60.Bounds = New Rectangle(444, 960, 96, 60)
         m_Element61.SingleValue = -0.0002592624
@@ -424,7 +423,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText25.Text = "25"
         m_ElementText25.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText25.BorderVisible = True
-        m_ElementText25.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText25.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText25.Bounds = New Rectangle(12, 984, 48, 26)
         m_Element63.Bounds = New Rectangle(600, 984, 96, 60)
         ' Coefficient 25 starts the d^6 row. Every d^6 term uses m_Element67.
@@ -437,7 +436,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText26.Text = "26"
         m_ElementText26.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText26.BorderVisible = True
-        m_ElementText26.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText26.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText26.Bounds = New Rectangle(12, 1020, 48, 26)
         m_Element66.Bounds = New Rectangle(444, 1020, 96, 60)
         m_Element67.Bounds = New Rectangle(276, 1032, 108, 60)
@@ -447,7 +446,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText27.Text = "27"
         m_ElementText27.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText27.BorderVisible = True
-        m_ElementText27.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText27.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText27.Bounds = New Rectangle(12, 1056, 48, 26)
         ' This is the exponent 6 for m_Element67, giving d^6.
         m_Element69.SingleValue = 6
@@ -459,7 +458,7 @@ Partial Public Class SACV12RDORIMP
         m_ElementText28.Text = "28"
         m_ElementText28.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText28.BorderVisible = True
-        m_ElementText28.Font = New System.Drawing.Font("Arial", 16.0!, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        m_ElementText28.Font = New System.Drawing.Font("Arial", 16.0!, System.Drawing.FontStyle.Regular)
         m_ElementText28.Bounds = New Rectangle(12, 1092, 48, 26)
         m_Element72.Bounds = New Rectangle(600, 1104, 96, 60)
         m_Element73.SingleValue = 8.742946E-07

@@ -173,8 +173,7 @@ Partial Public Class SACV12RDORSI
         Label1.Text = "1"
         Label1.Alignment = HorizontalAlignment.Center
         Label1.BorderVisible = True
-        ' The string "0" parses to FontStyle.Regular. The same font is used for all 28 labels.
-        Label1.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label1.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label1.Bounds = New Rectangle(12, 120, 48, 26)
         ' Row j = 0 (labels 1 to 4) is Constant2 + Constant3*s + Constant4*s^2 + Constant5*s^3,
         ' summed in Add1. With Velocity Pressure 248.84 and Damper Position 0, every row with a
@@ -186,7 +185,7 @@ Partial Public Class SACV12RDORSI
         Label2.Text = "2"
         Label2.Alignment = HorizontalAlignment.Center
         Label2.BorderVisible = True
-        Label2.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label2.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label2.Bounds = New Rectangle(12, 156, 48, 26)
         Multiply1.Bounds = New Rectangle(444, 168, 96, 60)
         Constant3.SingleValue = 427.0807F
@@ -195,7 +194,7 @@ Partial Public Class SACV12RDORSI
         Label3.Text = "3"
         Label3.Alignment = HorizontalAlignment.Center
         Label3.BorderVisible = True
-        Label3.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label3.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label3.Bounds = New Rectangle(12, 192, 48, 26)
         Add1.Bounds = New Rectangle(648, 204, 96, 84)
         Constant4.SingleValue = -1092.899F
@@ -204,7 +203,7 @@ Partial Public Class SACV12RDORSI
         Label4.Text = "4"
         Label4.Alignment = HorizontalAlignment.Center
         Label4.BorderVisible = True
-        Label4.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label4.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label4.Bounds = New Rectangle(12, 228, 48, 26)
         Multiply2.Bounds = New Rectangle(444, 228, 96, 60)
         Constant5.SingleValue = 661.7222F
@@ -213,7 +212,7 @@ Partial Public Class SACV12RDORSI
         Label5.Text = "5"
         Label5.Alignment = HorizontalAlignment.Center
         Label5.BorderVisible = True
-        Label5.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label5.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label5.Bounds = New Rectangle(12, 264, 48, 26)
         ' Row j = 1 (labels 5 to 8) is summed in Add2: Constant6*D, then Constant7, Constant8 and
         ' Constant10 times D*s, D*s^2 and D*s^3. Multiply6, Multiply8 and Multiply10 form the
@@ -227,7 +226,7 @@ Partial Public Class SACV12RDORSI
         Label6.Text = "6"
         Label6.Alignment = HorizontalAlignment.Center
         Label6.BorderVisible = True
-        Label6.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label6.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label6.Bounds = New Rectangle(12, 300, 48, 26)
         Constant7.SingleValue = -255.854F
         Constant7.Bounds = New Rectangle(12, 324, 96, 12)
@@ -236,7 +235,7 @@ Partial Public Class SACV12RDORSI
         Label7.Text = "7"
         Label7.Alignment = HorizontalAlignment.Center
         Label7.BorderVisible = True
-        Label7.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label7.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label7.Bounds = New Rectangle(12, 336, 48, 26)
         Multiply4.Bounds = New Rectangle(444, 348, 96, 60)
         Constant8.SingleValue = 572.6233F
@@ -250,7 +249,7 @@ Partial Public Class SACV12RDORSI
         Label8.Text = "8"
         Label8.Alignment = HorizontalAlignment.Center
         Label8.BorderVisible = True
-        Label8.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label8.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label8.Bounds = New Rectangle(12, 372, 48, 26)
         Multiply5.Bounds = New Rectangle(600, 384, 96, 60)
         Constant10.SingleValue = -324.0561F
@@ -261,7 +260,7 @@ Partial Public Class SACV12RDORSI
         Label9.Text = "9"
         Label9.Alignment = HorizontalAlignment.Center
         Label9.BorderVisible = True
-        Label9.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label9.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label9.Bounds = New Rectangle(12, 408, 48, 26)
         Multiply6.Bounds = New Rectangle(444, 408, 96, 60)
         ' Row j = 2 (labels 9 to 12) uses Constant12, 13, 14 and 15 with D^2 from Power3, times 1,
@@ -273,7 +272,7 @@ Partial Public Class SACV12RDORSI
         Label10.Text = "10"
         Label10.Alignment = HorizontalAlignment.Center
         Label10.BorderVisible = True
-        Label10.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label10.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label10.Bounds = New Rectangle(12, 444, 48, 26)
         Multiply7.Bounds = New Rectangle(600, 444, 96, 60)
         Constant13.SingleValue = 30.10268F
@@ -283,7 +282,7 @@ Partial Public Class SACV12RDORSI
         Label11.Text = "11"
         Label11.Alignment = HorizontalAlignment.Center
         Label11.BorderVisible = True
-        Label11.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label11.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label11.Bounds = New Rectangle(12, 480, 48, 26)
         Constant14.SingleValue = -63.41072F
         Constant14.Bounds = New Rectangle(12, 504, 96, 12)
@@ -292,7 +291,7 @@ Partial Public Class SACV12RDORSI
         Label12.Text = "12"
         Label12.Alignment = HorizontalAlignment.Center
         Label12.BorderVisible = True
-        Label12.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label12.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label12.Bounds = New Rectangle(12, 516, 48, 26)
         Multiply10.Bounds = New Rectangle(444, 528, 96, 60)
         Constant15.SingleValue = 34.86601F
@@ -301,7 +300,7 @@ Partial Public Class SACV12RDORSI
         Label13.Text = "13"
         Label13.Alignment = HorizontalAlignment.Center
         Label13.BorderVisible = True
-        Label13.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label13.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label13.Bounds = New Rectangle(12, 552, 48, 26)
         ' Row j = 3 (labels 13 to 16) uses Constant16, 17, 18 and 19 with D^3 from Power4, summed
         ' in Add4.
@@ -311,7 +310,7 @@ Partial Public Class SACV12RDORSI
         Label14.Text = "14"
         Label14.Alignment = HorizontalAlignment.Center
         Label14.BorderVisible = True
-        Label14.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label14.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label14.Bounds = New Rectangle(12, 588, 48, 26)
         Multiply11.Bounds = New Rectangle(444, 600, 96, 60)
         Add3.Bounds = New Rectangle(756, 600, 96, 96)
@@ -321,7 +320,7 @@ Partial Public Class SACV12RDORSI
         Label15.Text = "15"
         Label15.Alignment = HorizontalAlignment.Center
         Label15.BorderVisible = True
-        Label15.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label15.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label15.Bounds = New Rectangle(12, 624, 48, 26)
         Multiply12.Bounds = New Rectangle(600, 624, 96, 60)
         Constant18.SingleValue = 2.733446F
@@ -330,7 +329,7 @@ Partial Public Class SACV12RDORSI
         Label16.Text = "16"
         Label16.Alignment = HorizontalAlignment.Center
         Label16.BorderVisible = True
-        Label16.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label16.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label16.Bounds = New Rectangle(12, 660, 48, 26)
         Multiply13.Bounds = New Rectangle(444, 660, 96, 60)
         Constant19.SingleValue = -1.472098F
@@ -340,7 +339,7 @@ Partial Public Class SACV12RDORSI
         Label17.Text = "17"
         Label17.Alignment = HorizontalAlignment.Center
         Label17.BorderVisible = True
-        Label17.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label17.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label17.Bounds = New Rectangle(12, 696, 48, 26)
         Power3.Bounds = New Rectangle(252, 696, 108, 60)
         ' Row j = 4 (labels 17 to 20) uses Constant20, 22, 23 and 24 with D^4 from Power5, summed
@@ -352,7 +351,7 @@ Partial Public Class SACV12RDORSI
         Label18.Text = "18"
         Label18.Alignment = HorizontalAlignment.Center
         Label18.BorderVisible = True
-        Label18.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label18.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label18.Bounds = New Rectangle(12, 732, 48, 26)
         Constant21.SingleValue = 2.0F
         Constant21.Bounds = New Rectangle(132, 732, 96, 12)
@@ -363,7 +362,7 @@ Partial Public Class SACV12RDORSI
         Label19.Text = "19"
         Label19.Alignment = HorizontalAlignment.Center
         Label19.BorderVisible = True
-        Label19.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label19.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label19.Bounds = New Rectangle(12, 768, 48, 26)
         Multiply17.Bounds = New Rectangle(444, 780, 96, 60)
         Constant23.SingleValue = -0.05427514F
@@ -372,7 +371,7 @@ Partial Public Class SACV12RDORSI
         Label20.Text = "20"
         Label20.Alignment = HorizontalAlignment.Center
         Label20.BorderVisible = True
-        Label20.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label20.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label20.Bounds = New Rectangle(12, 804, 48, 26)
         Power4.Bounds = New Rectangle(264, 816, 108, 60)
         Constant24.SingleValue = 0.02872472F
@@ -381,7 +380,7 @@ Partial Public Class SACV12RDORSI
         Label21.Text = "21"
         Label21.Alignment = HorizontalAlignment.Center
         Label21.BorderVisible = True
-        Label21.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label21.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label21.Bounds = New Rectangle(12, 840, 48, 26)
         Multiply18.Bounds = New Rectangle(444, 840, 96, 60)
         Constant25.SingleValue = 3.0F
@@ -396,7 +395,7 @@ Partial Public Class SACV12RDORSI
         Label22.Text = "22"
         Label22.Alignment = HorizontalAlignment.Center
         Label22.BorderVisible = True
-        Label22.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label22.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label22.Bounds = New Rectangle(12, 876, 48, 26)
         Power5.Bounds = New Rectangle(264, 876, 108, 60)
         Constant27.SingleValue = -0.0002558063F
@@ -406,7 +405,7 @@ Partial Public Class SACV12RDORSI
         Label23.Text = "23"
         Label23.Alignment = HorizontalAlignment.Center
         Label23.BorderVisible = True
-        Label23.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label23.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label23.Bounds = New Rectangle(12, 912, 48, 26)
         Constant28.SingleValue = 4.0F
         Constant28.Bounds = New Rectangle(156, 912, 96, 12)
@@ -417,7 +416,7 @@ Partial Public Class SACV12RDORSI
         Label24.Text = "24"
         Label24.Alignment = HorizontalAlignment.Center
         Label24.BorderVisible = True
-        Label24.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label24.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label24.Bounds = New Rectangle(12, 948, 48, 26)
         Multiply22.Bounds = New Rectangle(444, 960, 96, 60)
         Constant30.SingleValue = -0.0002592624F
@@ -427,7 +426,7 @@ Partial Public Class SACV12RDORSI
         Label25.Text = "25"
         Label25.Alignment = HorizontalAlignment.Center
         Label25.BorderVisible = True
-        Label25.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label25.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label25.Bounds = New Rectangle(12, 984, 48, 26)
         Multiply23.Bounds = New Rectangle(600, 984, 96, 60)
         ' Row j = 6 (labels 25 to 28) uses Constant31, 33, 35 and 36 with D^6 from Power7, summed
@@ -440,7 +439,7 @@ Partial Public Class SACV12RDORSI
         Label26.Text = "26"
         Label26.Alignment = HorizontalAlignment.Center
         Label26.BorderVisible = True
-        Label26.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label26.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label26.Bounds = New Rectangle(12, 1020, 48, 26)
         Multiply24.Bounds = New Rectangle(444, 1020, 96, 60)
         Power7.Bounds = New Rectangle(276, 1032, 108, 60)
@@ -450,7 +449,7 @@ Partial Public Class SACV12RDORSI
         Label27.Text = "27"
         Label27.Alignment = HorizontalAlignment.Center
         Label27.BorderVisible = True
-        Label27.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label27.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label27.Bounds = New Rectangle(12, 1056, 48, 26)
         Constant34.SingleValue = 6.0F
         Constant34.Bounds = New Rectangle(156, 1068, 96, 12)
@@ -461,7 +460,7 @@ Partial Public Class SACV12RDORSI
         Label28.Text = "28"
         Label28.Alignment = HorizontalAlignment.Center
         Label28.BorderVisible = True
-        Label28.Font = New Font("Arial", 16.0F, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Label28.Font = New Font("Arial", 16.0F, FontStyle.Regular)
         Label28.Bounds = New Rectangle(12, 1092, 48, 26)
         Multiply26.Bounds = New Rectangle(600, 1104, 96, 60)
         Constant36.SingleValue = 8.742946E-07F

@@ -158,7 +158,7 @@ Partial Public Class SACV12RDPTIMP
         SquareRoot1Label.Text = "1"
         SquareRoot1Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         SquareRoot1Label.BorderVisible = True
-        SquareRoot1Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        SquareRoot1Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         SquareRoot1Label.Bounds = New System.Drawing.Rectangle(12, 120, 48, 26)
         ' Constant term of the fit, applied with no s or D factor. With D = 0 and s = 0 the whole
         ' sum is -8.451221, which falls below the floor.
@@ -168,7 +168,7 @@ Partial Public Class SACV12RDPTIMP
         Constant1Label.Text = "2"
         Constant1Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant1Label.BorderVisible = True
-        Constant1Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant1Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant1Label.Bounds = New System.Drawing.Rectangle(12, 156, 48, 26)
         Multiply1.Bounds = New System.Drawing.Rectangle(444, 168, 96, 60)
         ' Coefficient of s alone (the D^0 row). It reaches Add1 through Multiply1.
@@ -178,7 +178,7 @@ Partial Public Class SACV12RDPTIMP
         Constant2Label.Text = "3"
         Constant2Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant2Label.BorderVisible = True
-        Constant2Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant2Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant2Label.Bounds = New System.Drawing.Rectangle(12, 192, 48, 26)
         Add1.Bounds = New System.Drawing.Rectangle(648, 204, 96, 84)
         ' Coefficient of s^2 alone. Here s^2 comes from raising the square root to the power 2,
@@ -189,7 +189,7 @@ Partial Public Class SACV12RDPTIMP
         Constant3Label.Text = "4"
         Constant3Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant3Label.BorderVisible = True
-        Constant3Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant3Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant3Label.Bounds = New System.Drawing.Rectangle(12, 228, 48, 26)
         Multiply8.Bounds = New System.Drawing.Rectangle(444, 228, 96, 60)
         ' Coefficient of s^3 alone. At D = 0 and Velocity Pressure = 4 (s = 2), the D^0 row gives
@@ -200,7 +200,7 @@ Partial Public Class SACV12RDPTIMP
         Constant11Label.Text = "5"
         Constant11Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant11Label.BorderVisible = True
-        Constant11Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant11Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant11Label.Bounds = New System.Drawing.Rectangle(12, 264, 48, 26)
         ' This and the next three constants form the D^1 row. They are the coefficients of D, D·s,
         ' D·s^2 and D·s^3. D enters this row directly, without a power block.
@@ -212,7 +212,7 @@ Partial Public Class SACV12RDPTIMP
         Constant13Label.Text = "6"
         Constant13Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant13Label.BorderVisible = True
-        Constant13Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant13Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant13Label.Bounds = New System.Drawing.Rectangle(12, 300, 48, 26)
         ' Coefficient of D·s. Multiply22 forms D·s, and Multiply21 scales it.
         Constant14.SingleValue = -58.76953F
@@ -222,7 +222,7 @@ Partial Public Class SACV12RDPTIMP
         Constant14Label.Text = "7"
         Constant14Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant14Label.BorderVisible = True
-        Constant14Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant14Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant14Label.Bounds = New System.Drawing.Rectangle(12, 336, 48, 26)
         Multiply20.Bounds = New System.Drawing.Rectangle(444, 348, 96, 60)
         ' Coefficient of D·s^2. Multiply24 forms D·s^2, and Multiply23 scales it.
@@ -236,7 +236,7 @@ Partial Public Class SACV12RDPTIMP
         Constant15Label.Text = "8"
         Constant15Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant15Label.BorderVisible = True
-        Constant15Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant15Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant15Label.Bounds = New System.Drawing.Rectangle(12, 372, 48, 26)
         Multiply21.Bounds = New System.Drawing.Rectangle(600, 384, 96, 60)
         ' Coefficient of D·s^3. Multiply26 forms D·s^3, and Multiply25 scales it.
@@ -250,7 +250,7 @@ Partial Public Class SACV12RDPTIMP
         Constant16Label.Text = "9"
         Constant16Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant16Label.BorderVisible = True
-        Constant16Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant16Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant16Label.Bounds = New System.Drawing.Rectangle(12, 408, 48, 26)
         Multiply22.Bounds = New System.Drawing.Rectangle(444, 408, 96, 60)
         ' Start of the D^2 row. This constant and the next three are the coefficients of D^2,
@@ -263,7 +263,7 @@ Partial Public Class SACV12RDPTIMP
         Constant17Label.Text = "10"
         Constant17Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant17Label.BorderVisible = True
-        Constant17Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant17Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant17Label.Bounds = New System.Drawing.Rectangle(12, 444, 48, 26)
         Multiply23.Bounds = New System.Drawing.Rectangle(600, 444, 96, 60)
         Constant22.SingleValue = 6.822975F
@@ -273,7 +273,7 @@ Partial Public Class SACV12RDPTIMP
         Constant18Label.Text = "11"
         Constant18Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant18Label.BorderVisible = True
-        Constant18Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant18Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant18Label.Bounds = New System.Drawing.Rectangle(12, 480, 48, 26)
         Constant23.SingleValue = -15.94064F
         Constant23.Bounds = New System.Drawing.Rectangle(12, 504, 96, 12)
@@ -282,7 +282,7 @@ Partial Public Class SACV12RDPTIMP
         Constant19Label.Text = "12"
         Constant19Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant19Label.BorderVisible = True
-        Constant19Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant19Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant19Label.Bounds = New System.Drawing.Rectangle(12, 516, 48, 26)
         Multiply26.Bounds = New System.Drawing.Rectangle(444, 528, 96, 60)
         Constant24.SingleValue = 8.256169F
@@ -291,7 +291,7 @@ Partial Public Class SACV12RDPTIMP
         Constant24Label.Text = "13"
         Constant24Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant24Label.BorderVisible = True
-        Constant24Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant24Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant24Label.Bounds = New System.Drawing.Rectangle(12, 552, 48, 26)
         Constant25.SingleValue = 0.03299104F
         Constant25.Bounds = New System.Drawing.Rectangle(12, 576, 96, 12)
@@ -299,7 +299,7 @@ Partial Public Class SACV12RDPTIMP
         Constant25Label.Text = "14"
         Constant25Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant25Label.BorderVisible = True
-        Constant25Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant25Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant25Label.Bounds = New System.Drawing.Rectangle(12, 588, 48, 26)
         Multiply27.Bounds = New System.Drawing.Rectangle(444, 600, 96, 60)
         Add5.Bounds = New System.Drawing.Rectangle(756, 600, 96, 96)
@@ -310,7 +310,7 @@ Partial Public Class SACV12RDPTIMP
         Constant26Label.Text = "15"
         Constant26Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant26Label.BorderVisible = True
-        Constant26Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant26Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant26Label.Bounds = New System.Drawing.Rectangle(12, 624, 48, 26)
         Multiply28.Bounds = New System.Drawing.Rectangle(600, 624, 96, 60)
         Constant27.SingleValue = 0.6558998F
@@ -319,7 +319,7 @@ Partial Public Class SACV12RDPTIMP
         Constant27Label.Text = "16"
         Constant27Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant27Label.BorderVisible = True
-        Constant27Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant27Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant27Label.Bounds = New System.Drawing.Rectangle(12, 660, 48, 26)
         Multiply29.Bounds = New System.Drawing.Rectangle(444, 660, 96, 60)
         Constant28.SingleValue = -0.3338391F
@@ -329,7 +329,7 @@ Partial Public Class SACV12RDPTIMP
         Constant28Label.Text = "17"
         Constant28Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant28Label.BorderVisible = True
-        Constant28Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant28Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant28Label.Bounds = New System.Drawing.Rectangle(12, 696, 48, 26)
         Exponent6.Bounds = New System.Drawing.Rectangle(252, 696, 108, 60)
         ' Start of the D^4 row, with coefficients for D^4, D^4·s, D^4·s^2 and D^4·s^3.
@@ -340,7 +340,7 @@ Partial Public Class SACV12RDPTIMP
         Constant29Label.Text = "18"
         Constant29Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant29Label.BorderVisible = True
-        Constant29Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant29Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant29Label.Bounds = New System.Drawing.Rectangle(12, 732, 48, 26)
         ' Exponent 2 for Exponent6, which yields D^2. The exponent constants in this column have
         ' no labels and are not coefficients.
@@ -353,7 +353,7 @@ Partial Public Class SACV12RDPTIMP
         Constant31Label.Text = "19"
         Constant31Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant31Label.BorderVisible = True
-        Constant31Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant31Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant31Label.Bounds = New System.Drawing.Rectangle(12, 768, 48, 26)
         Multiply33.Bounds = New System.Drawing.Rectangle(444, 780, 96, 60)
         Constant32.SingleValue = -0.01215476F
@@ -362,7 +362,7 @@ Partial Public Class SACV12RDPTIMP
         Constant32Label.Text = "20"
         Constant32Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant32Label.BorderVisible = True
-        Constant32Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant32Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant32Label.Bounds = New System.Drawing.Rectangle(12, 804, 48, 26)
         Exponent7.Bounds = New System.Drawing.Rectangle(264, 816, 108, 60)
         Constant33.SingleValue = 0.006063054F
@@ -371,7 +371,7 @@ Partial Public Class SACV12RDPTIMP
         Constant33Label.Text = "21"
         Constant33Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant33Label.BorderVisible = True
-        Constant33Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant33Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant33Label.Bounds = New System.Drawing.Rectangle(12, 840, 48, 26)
         Multiply34.Bounds = New System.Drawing.Rectangle(444, 840, 96, 60)
         ' Exponent 3 for Exponent7, which yields D^3.
@@ -388,7 +388,7 @@ Partial Public Class SACV12RDPTIMP
         Constant22Label.Text = "22"
         Constant22Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant22Label.BorderVisible = True
-        Constant22Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant22Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant22Label.Bounds = New System.Drawing.Rectangle(12, 876, 48, 26)
         Exponent8.Bounds = New System.Drawing.Rectangle(264, 876, 108, 60)
         Constant36.SingleValue = -4.81263E-05F
@@ -398,7 +398,7 @@ Partial Public Class SACV12RDPTIMP
         Constant23Label.Text = "23"
         Constant23Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant23Label.BorderVisible = True
-        Constant23Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant23Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant23Label.Bounds = New System.Drawing.Rectangle(12, 912, 48, 26)
         ' Exponent 4 for Exponent8, which yields D^4.
         Constant37.SingleValue = 4.0F
@@ -410,7 +410,7 @@ Partial Public Class SACV12RDPTIMP
         Constant38Label.Text = "24"
         Constant38Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant38Label.BorderVisible = True
-        Constant38Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant38Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant38Label.Bounds = New System.Drawing.Rectangle(12, 948, 48, 26)
         Multiply39.Bounds = New System.Drawing.Rectangle(444, 960, 96, 60)
         Constant39.SingleValue = -4.955569E-05F
@@ -420,7 +420,7 @@ Partial Public Class SACV12RDPTIMP
         Constant39Label.Text = "25"
         Constant39Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant39Label.BorderVisible = True
-        Constant39Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant39Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant39Label.Bounds = New System.Drawing.Rectangle(12, 984, 48, 26)
         Multiply40.Bounds = New System.Drawing.Rectangle(600, 984, 96, 60)
         ' Start of the D^6 row. The coefficients are tiny because D^6 grows fast. At D = 100, D^6
@@ -435,7 +435,7 @@ Partial Public Class SACV12RDPTIMP
         Constant41Label.Text = "26"
         Constant41Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant41Label.BorderVisible = True
-        Constant41Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant41Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant41Label.Bounds = New System.Drawing.Rectangle(12, 1020, 48, 26)
         Multiply41.Bounds = New System.Drawing.Rectangle(444, 1020, 96, 60)
         Exponent10.Bounds = New System.Drawing.Rectangle(276, 1032, 108, 60)
@@ -445,7 +445,7 @@ Partial Public Class SACV12RDPTIMP
         Constant42Label.Text = "27"
         Constant42Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant42Label.BorderVisible = True
-        Constant42Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant42Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant42Label.Bounds = New System.Drawing.Rectangle(12, 1056, 48, 26)
         ' Exponent 6 for Exponent10, which yields D^6.
         Constant43.SingleValue = 6.0F
@@ -459,7 +459,7 @@ Partial Public Class SACV12RDPTIMP
         Constant44Label.Text = "28"
         Constant44Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         Constant44Label.BorderVisible = True
-        Constant44Label.Font = New System.Drawing.Font("Arial", 16, CType(System.Enum.Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        Constant44Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
         Constant44Label.Bounds = New System.Drawing.Rectangle(12, 1092, 48, 26)
         Multiply43.Bounds = New System.Drawing.Rectangle(600, 1104, 96, 60)
         Constant45.SingleValue = 1.470846E-07F

@@ -181,9 +181,7 @@ Partial Public Class SACV12RDPTSI
         _Block004.Text = "1"
         _Block004.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block004.BorderVisible = True
-        ' Parsing "0" as a FontStyle gives FontStyle.Regular. All 28 labels use the same
-        ' 16-point Arial.
-        _Block004.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block004.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block004.Bounds = New Rectangle(12, 120, 48, 26)
         ' Coefficient 1 is the constant term. With VP = 0 and D = 0 every other term is zero,
         ' so the output is 2.380929 / 2.11888 ≈ 1.124.
@@ -193,7 +191,7 @@ Partial Public Class SACV12RDPTSI
         _Block006.Text = "2"
         _Block006.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block006.BorderVisible = True
-        _Block006.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block006.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block006.Bounds = New Rectangle(12, 156, 48, 26)
         _Block007.Bounds = New Rectangle(444, 168, 96, 60)
         ' Coefficient 2 multiplies s, coefficient 3 multiplies s^2 (via _Block021), and
@@ -206,7 +204,7 @@ Partial Public Class SACV12RDPTSI
         _Block009.Text = "3"
         _Block009.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block009.BorderVisible = True
-        _Block009.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block009.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block009.Bounds = New Rectangle(12, 192, 48, 26)
         _Block010.Bounds = New Rectangle(648, 204, 96, 84)
         _Block011.SingleValue = CType(32.48442, Single)
@@ -215,7 +213,7 @@ Partial Public Class SACV12RDPTSI
         _Block012.Text = "4"
         _Block012.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block012.BorderVisible = True
-        _Block012.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block012.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block012.Bounds = New Rectangle(12, 228, 48, 26)
         _Block013.Bounds = New Rectangle(444, 228, 96, 60)
         _Block014.SingleValue = CType(-12.12455, Single)
@@ -224,7 +222,7 @@ Partial Public Class SACV12RDPTSI
         _Block015.Text = "5"
         _Block015.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block015.BorderVisible = True
-        _Block015.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block015.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block015.Bounds = New Rectangle(12, 264, 48, 26)
         ' Coefficients 5 to 8 form the D^1 row. Coefficient 5 multiplies D directly through
         ' _Block023. For 6 to 8, the damper position is multiplied by s, s^2 or s^3 first
@@ -239,7 +237,7 @@ Partial Public Class SACV12RDPTSI
         _Block019.Text = "6"
         _Block019.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block019.BorderVisible = True
-        _Block019.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block019.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block019.Bounds = New Rectangle(12, 300, 48, 26)
         _Block020.SingleValue = CType(4.93837, Single)
         _Block020.Bounds = New Rectangle(12, 324, 96, 12)
@@ -248,7 +246,7 @@ Partial Public Class SACV12RDPTSI
         _Block022.Text = "7"
         _Block022.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block022.BorderVisible = True
-        _Block022.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block022.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block022.Bounds = New Rectangle(12, 336, 48, 26)
         _Block023.Bounds = New Rectangle(444, 348, 96, 60)
         _Block024.SingleValue = CType(5.899531, Single)
@@ -262,7 +260,7 @@ Partial Public Class SACV12RDPTSI
         _Block026.Text = "8"
         _Block026.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block026.BorderVisible = True
-        _Block026.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block026.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block026.Bounds = New Rectangle(12, 372, 48, 26)
         _Block027.Bounds = New Rectangle(600, 384, 96, 60)
         _Block028.SingleValue = CType(-5.741876, Single)
@@ -273,7 +271,7 @@ Partial Public Class SACV12RDPTSI
         _Block030.Text = "9"
         _Block030.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block030.BorderVisible = True
-        _Block030.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block030.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block030.Bounds = New Rectangle(12, 408, 48, 26)
         _Block031.Bounds = New Rectangle(444, 408, 96, 60)
         ' Coefficients 9 to 12 form the D^2 row. _Block058 squares the damper position, and
@@ -285,7 +283,7 @@ Partial Public Class SACV12RDPTSI
         _Block034.Text = "10"
         _Block034.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block034.BorderVisible = True
-        _Block034.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block034.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block034.Bounds = New Rectangle(12, 444, 48, 26)
         _Block035.Bounds = New Rectangle(600, 444, 96, 60)
         _Block036.SingleValue = CType(0.2670155, Single)
@@ -295,7 +293,7 @@ Partial Public Class SACV12RDPTSI
         _Block038.Text = "11"
         _Block038.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block038.BorderVisible = True
-        _Block038.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block038.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block038.Bounds = New Rectangle(12, 480, 48, 26)
         _Block039.SingleValue = CType(-1.909047, Single)
         _Block039.Bounds = New Rectangle(12, 504, 96, 12)
@@ -304,7 +302,7 @@ Partial Public Class SACV12RDPTSI
         _Block041.Text = "12"
         _Block041.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block041.BorderVisible = True
-        _Block041.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block041.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block041.Bounds = New Rectangle(12, 516, 48, 26)
         _Block042.Bounds = New Rectangle(444, 528, 96, 60)
         _Block043.SingleValue = CType(1.29145, Single)
@@ -313,7 +311,7 @@ Partial Public Class SACV12RDPTSI
         _Block044.Text = "13"
         _Block044.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block044.BorderVisible = True
-        _Block044.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block044.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block044.Bounds = New Rectangle(12, 552, 48, 26)
         ' Coefficients 13 to 16 form the D^3 row, built on _Block069.
         _Block045.SingleValue = CType(0.005649658, Single)
@@ -322,7 +320,7 @@ Partial Public Class SACV12RDPTSI
         _Block046.Text = "14"
         _Block046.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block046.BorderVisible = True
-        _Block046.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block046.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block046.Bounds = New Rectangle(12, 588, 48, 26)
         _Block047.Bounds = New Rectangle(444, 600, 96, 60)
         _Block048.Bounds = New Rectangle(756, 600, 96, 96)
@@ -332,7 +330,7 @@ Partial Public Class SACV12RDPTSI
         _Block050.Text = "15"
         _Block050.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block050.BorderVisible = True
-        _Block050.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block050.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block050.Bounds = New Rectangle(12, 624, 48, 26)
         _Block051.Bounds = New Rectangle(600, 624, 96, 60)
         _Block052.SingleValue = CType(0.1288241, Single)
@@ -341,7 +339,7 @@ Partial Public Class SACV12RDPTSI
         _Block053.Text = "16"
         _Block053.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block053.BorderVisible = True
-        _Block053.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block053.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block053.Bounds = New Rectangle(12, 660, 48, 26)
         _Block054.Bounds = New Rectangle(444, 660, 96, 60)
         _Block055.SingleValue = CType(-0.078756, Single)
@@ -351,7 +349,7 @@ Partial Public Class SACV12RDPTSI
         _Block057.Text = "17"
         _Block057.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block057.BorderVisible = True
-        _Block057.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block057.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block057.Bounds = New Rectangle(12, 696, 48, 26)
         _Block058.Bounds = New Rectangle(252, 696, 108, 60)
         ' Coefficients 17 to 20 form the D^4 row, built on _Block078.
@@ -362,7 +360,7 @@ Partial Public Class SACV12RDPTSI
         _Block061.Text = "18"
         _Block061.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block061.BorderVisible = True
-        _Block061.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block061.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block061.Bounds = New Rectangle(12, 732, 48, 26)
         ' Exponents 2 to 6 raise the damper position for rows D^2 to D^6. Each of these Power
         ' blocks feeds exactly the four multipliers of its row, so one exponent change moves
@@ -376,7 +374,7 @@ Partial Public Class SACV12RDPTSI
         _Block065.Text = "19"
         _Block065.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block065.BorderVisible = True
-        _Block065.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block065.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block065.Bounds = New Rectangle(12, 768, 48, 26)
         _Block066.Bounds = New Rectangle(444, 780, 96, 60)
         _Block067.SingleValue = CType(-0.003447913, Single)
@@ -385,7 +383,7 @@ Partial Public Class SACV12RDPTSI
         _Block068.Text = "20"
         _Block068.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block068.BorderVisible = True
-        _Block068.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block068.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block068.Bounds = New Rectangle(12, 804, 48, 26)
         _Block069.Bounds = New Rectangle(264, 816, 108, 60)
         _Block070.SingleValue = CType(0.00200346, Single)
@@ -394,7 +392,7 @@ Partial Public Class SACV12RDPTSI
         _Block071.Text = "21"
         _Block071.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block071.BorderVisible = True
-        _Block071.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block071.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block071.Bounds = New Rectangle(12, 840, 48, 26)
         _Block072.Bounds = New Rectangle(444, 840, 96, 60)
         _Block073.SingleValue = CType(3, Single)
@@ -409,7 +407,7 @@ Partial Public Class SACV12RDPTSI
         _Block077.Text = "22"
         _Block077.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block077.BorderVisible = True
-        _Block077.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block077.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block077.Bounds = New Rectangle(12, 876, 48, 26)
         _Block078.Bounds = New Rectangle(264, 876, 108, 60)
         _Block079.SingleValue = CType(-1.413711E-05, Single)
@@ -419,7 +417,7 @@ Partial Public Class SACV12RDPTSI
         _Block081.Text = "23"
         _Block081.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block081.BorderVisible = True
-        _Block081.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block081.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block081.Bounds = New Rectangle(12, 912, 48, 26)
         _Block082.SingleValue = CType(4, Single)
         _Block082.Bounds = New Rectangle(156, 912, 96, 12)
@@ -430,7 +428,7 @@ Partial Public Class SACV12RDPTSI
         _Block085.Text = "24"
         _Block085.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block085.BorderVisible = True
-        _Block085.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block085.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block085.Bounds = New Rectangle(12, 948, 48, 26)
         _Block086.Bounds = New Rectangle(444, 960, 96, 60)
         _Block087.SingleValue = CType(-2.229167E-05, Single)
@@ -440,7 +438,7 @@ Partial Public Class SACV12RDPTSI
         _Block089.Text = "25"
         _Block089.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block089.BorderVisible = True
-        _Block089.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block089.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block089.Bounds = New Rectangle(12, 984, 48, 26)
         _Block090.Bounds = New Rectangle(600, 984, 96, 60)
         ' Coefficients 25 to 28 form the D^6 row through _Block095. The high rows produce
@@ -458,7 +456,7 @@ Partial Public Class SACV12RDPTSI
         _Block093.Text = "26"
         _Block093.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block093.BorderVisible = True
-        _Block093.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block093.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block093.Bounds = New Rectangle(12, 1020, 48, 26)
         _Block094.Bounds = New Rectangle(444, 1020, 96, 60)
         _Block095.Bounds = New Rectangle(276, 1032, 108, 60)
@@ -468,7 +466,7 @@ Partial Public Class SACV12RDPTSI
         _Block097.Text = "27"
         _Block097.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block097.BorderVisible = True
-        _Block097.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block097.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block097.Bounds = New Rectangle(12, 1056, 48, 26)
         _Block098.SingleValue = CType(6, Single)
         _Block098.Bounds = New Rectangle(156, 1068, 96, 12)
@@ -479,7 +477,7 @@ Partial Public Class SACV12RDPTSI
         _Block101.Text = "28"
         _Block101.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block101.BorderVisible = True
-        _Block101.[Font] = New Font("Arial", CType(16, Single), CType(System.[Enum].Parse(GetType(System.Drawing.FontStyle), "0"), System.Drawing.FontStyle))
+        _Block101.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
         _Block101.Bounds = New Rectangle(12, 1092, 48, 26)
         _Block102.Bounds = New Rectangle(600, 1104, 96, 60)
         _Block103.SingleValue = CType(8.925582E-08, Single)

@@ -152,7 +152,7 @@ Partial Public Class SACV16RDORIMP
         Block1062.Text = "1"
         Block1062.Alignment = HorizontalAlignment.Center
         Block1062.BorderVisible = True
-        Block1062.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1062.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1062.Bounds = New Rectangle(12, 120, 48, 26)
 
         Block1065.SingleValue = -1.945546F
@@ -162,7 +162,7 @@ Partial Public Class SACV16RDORIMP
         Block1066.Text = "2"
         Block1066.Alignment = HorizontalAlignment.Center
         Block1066.BorderVisible = True
-        Block1066.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1066.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1066.Bounds = New Rectangle(12, 156, 48, 26)
 
         Block1053.Bounds = New Rectangle(444, 168, 96, 60)
@@ -174,7 +174,7 @@ Partial Public Class SACV16RDORIMP
         Block1058.Text = "3"
         Block1058.Alignment = HorizontalAlignment.Center
         Block1058.BorderVisible = True
-        Block1058.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1058.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1058.Bounds = New Rectangle(12, 192, 48, 26)
 
         Block1102.Bounds = New Rectangle(648, 204, 96, 84)
@@ -186,7 +186,7 @@ Partial Public Class SACV16RDORIMP
         Block1123.Text = "4"
         Block1123.Alignment = HorizontalAlignment.Center
         Block1123.BorderVisible = True
-        Block1123.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1123.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1123.Bounds = New Rectangle(12, 228, 48, 26)
 
         Block1098.Bounds = New Rectangle(444, 228, 96, 60)
@@ -198,7 +198,7 @@ Partial Public Class SACV16RDORIMP
         Block1100.Text = "5"
         Block1100.Alignment = HorizontalAlignment.Center
         Block1100.BorderVisible = True
-        Block1100.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1100.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1100.Bounds = New Rectangle(12, 264, 48, 26)
 
         Block1107.SingleValue = 1.471466F
@@ -212,7 +212,7 @@ Partial Public Class SACV16RDORIMP
         Block1111.Text = "6"
         Block1111.Alignment = HorizontalAlignment.Center
         Block1111.BorderVisible = True
-        Block1111.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1111.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1111.Bounds = New Rectangle(12, 300, 48, 26)
 
         Block1112.SingleValue = -56.634F
@@ -224,7 +224,7 @@ Partial Public Class SACV16RDORIMP
         Block1117.Text = "7"
         Block1117.Alignment = HorizontalAlignment.Center
         Block1117.BorderVisible = True
-        Block1117.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1117.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1117.Bounds = New Rectangle(12, 336, 48, 26)
 
         Block1118.Bounds = New Rectangle(444, 348, 96, 60)
@@ -239,7 +239,7 @@ Partial Public Class SACV16RDORIMP
         Block1121.Text = "8"
         Block1121.Alignment = HorizontalAlignment.Center
         Block1121.BorderVisible = True
-        Block1121.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1121.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1121.Bounds = New Rectangle(12, 372, 48, 26)
 
         Block1159.Bounds = New Rectangle(600, 384, 96, 60)
@@ -254,7 +254,7 @@ Partial Public Class SACV16RDORIMP
         Block1162.Text = "9"
         Block1162.Alignment = HorizontalAlignment.Center
         Block1162.BorderVisible = True
-        Block1162.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1162.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1162.Bounds = New Rectangle(12, 408, 48, 26)
 
         Block1105.Bounds = New Rectangle(444, 408, 96, 60)
@@ -268,7 +268,7 @@ Partial Public Class SACV16RDORIMP
         Block1108.Text = "10"
         Block1108.Alignment = HorizontalAlignment.Center
         Block1108.BorderVisible = True
-        Block1108.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1108.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1108.Bounds = New Rectangle(12, 444, 48, 26)
 
         Block1103.Bounds = New Rectangle(600, 444, 96, 60)
@@ -282,7 +282,7 @@ Partial Public Class SACV16RDORIMP
         Block1147.Text = "11"
         Block1147.Alignment = HorizontalAlignment.Center
         Block1147.BorderVisible = True
-        Block1147.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1147.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1147.Bounds = New Rectangle(12, 480, 48, 26)
 
         Block1148.SingleValue = -7.862051F
@@ -294,7 +294,7 @@ Partial Public Class SACV16RDORIMP
         Block1150.Text = "12"
         Block1150.Alignment = HorizontalAlignment.Center
         Block1150.BorderVisible = True
-        Block1150.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1150.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1150.Bounds = New Rectangle(12, 516, 48, 26)
 
         Block1151.Bounds = New Rectangle(444, 528, 96, 60)
@@ -306,7 +306,7 @@ Partial Public Class SACV16RDORIMP
         Block1153.Text = "13"
         Block1153.Alignment = HorizontalAlignment.Center
         Block1153.BorderVisible = True
-        Block1153.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1153.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1153.Bounds = New Rectangle(12, 552, 48, 26)
 
         Block1154.SingleValue = 0.004906503F
@@ -316,7 +316,7 @@ Partial Public Class SACV16RDORIMP
         Block1155.Text = "14"
         Block1155.Alignment = HorizontalAlignment.Center
         Block1155.BorderVisible = True
-        Block1155.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1155.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1155.Bounds = New Rectangle(12, 588, 48, 26)
 
         Block1156.Bounds = New Rectangle(444, 600, 96, 60)
@@ -330,7 +330,7 @@ Partial Public Class SACV16RDORIMP
         Block1126.Text = "15"
         Block1126.Alignment = HorizontalAlignment.Center
         Block1126.BorderVisible = True
-        Block1126.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1126.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1126.Bounds = New Rectangle(12, 624, 48, 26)
 
         Block1127.Bounds = New Rectangle(600, 624, 96, 60)
@@ -342,7 +342,7 @@ Partial Public Class SACV16RDORIMP
         Block1129.Text = "16"
         Block1129.Alignment = HorizontalAlignment.Center
         Block1129.BorderVisible = True
-        Block1129.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1129.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1129.Bounds = New Rectangle(12, 660, 48, 26)
 
         Block1130.Bounds = New Rectangle(444, 660, 96, 60)
@@ -356,7 +356,7 @@ Partial Public Class SACV16RDORIMP
         Block1133.Text = "17"
         Block1133.Alignment = HorizontalAlignment.Center
         Block1133.BorderVisible = True
-        Block1133.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1133.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1133.Bounds = New Rectangle(12, 696, 48, 26)
 
         Block1134.Bounds = New Rectangle(252, 696, 108, 60)
@@ -370,7 +370,7 @@ Partial Public Class SACV16RDORIMP
         Block1136.Text = "18"
         Block1136.Alignment = HorizontalAlignment.Center
         Block1136.BorderVisible = True
-        Block1136.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1136.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1136.Bounds = New Rectangle(12, 732, 48, 26)
 
         Block1138.SingleValue = 2.0F
@@ -385,7 +385,7 @@ Partial Public Class SACV16RDORIMP
         Block1140.Text = "19"
         Block1140.Alignment = HorizontalAlignment.Center
         Block1140.BorderVisible = True
-        Block1140.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1140.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1140.Bounds = New Rectangle(12, 768, 48, 26)
 
         Block1144.Bounds = New Rectangle(444, 780, 96, 60)
@@ -397,7 +397,7 @@ Partial Public Class SACV16RDORIMP
         Block1143.Text = "20"
         Block1143.Alignment = HorizontalAlignment.Center
         Block1143.BorderVisible = True
-        Block1143.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1143.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1143.Bounds = New Rectangle(12, 804, 48, 26)
 
         Block1101.Bounds = New Rectangle(264, 816, 108, 60)
@@ -409,7 +409,7 @@ Partial Public Class SACV16RDORIMP
         Block1123C.Text = "21"
         Block1123C.Alignment = HorizontalAlignment.Center
         Block1123C.BorderVisible = True
-        Block1123C.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1123C.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1123C.Bounds = New Rectangle(12, 840, 48, 26)
 
         Block1094.Bounds = New Rectangle(444, 840, 96, 60)
@@ -428,7 +428,7 @@ Partial Public Class SACV16RDORIMP
         Block1163.Text = "22"
         Block1163.Alignment = HorizontalAlignment.Center
         Block1163.BorderVisible = True
-        Block1163.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1163.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1163.Bounds = New Rectangle(12, 876, 48, 26)
 
         Block1164.Bounds = New Rectangle(264, 876, 108, 60)
@@ -442,7 +442,7 @@ Partial Public Class SACV16RDORIMP
         Block1167.Text = "23"
         Block1167.Alignment = HorizontalAlignment.Center
         Block1167.BorderVisible = True
-        Block1167.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1167.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1167.Bounds = New Rectangle(12, 912, 48, 26)
 
         Block1168.SingleValue = 4.0F
@@ -457,7 +457,7 @@ Partial Public Class SACV16RDORIMP
         Block1171.Text = "24"
         Block1171.Alignment = HorizontalAlignment.Center
         Block1171.BorderVisible = True
-        Block1171.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1171.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1171.Bounds = New Rectangle(12, 948, 48, 26)
 
         Block1172.Bounds = New Rectangle(444, 960, 96, 60)
@@ -471,7 +471,7 @@ Partial Public Class SACV16RDORIMP
         Block1175.Text = "25"
         Block1175.Alignment = HorizontalAlignment.Center
         Block1175.BorderVisible = True
-        Block1175.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1175.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1175.Bounds = New Rectangle(12, 984, 48, 26)
 
         Block1176.Bounds = New Rectangle(600, 984, 96, 60)
@@ -486,7 +486,7 @@ Partial Public Class SACV16RDORIMP
         Block1179.Text = "26"
         Block1179.Alignment = HorizontalAlignment.Center
         Block1179.BorderVisible = True
-        Block1179.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1179.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1179.Bounds = New Rectangle(12, 1020, 48, 26)
 
         Block1180.Bounds = New Rectangle(444, 1020, 96, 60)
@@ -500,7 +500,7 @@ Partial Public Class SACV16RDORIMP
         Block1183.Text = "27"
         Block1183.Alignment = HorizontalAlignment.Center
         Block1183.BorderVisible = True
-        Block1183.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1183.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1183.Bounds = New Rectangle(12, 1056, 48, 26)
 
         Block1184.SingleValue = 6.0F
@@ -515,7 +515,7 @@ Partial Public Class SACV16RDORIMP
         Block1187.Text = "28"
         Block1187.Alignment = HorizontalAlignment.Center
         Block1187.BorderVisible = True
-        Block1187.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1187.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1187.Bounds = New Rectangle(12, 1092, 48, 26)
 
         Block1188.Bounds = New Rectangle(600, 1104, 96, 60)

@@ -186,8 +186,7 @@ Partial Public Class SACV16RDORSI
         Block1062.Text = "1"
         Block1062.Alignment = HorizontalAlignment.Center
         Block1062.BorderVisible = True
-        ' The string "0" parses to FontStyle.Regular, so every label uses regular 16-point Arial.
-        Block1062.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1062.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1062.Bounds = New Rectangle(12, 120, 48, 26)
 
         ' This is the constant term, coefficient for d⁰·s⁰. With s = 0, only the pure-d
@@ -199,7 +198,7 @@ Partial Public Class SACV16RDORSI
         Block1066.Text = "2"
         Block1066.Alignment = HorizontalAlignment.Center
         Block1066.BorderVisible = True
-        Block1066.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1066.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1066.Bounds = New Rectangle(12, 156, 48, 26)
 
         Block1053.Bounds = New Rectangle(444, 168, 96, 60)
@@ -213,7 +212,7 @@ Partial Public Class SACV16RDORSI
         Block1058.Text = "3"
         Block1058.Alignment = HorizontalAlignment.Center
         Block1058.BorderVisible = True
-        Block1058.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1058.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1058.Bounds = New Rectangle(12, 192, 48, 26)
 
         Block1102.Bounds = New Rectangle(648, 204, 96, 84)
@@ -225,7 +224,7 @@ Partial Public Class SACV16RDORSI
         Block1123.Text = "4"
         Block1123.Alignment = HorizontalAlignment.Center
         Block1123.BorderVisible = True
-        Block1123.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1123.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1123.Bounds = New Rectangle(12, 228, 48, 26)
 
         Block1098.Bounds = New Rectangle(444, 228, 96, 60)
@@ -237,7 +236,7 @@ Partial Public Class SACV16RDORSI
         Block1100.Text = "5"
         Block1100.Alignment = HorizontalAlignment.Center
         Block1100.BorderVisible = True
-        Block1100.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1100.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1100.Bounds = New Rectangle(12, 264, 48, 26)
 
         ' The row that starts here holds the d¹ coefficients. Block1107 multiplies d, Block1112
@@ -254,7 +253,7 @@ Partial Public Class SACV16RDORSI
         Block1111.Text = "6"
         Block1111.Alignment = HorizontalAlignment.Center
         Block1111.BorderVisible = True
-        Block1111.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1111.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1111.Bounds = New Rectangle(12, 300, 48, 26)
 
         Block1112.SingleValue = -56.634F
@@ -266,7 +265,7 @@ Partial Public Class SACV16RDORSI
         Block1117.Text = "7"
         Block1117.Alignment = HorizontalAlignment.Center
         Block1117.BorderVisible = True
-        Block1117.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1117.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1117.Bounds = New Rectangle(12, 336, 48, 26)
 
         Block1118.Bounds = New Rectangle(444, 348, 96, 60)
@@ -283,7 +282,7 @@ Partial Public Class SACV16RDORSI
         Block1121.Text = "8"
         Block1121.Alignment = HorizontalAlignment.Center
         Block1121.BorderVisible = True
-        Block1121.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1121.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1121.Bounds = New Rectangle(12, 372, 48, 26)
 
         Block1159.Bounds = New Rectangle(600, 384, 96, 60)
@@ -299,7 +298,7 @@ Partial Public Class SACV16RDORSI
         Block1162.Text = "9"
         Block1162.Alignment = HorizontalAlignment.Center
         Block1162.BorderVisible = True
-        Block1162.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1162.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1162.Bounds = New Rectangle(12, 408, 48, 26)
 
         Block1105.Bounds = New Rectangle(444, 408, 96, 60)
@@ -315,7 +314,7 @@ Partial Public Class SACV16RDORSI
         Block1108.Text = "10"
         Block1108.Alignment = HorizontalAlignment.Center
         Block1108.BorderVisible = True
-        Block1108.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1108.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1108.Bounds = New Rectangle(12, 444, 48, 26)
 
         Block1103.Bounds = New Rectangle(600, 444, 96, 60)
@@ -329,7 +328,7 @@ Partial Public Class SACV16RDORSI
         Block1147.Text = "11"
         Block1147.Alignment = HorizontalAlignment.Center
         Block1147.BorderVisible = True
-        Block1147.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1147.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1147.Bounds = New Rectangle(12, 480, 48, 26)
 
         Block1148.SingleValue = -7.862051F
@@ -341,7 +340,7 @@ Partial Public Class SACV16RDORSI
         Block1150.Text = "12"
         Block1150.Alignment = HorizontalAlignment.Center
         Block1150.BorderVisible = True
-        Block1150.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1150.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1150.Bounds = New Rectangle(12, 516, 48, 26)
 
         Block1151.Bounds = New Rectangle(444, 528, 96, 60)
@@ -353,7 +352,7 @@ Partial Public Class SACV16RDORSI
         Block1153.Text = "13"
         Block1153.Alignment = HorizontalAlignment.Center
         Block1153.BorderVisible = True
-        Block1153.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1153.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1153.Bounds = New Rectangle(12, 552, 48, 26)
 
         Block1154.SingleValue = 0.004906503F
@@ -363,7 +362,7 @@ Partial Public Class SACV16RDORSI
         Block1155.Text = "14"
         Block1155.Alignment = HorizontalAlignment.Center
         Block1155.BorderVisible = True
-        Block1155.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1155.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1155.Bounds = New Rectangle(12, 588, 48, 26)
 
         Block1156.Bounds = New Rectangle(444, 600, 96, 60)
@@ -379,7 +378,7 @@ Partial Public Class SACV16RDORSI
         Block1126.Text = "15"
         Block1126.Alignment = HorizontalAlignment.Center
         Block1126.BorderVisible = True
-        Block1126.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1126.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1126.Bounds = New Rectangle(12, 624, 48, 26)
 
         Block1127.Bounds = New Rectangle(600, 624, 96, 60)
@@ -391,7 +390,7 @@ Partial Public Class SACV16RDORSI
         Block1129.Text = "16"
         Block1129.Alignment = HorizontalAlignment.Center
         Block1129.BorderVisible = True
-        Block1129.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1129.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1129.Bounds = New Rectangle(12, 660, 48, 26)
 
         Block1130.Bounds = New Rectangle(444, 660, 96, 60)
@@ -405,7 +404,7 @@ Partial Public Class SACV16RDORSI
         Block1133.Text = "17"
         Block1133.Alignment = HorizontalAlignment.Center
         Block1133.BorderVisible = True
-        Block1133.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1133.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1133.Bounds = New Rectangle(12, 696, 48, 26)
 
         Block1134.Bounds = New Rectangle(252, 696, 108, 60)
@@ -421,7 +420,7 @@ Partial Public Class SACV16RDORSI
         Block1136.Text = "18"
         Block1136.Alignment = HorizontalAlignment.Center
         Block1136.BorderVisible = True
-        Block1136.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1136.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1136.Bounds = New Rectangle(12, 732, 48, 26)
 
         ' This is the exponent for Block1134, the d² power.
@@ -437,7 +436,7 @@ Partial Public Class SACV16RDORSI
         Block1140.Text = "19"
         Block1140.Alignment = HorizontalAlignment.Center
         Block1140.BorderVisible = True
-        Block1140.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1140.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1140.Bounds = New Rectangle(12, 768, 48, 26)
 
         Block1144.Bounds = New Rectangle(444, 780, 96, 60)
@@ -449,7 +448,7 @@ Partial Public Class SACV16RDORSI
         Block1143.Text = "20"
         Block1143.Alignment = HorizontalAlignment.Center
         Block1143.BorderVisible = True
-        Block1143.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1143.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1143.Bounds = New Rectangle(12, 804, 48, 26)
 
         Block1101.Bounds = New Rectangle(264, 816, 108, 60)
@@ -461,7 +460,7 @@ Partial Public Class SACV16RDORSI
         Block1123C.Text = "21"
         Block1123C.Alignment = HorizontalAlignment.Center
         Block1123C.BorderVisible = True
-        Block1123C.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1123C.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1123C.Bounds = New Rectangle(12, 840, 48, 26)
 
         Block1094.Bounds = New Rectangle(444, 840, 96, 60)
@@ -483,7 +482,7 @@ Partial Public Class SACV16RDORSI
         Block1163.Text = "22"
         Block1163.Alignment = HorizontalAlignment.Center
         Block1163.BorderVisible = True
-        Block1163.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1163.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1163.Bounds = New Rectangle(12, 876, 48, 26)
 
         Block1164.Bounds = New Rectangle(264, 876, 108, 60)
@@ -497,7 +496,7 @@ Partial Public Class SACV16RDORSI
         Block1167.Text = "23"
         Block1167.Alignment = HorizontalAlignment.Center
         Block1167.BorderVisible = True
-        Block1167.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1167.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1167.Bounds = New Rectangle(12, 912, 48, 26)
 
         ' This is the exponent for Block1164, the d⁴ power.
@@ -513,7 +512,7 @@ Partial Public Class SACV16RDORSI
         Block1171.Text = "24"
         Block1171.Alignment = HorizontalAlignment.Center
         Block1171.BorderVisible = True
-        Block1171.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1171.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1171.Bounds = New Rectangle(12, 948, 48, 26)
 
         Block1172.Bounds = New Rectangle(444, 960, 96, 60)
@@ -527,7 +526,7 @@ Partial Public Class SACV16RDORSI
         Block1175.Text = "25"
         Block1175.Alignment = HorizontalAlignment.Center
         Block1175.BorderVisible = True
-        Block1175.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1175.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1175.Bounds = New Rectangle(12, 984, 48, 26)
 
         Block1176.Bounds = New Rectangle(600, 984, 96, 60)
@@ -546,7 +545,7 @@ Partial Public Class SACV16RDORSI
         Block1179.Text = "26"
         Block1179.Alignment = HorizontalAlignment.Center
         Block1179.BorderVisible = True
-        Block1179.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1179.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1179.Bounds = New Rectangle(12, 1020, 48, 26)
 
         Block1180.Bounds = New Rectangle(444, 1020, 96, 60)
@@ -560,7 +559,7 @@ Partial Public Class SACV16RDORSI
         Block1183.Text = "27"
         Block1183.Alignment = HorizontalAlignment.Center
         Block1183.BorderVisible = True
-        Block1183.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1183.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1183.Bounds = New Rectangle(12, 1056, 48, 26)
 
         ' This is the exponent for Block1181, the d⁶ power.
@@ -576,7 +575,7 @@ Partial Public Class SACV16RDORSI
         Block1187.Text = "28"
         Block1187.Alignment = HorizontalAlignment.Center
         Block1187.BorderVisible = True
-        Block1187.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        Block1187.Font = New Font("Arial", 16, FontStyle.Regular)
         Block1187.Bounds = New Rectangle(12, 1092, 48, 26)
 
         Block1188.Bounds = New Rectangle(600, 1104, 96, 60)

@@ -187,8 +187,7 @@ Partial Public Class SACV16RDPTSI
         tc1.Text = "1"
         tc1.Alignment = HorizontalAlignment.Center
         tc1.BorderVisible = True
-        ' FontStyle value 0 parses to FontStyle.Regular. Every label uses this same call.
-        tc1.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc1.Font = New Font("Arial", 16, FontStyle.Regular)
         tc1.Bounds = New Rectangle(12, 120, 48, 26)
 
         'me53 Settings
@@ -202,7 +201,7 @@ Partial Public Class SACV16RDPTSI
         tc2.Text = "2"
         tc2.Alignment = HorizontalAlignment.Center
         tc2.BorderVisible = True
-        tc2.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc2.Font = New Font("Arial", 16, FontStyle.Regular)
         tc2.Bounds = New Rectangle(12, 156, 48, 26)
 
         'multiply1 Settings
@@ -219,7 +218,7 @@ Partial Public Class SACV16RDPTSI
         tc3.Text = "3"
         tc3.Alignment = HorizontalAlignment.Center
         tc3.BorderVisible = True
-        tc3.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc3.Font = New Font("Arial", 16, FontStyle.Regular)
         tc3.Bounds = New Rectangle(12, 192, 48, 26)
 
         'add1 Settings
@@ -234,7 +233,7 @@ Partial Public Class SACV16RDPTSI
         tc4.Text = "4"
         tc4.Alignment = HorizontalAlignment.Center
         tc4.BorderVisible = True
-        tc4.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc4.Font = New Font("Arial", 16, FontStyle.Regular)
         tc4.Bounds = New Rectangle(12, 228, 48, 26)
 
         'multiply2 Settings
@@ -249,7 +248,7 @@ Partial Public Class SACV16RDPTSI
         tc5.Text = "5"
         tc5.Alignment = HorizontalAlignment.Center
         tc5.BorderVisible = True
-        tc5.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc5.Font = New Font("Arial", 16, FontStyle.Regular)
         tc5.Bounds = New Rectangle(12, 264, 48, 26)
 
         'me54 Settings
@@ -269,7 +268,7 @@ Partial Public Class SACV16RDPTSI
         tc6.Text = "6"
         tc6.Alignment = HorizontalAlignment.Center
         tc6.BorderVisible = True
-        tc6.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc6.Font = New Font("Arial", 16, FontStyle.Regular)
         tc6.Bounds = New Rectangle(12, 300, 48, 26)
 
         'me71 Settings
@@ -284,7 +283,7 @@ Partial Public Class SACV16RDPTSI
         tc7.Text = "7"
         tc7.Alignment = HorizontalAlignment.Center
         tc7.BorderVisible = True
-        tc7.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc7.Font = New Font("Arial", 16, FontStyle.Regular)
         tc7.Bounds = New Rectangle(12, 336, 48, 26)
 
         'multiply37 Settings
@@ -307,7 +306,7 @@ Partial Public Class SACV16RDPTSI
         tc16.Text = "8"
         tc16.Alignment = HorizontalAlignment.Center
         tc16.BorderVisible = True
-        tc16.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc16.Font = New Font("Arial", 16, FontStyle.Regular)
         tc16.Bounds = New Rectangle(12, 372, 48, 26)
 
         'multiply41 Settings
@@ -327,7 +326,7 @@ Partial Public Class SACV16RDPTSI
         tc91.Text = "9"
         tc91.Alignment = HorizontalAlignment.Center
         tc91.BorderVisible = True
-        tc91.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc91.Font = New Font("Arial", 16, FontStyle.Regular)
         tc91.Bounds = New Rectangle(12, 408, 48, 26)
 
         'multiply16 Settings
@@ -347,7 +346,7 @@ Partial Public Class SACV16RDPTSI
         tc18.Text = "10"
         tc18.Alignment = HorizontalAlignment.Center
         tc18.BorderVisible = True
-        tc18.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc18.Font = New Font("Arial", 16, FontStyle.Regular)
         tc18.Bounds = New Rectangle(12, 444, 48, 26)
 
         'multiply17 Settings
@@ -367,7 +366,7 @@ Partial Public Class SACV16RDPTSI
         tc25.Text = "11"
         tc25.Alignment = HorizontalAlignment.Center
         tc25.BorderVisible = True
-        tc25.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc25.Font = New Font("Arial", 16, FontStyle.Regular)
         tc25.Bounds = New Rectangle(12, 480, 48, 26)
 
         'me12 Settings
@@ -382,7 +381,7 @@ Partial Public Class SACV16RDPTSI
         tc10.Text = "12"
         tc10.Alignment = HorizontalAlignment.Center
         tc10.BorderVisible = True
-        tc10.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc10.Font = New Font("Arial", 16, FontStyle.Regular)
         tc10.Bounds = New Rectangle(12, 516, 48, 26)
 
         'multiply30 Settings
@@ -397,7 +396,7 @@ Partial Public Class SACV16RDPTSI
         tc26.Text = "13"
         tc26.Alignment = HorizontalAlignment.Center
         tc26.BorderVisible = True
-        tc26.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc26.Font = New Font("Arial", 16, FontStyle.Regular)
         tc26.Bounds = New Rectangle(12, 552, 48, 26)
 
         'me81 Settings
@@ -410,7 +409,7 @@ Partial Public Class SACV16RDPTSI
         tc39.Text = "14"
         tc39.Alignment = HorizontalAlignment.Center
         tc39.BorderVisible = True
-        tc39.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc39.Font = New Font("Arial", 16, FontStyle.Regular)
         tc39.Bounds = New Rectangle(12, 588, 48, 26)
 
         'multiply49 Settings
@@ -428,7 +427,7 @@ Partial Public Class SACV16RDPTSI
         tc41.Text = "15"
         tc41.Alignment = HorizontalAlignment.Center
         tc41.BorderVisible = True
-        tc41.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc41.Font = New Font("Arial", 16, FontStyle.Regular)
         tc41.Bounds = New Rectangle(12, 624, 48, 26)
 
         'multiply50 Settings
@@ -443,7 +442,7 @@ Partial Public Class SACV16RDPTSI
         tc42.Text = "16"
         tc42.Alignment = HorizontalAlignment.Center
         tc42.BorderVisible = True
-        tc42.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc42.Font = New Font("Arial", 16, FontStyle.Regular)
         tc42.Bounds = New Rectangle(12, 660, 48, 26)
 
         'multiply51 Settings
@@ -461,7 +460,7 @@ Partial Public Class SACV16RDPTSI
         tc68.Text = "17"
         tc68.Alignment = HorizontalAlignment.Center
         tc68.BorderVisible = True
-        tc68.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc68.Font = New Font("Arial", 16, FontStyle.Regular)
         tc68.Bounds = New Rectangle(12, 696, 48, 26)
 
         'power59 Settings
@@ -480,7 +479,7 @@ Partial Public Class SACV16RDPTSI
         tc69.Text = "18"
         tc69.Alignment = HorizontalAlignment.Center
         tc69.BorderVisible = True
-        tc69.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc69.Font = New Font("Arial", 16, FontStyle.Regular)
         tc69.Bounds = New Rectangle(12, 732, 48, 26)
 
         'me83 Settings
@@ -500,7 +499,7 @@ Partial Public Class SACV16RDPTSI
         tc70.Text = "19"
         tc70.Alignment = HorizontalAlignment.Center
         tc70.BorderVisible = True
-        tc70.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc70.Font = New Font("Arial", 16, FontStyle.Regular)
         tc70.Bounds = New Rectangle(12, 768, 48, 26)
 
         'multiply36 Settings
@@ -515,7 +514,7 @@ Partial Public Class SACV16RDPTSI
         tc81.Text = "20"
         tc81.Alignment = HorizontalAlignment.Center
         tc81.BorderVisible = True
-        tc81.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc81.Font = New Font("Arial", 16, FontStyle.Regular)
         tc81.Bounds = New Rectangle(12, 804, 48, 26)
 
         'power31 Settings
@@ -530,7 +529,7 @@ Partial Public Class SACV16RDPTSI
         tc98.Text = "21"
         tc98.Alignment = HorizontalAlignment.Center
         tc98.BorderVisible = True
-        tc98.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc98.Font = New Font("Arial", 16, FontStyle.Regular)
         tc98.Bounds = New Rectangle(12, 840, 48, 26)
 
         'multiply5 Settings
@@ -558,7 +557,7 @@ Partial Public Class SACV16RDPTSI
         tc99.Text = "22"
         tc99.Alignment = HorizontalAlignment.Center
         tc99.BorderVisible = True
-        tc99.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc99.Font = New Font("Arial", 16, FontStyle.Regular)
         tc99.Bounds = New Rectangle(12, 876, 48, 26)
 
         'power32 Settings
@@ -576,7 +575,7 @@ Partial Public Class SACV16RDPTSI
         tc85.Text = "23"
         tc85.Alignment = HorizontalAlignment.Center
         tc85.BorderVisible = True
-        tc85.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc85.Font = New Font("Arial", 16, FontStyle.Regular)
         tc85.Bounds = New Rectangle(12, 912, 48, 26)
 
         'me107 Settings
@@ -596,7 +595,7 @@ Partial Public Class SACV16RDPTSI
         tc47.Text = "24"
         tc47.Alignment = HorizontalAlignment.Center
         tc47.BorderVisible = True
-        tc47.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc47.Font = New Font("Arial", 16, FontStyle.Regular)
         tc47.Bounds = New Rectangle(12, 948, 48, 26)
 
         'multiply6 Settings
@@ -614,7 +613,7 @@ Partial Public Class SACV16RDPTSI
         tc48.Text = "25"
         tc48.Alignment = HorizontalAlignment.Center
         tc48.BorderVisible = True
-        tc48.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc48.Font = New Font("Arial", 16, FontStyle.Regular)
         tc48.Bounds = New Rectangle(12, 984, 48, 26)
 
         'multiply38 Settings
@@ -638,7 +637,7 @@ Partial Public Class SACV16RDPTSI
         tc100.Text = "26"
         tc100.Alignment = HorizontalAlignment.Center
         tc100.BorderVisible = True
-        tc100.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc100.Font = New Font("Arial", 16, FontStyle.Regular)
         tc100.Bounds = New Rectangle(12, 1020, 48, 26)
 
         'multiply31 Settings
@@ -656,7 +655,7 @@ Partial Public Class SACV16RDPTSI
         tc49.Text = "27"
         tc49.Alignment = HorizontalAlignment.Center
         tc49.BorderVisible = True
-        tc49.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc49.Font = New Font("Arial", 16, FontStyle.Regular)
         tc49.Bounds = New Rectangle(12, 1056, 48, 26)
 
         'me113 Settings
@@ -676,7 +675,7 @@ Partial Public Class SACV16RDPTSI
         tc24.Text = "28"
         tc24.Alignment = HorizontalAlignment.Center
         tc24.BorderVisible = True
-        tc24.Font = New Font("Arial", 16, CType([Enum].Parse(GetType(FontStyle), "0"), FontStyle))
+        tc24.Font = New Font("Arial", 16, FontStyle.Regular)
         tc24.Bounds = New Rectangle(12, 1092, 48, 26)
 
         'multiply59 Settings
