@@ -159,7 +159,7 @@ Partial Public Class SACV12RDORIMP
         ' sum.
         Me.CreateExportedOutput("Airflow Calculation", Distech.Gpl.Model.Shapes.Blocks.PortType.Numeric, New Point(996, 1380))
         m_Element1.Bounds = New Rectangle(576, 84, 96, 48)
-        m_ElementText1.CornerStyle = Nothing
+        m_ElementText1.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         ' This caption sits 24 units above its constant (y 120 against y 144). The same offset
         ' holds for captions 1 to 28, which is how each caption lines up with its coefficient.
         m_ElementText1.Text = "1"
@@ -171,7 +171,7 @@ Partial Public Class SACV12RDORIMP
         ' no multiplier.
         m_Element2.SingleValue = -33.05918
         m_Element2.Bounds = New Rectangle(12, 144, 96, 12)
-        m_ElementText2.CornerStyle = Nothing
+        m_ElementText2.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText2.Text = "2"
         m_ElementText2.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText2.BorderVisible = True
@@ -184,7 +184,7 @@ Partial Public Class SACV12RDORIMP
         ' 1743.28.
         m_Element4.SingleValue = 427.0807
         m_Element4.Bounds = New Rectangle(12, 180, 96, 12)
-        m_ElementText3.CornerStyle = Nothing
+        m_ElementText3.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText3.Text = "3"
         m_ElementText3.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText3.BorderVisible = True
@@ -194,7 +194,7 @@ Partial Public Class SACV12RDORIMP
         ' Coefficient 3 multiplies s^2, taken from m_Element13.
         m_Element6.SingleValue = -1092.899
         m_Element6.Bounds = New Rectangle(12, 216, 96, 12)
-        m_ElementText4.CornerStyle = Nothing
+        m_ElementText4.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText4.Text = "4"
         m_ElementText4.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText4.BorderVisible = True
@@ -204,7 +204,7 @@ Partial Public Class SACV12RDORIMP
         ' Coefficient 4 multiplies s^3, taken from m_Element22.
         m_Element8.SingleValue = 661.7222
         m_Element8.Bounds = New Rectangle(12, 252, 96, 12)
-        m_ElementText5.CornerStyle = Nothing
+        m_ElementText5.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText5.Text = "5"
         m_ElementText5.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText5.BorderVisible = True
@@ -216,7 +216,7 @@ Partial Public Class SACV12RDORIMP
         m_Element9.Bounds = New Rectangle(12, 288, 96, 12)
         m_Element10.Bounds = New Rectangle(444, 288, 96, 60)
         m_Element11.Bounds = New Rectangle(780, 288, 96, 96)
-        m_ElementText6.CornerStyle = Nothing
+        m_ElementText6.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText6.Text = "6"
         m_ElementText6.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText6.BorderVisible = True
@@ -226,7 +226,7 @@ Partial Public Class SACV12RDORIMP
         m_Element12.SingleValue = -255.854
         m_Element12.Bounds = New Rectangle(12, 324, 96, 12)
         m_Element13.Bounds = New Rectangle(252, 324, 108, 60)
-        m_ElementText7.CornerStyle = Nothing
+        m_ElementText7.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText7.Text = "7"
         m_ElementText7.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText7.BorderVisible = True
@@ -240,7 +240,7 @@ Partial Public Class SACV12RDORIMP
         ' s^2. That equals Velocity Pressure whenever the pressure is not negative.
         m_Element16.SingleValue = 2
         m_Element16.Bounds = New Rectangle(132, 360, 96, 12)
-        m_ElementText8.CornerStyle = Nothing
+        m_ElementText8.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText8.Text = "8"
         m_ElementText8.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText8.BorderVisible = True
@@ -253,7 +253,7 @@ Partial Public Class SACV12RDORIMP
         ' This is the exponent 3 for m_Element22, giving s^3.
         m_Element19.SingleValue = 3
         m_Element19.Bounds = New Rectangle(132, 396, 96, 12)
-        m_ElementText9.CornerStyle = Nothing
+        m_ElementText9.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText9.Text = "9"
         m_ElementText9.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText9.BorderVisible = True
@@ -264,7 +264,7 @@ Partial Public Class SACV12RDORIMP
         m_Element21.SingleValue = -3.709069
         m_Element21.Bounds = New Rectangle(12, 432, 96, 12)
         m_Element22.Bounds = New Rectangle(240, 432, 108, 60)
-        m_ElementText10.CornerStyle = Nothing
+        m_ElementText10.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText10.Text = "10"
         m_ElementText10.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText10.BorderVisible = True
@@ -274,7 +274,7 @@ Partial Public Class SACV12RDORIMP
         m_Element24.SingleValue = 30.10268
         m_Element24.Bounds = New Rectangle(12, 468, 96, 12)
         m_Element25.Bounds = New Rectangle(444, 468, 96, 60)
-        m_ElementText11.CornerStyle = Nothing
+        m_ElementText11.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText11.Text = "11"
         m_ElementText11.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText11.BorderVisible = True
@@ -283,7 +283,7 @@ Partial Public Class SACV12RDORIMP
         m_Element26.SingleValue = -63.41072
         m_Element26.Bounds = New Rectangle(12, 504, 96, 12)
         m_Element27.Bounds = New Rectangle(600, 504, 96, 60)
-        m_ElementText12.CornerStyle = Nothing
+        m_ElementText12.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText12.Text = "12"
         m_ElementText12.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText12.BorderVisible = True
@@ -292,7 +292,7 @@ Partial Public Class SACV12RDORIMP
         m_Element28.Bounds = New Rectangle(444, 528, 96, 60)
         m_Element29.SingleValue = 34.86601
         m_Element29.Bounds = New Rectangle(12, 540, 96, 12)
-        m_ElementText13.CornerStyle = Nothing
+        m_ElementText13.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText13.Text = "13"
         m_ElementText13.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText13.BorderVisible = True
@@ -301,7 +301,7 @@ Partial Public Class SACV12RDORIMP
         ' Coefficient 13 starts the d^3 row. Every d^3 term uses m_Element47.
         m_Element30.SingleValue = 0.1740067
         m_Element30.Bounds = New Rectangle(12, 576, 96, 12)
-        m_ElementText14.CornerStyle = Nothing
+        m_ElementText14.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText14.Text = "14"
         m_ElementText14.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText14.BorderVisible = True
@@ -311,7 +311,7 @@ Partial Public Class SACV12RDORIMP
         m_Element32.Bounds = New Rectangle(756, 600, 96, 96)
         m_Element33.SingleValue = -1.334716
         m_Element33.Bounds = New Rectangle(12, 612, 96, 12)
-        m_ElementText15.CornerStyle = Nothing
+        m_ElementText15.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText15.Text = "15"
         m_ElementText15.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText15.BorderVisible = True
@@ -320,7 +320,7 @@ Partial Public Class SACV12RDORIMP
         m_Element34.Bounds = New Rectangle(600, 624, 96, 60)
         m_Element35.SingleValue = 2.733446
         m_Element35.Bounds = New Rectangle(12, 648, 96, 12)
-        m_ElementText16.CornerStyle = Nothing
+        m_ElementText16.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText16.Text = "16"
         m_ElementText16.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText16.BorderVisible = True
@@ -330,7 +330,7 @@ Partial Public Class SACV12RDORIMP
         m_Element37.SingleValue = -1.472098
         m_Element37.Bounds = New Rectangle(12, 684, 96, 12)
         m_Element38.Bounds = New Rectangle(600, 684, 96, 60)
-        m_ElementText17.CornerStyle = Nothing
+        m_ElementText17.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText17.Text = "17"
         m_ElementText17.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText17.BorderVisible = True
@@ -341,7 +341,7 @@ Partial Public Class SACV12RDORIMP
         m_Element40.SingleValue = -0.003671069
         m_Element40.Bounds = New Rectangle(12, 720, 96, 12)
         m_Element41.Bounds = New Rectangle(444, 720, 96, 60)
-        m_ElementText18.CornerStyle = Nothing
+        m_ElementText18.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText18.Text = "18"
         m_ElementText18.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText18.BorderVisible = True
@@ -354,7 +354,7 @@ Partial Public Class SACV12RDORIMP
         m_Element43.Bounds = New Rectangle(600, 744, 96, 60)
         m_Element44.SingleValue = 0.02728185
         m_Element44.Bounds = New Rectangle(12, 756, 96, 12)
-        m_ElementText19.CornerStyle = Nothing
+        m_ElementText19.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText19.Text = "19"
         m_ElementText19.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText19.BorderVisible = True
@@ -363,7 +363,7 @@ Partial Public Class SACV12RDORIMP
         m_Element45.Bounds = New Rectangle(444, 780, 96, 60)
         m_Element46.SingleValue = -0.05427514
         m_Element46.Bounds = New Rectangle(12, 792, 96, 12)
-        m_ElementText20.CornerStyle = Nothing
+        m_ElementText20.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText20.Text = "20"
         m_ElementText20.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText20.BorderVisible = True
@@ -372,7 +372,7 @@ Partial Public Class SACV12RDORIMP
         m_Element47.Bounds = New Rectangle(264, 816, 108, 60)
         m_Element48.SingleValue = 0.02872472
         m_Element48.Bounds = New Rectangle(12, 828, 96, 12)
-        m_ElementText21.CornerStyle = Nothing
+        m_ElementText21.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText21.Text = "21"
         m_ElementText21.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText21.BorderVisible = True
@@ -387,7 +387,7 @@ Partial Public Class SACV12RDORIMP
         m_Element51.Bounds = New Rectangle(12, 864, 96, 12)
         m_Element52.Bounds = New Rectangle(600, 864, 96, 60)
         m_Element53.Bounds = New Rectangle(756, 864, 96, 96)
-        m_ElementText22.CornerStyle = Nothing
+        m_ElementText22.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText22.Text = "22"
         m_ElementText22.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText22.BorderVisible = True
@@ -397,7 +397,7 @@ Partial Public Class SACV12RDORIMP
         m_Element55.SingleValue = -0.0002558063
         m_Element55.Bounds = New Rectangle(12, 900, 96, 12)
         m_Element56.Bounds = New Rectangle(444, 900, 96, 60)
-        m_ElementText23.CornerStyle = Nothing
+        m_ElementText23.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText23.Text = "23"
         m_ElementText23.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText23.BorderVisible = True
@@ -409,7 +409,7 @@ Partial Public Class SACV12RDORIMP
         m_Element58.Bounds = New Rectangle(600, 924, 96, 60)
         m_Element59.SingleValue = 0.0004973964
         m_Element59.Bounds = New Rectangle(12, 936, 96, 12)
-        m_ElementText24.CornerStyle = Nothing
+        m_ElementText24.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText24.Text = "24"
         m_ElementText24.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText24.BorderVisible = True
@@ -419,7 +419,7 @@ Partial Public Class SACV12RDORIMP
         m_Element61.SingleValue = -0.0002592624
         m_Element61.Bounds = New Rectangle(12, 972, 96, 12)
         m_Element62.Bounds = New Rectangle(276, 972, 108, 60)
-        m_ElementText25.CornerStyle = Nothing
+        m_ElementText25.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText25.Text = "25"
         m_ElementText25.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText25.BorderVisible = True
@@ -432,7 +432,7 @@ Partial Public Class SACV12RDORIMP
         ' This is the exponent 5 for m_Element62, giving d^5.
         m_Element65.SingleValue = 5
         m_Element65.Bounds = New Rectangle(156, 1008, 96, 12)
-        m_ElementText26.CornerStyle = Nothing
+        m_ElementText26.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText26.Text = "26"
         m_ElementText26.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText26.BorderVisible = True
@@ -442,7 +442,7 @@ Partial Public Class SACV12RDORIMP
         m_Element67.Bounds = New Rectangle(276, 1032, 108, 60)
         m_Element68.SingleValue = 8.908613E-07
         m_Element68.Bounds = New Rectangle(12, 1044, 96, 12)
-        m_ElementText27.CornerStyle = Nothing
+        m_ElementText27.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText27.Text = "27"
         m_ElementText27.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText27.BorderVisible = True
@@ -454,7 +454,7 @@ Partial Public Class SACV12RDORIMP
         m_Element70.SingleValue = -1.700264E-06
         m_Element70.Bounds = New Rectangle(12, 1080, 96, 12)
         m_Element71.Bounds = New Rectangle(444, 1080, 96, 60)
-        m_ElementText28.CornerStyle = Nothing
+        m_ElementText28.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         m_ElementText28.Text = "28"
         m_ElementText28.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         m_ElementText28.BorderVisible = True

@@ -164,7 +164,7 @@ Partial Public Class SACV12RDORSI
         Constant1.SingleValue = 248.84F
         Constant1.Bounds = New Rectangle(324, 72, 96, 12)
         SquareRoot1.Bounds = New Rectangle(576, 84, 96, 48)
-        Label1.CornerStyle = CType(0, CornerStyle)
+        Label1.CornerStyle = CornerStyle.Square
         ' Labels are plain TextShapes with no links, so they never enter the calculation. They
         ' number the 28 coefficient constants in the left column from top to bottom, each label 24
         ' units above its constant. Label k marks a[j,i] with k = 4j + i + 1. For example, label 7
@@ -181,7 +181,7 @@ Partial Public Class SACV12RDORSI
         ' -37.155, so the floor from Constant38 decides the output there.
         Constant2.SingleValue = -33.05918F
         Constant2.Bounds = New Rectangle(12, 144, 96, 12)
-        Label2.CornerStyle = CType(0, CornerStyle)
+        Label2.CornerStyle = CornerStyle.Square
         Label2.Text = "2"
         Label2.Alignment = HorizontalAlignment.Center
         Label2.BorderVisible = True
@@ -190,7 +190,7 @@ Partial Public Class SACV12RDORSI
         Multiply1.Bounds = New Rectangle(444, 168, 96, 60)
         Constant3.SingleValue = 427.0807F
         Constant3.Bounds = New Rectangle(12, 180, 96, 12)
-        Label3.CornerStyle = CType(0, CornerStyle)
+        Label3.CornerStyle = CornerStyle.Square
         Label3.Text = "3"
         Label3.Alignment = HorizontalAlignment.Center
         Label3.BorderVisible = True
@@ -199,7 +199,7 @@ Partial Public Class SACV12RDORSI
         Add1.Bounds = New Rectangle(648, 204, 96, 84)
         Constant4.SingleValue = -1092.899F
         Constant4.Bounds = New Rectangle(12, 216, 96, 12)
-        Label4.CornerStyle = CType(0, CornerStyle)
+        Label4.CornerStyle = CornerStyle.Square
         Label4.Text = "4"
         Label4.Alignment = HorizontalAlignment.Center
         Label4.BorderVisible = True
@@ -208,7 +208,7 @@ Partial Public Class SACV12RDORSI
         Multiply2.Bounds = New Rectangle(444, 228, 96, 60)
         Constant5.SingleValue = 661.7222F
         Constant5.Bounds = New Rectangle(12, 252, 96, 12)
-        Label5.CornerStyle = CType(0, CornerStyle)
+        Label5.CornerStyle = CornerStyle.Square
         Label5.Text = "5"
         Label5.Alignment = HorizontalAlignment.Center
         Label5.BorderVisible = True
@@ -222,7 +222,7 @@ Partial Public Class SACV12RDORSI
         Constant6.Bounds = New Rectangle(12, 288, 96, 12)
         Multiply3.Bounds = New Rectangle(444, 288, 96, 60)
         Add2.Bounds = New Rectangle(780, 288, 96, 96)
-        Label6.CornerStyle = CType(0, CornerStyle)
+        Label6.CornerStyle = CornerStyle.Square
         Label6.Text = "6"
         Label6.Alignment = HorizontalAlignment.Center
         Label6.BorderVisible = True
@@ -231,7 +231,7 @@ Partial Public Class SACV12RDORSI
         Constant7.SingleValue = -255.854F
         Constant7.Bounds = New Rectangle(12, 324, 96, 12)
         Power1.Bounds = New Rectangle(252, 324, 108, 60)
-        Label7.CornerStyle = CType(0, CornerStyle)
+        Label7.CornerStyle = CornerStyle.Square
         Label7.Text = "7"
         Label7.Alignment = HorizontalAlignment.Center
         Label7.BorderVisible = True
@@ -245,7 +245,7 @@ Partial Public Class SACV12RDORSI
         ' no label. Changing one changes that power of s in all seven rows at once.
         Constant9.SingleValue = 2.0F
         Constant9.Bounds = New Rectangle(132, 360, 96, 12)
-        Label8.CornerStyle = CType(0, CornerStyle)
+        Label8.CornerStyle = CornerStyle.Square
         Label8.Text = "8"
         Label8.Alignment = HorizontalAlignment.Center
         Label8.BorderVisible = True
@@ -256,7 +256,7 @@ Partial Public Class SACV12RDORSI
         Constant10.Bounds = New Rectangle(12, 396, 96, 12)
         Constant11.SingleValue = 3.0F
         Constant11.Bounds = New Rectangle(132, 396, 96, 12)
-        Label9.CornerStyle = CType(0, CornerStyle)
+        Label9.CornerStyle = CornerStyle.Square
         Label9.Text = "9"
         Label9.Alignment = HorizontalAlignment.Center
         Label9.BorderVisible = True
@@ -268,7 +268,7 @@ Partial Public Class SACV12RDORSI
         Constant12.SingleValue = -3.709069F
         Constant12.Bounds = New Rectangle(12, 432, 96, 12)
         Power2.Bounds = New Rectangle(240, 432, 108, 60)
-        Label10.CornerStyle = CType(0, CornerStyle)
+        Label10.CornerStyle = CornerStyle.Square
         Label10.Text = "10"
         Label10.Alignment = HorizontalAlignment.Center
         Label10.BorderVisible = True
@@ -278,7 +278,7 @@ Partial Public Class SACV12RDORSI
         Constant13.SingleValue = 30.10268F
         Constant13.Bounds = New Rectangle(12, 468, 96, 12)
         Multiply8.Bounds = New Rectangle(444, 468, 96, 60)
-        Label11.CornerStyle = CType(0, CornerStyle)
+        Label11.CornerStyle = CornerStyle.Square
         Label11.Text = "11"
         Label11.Alignment = HorizontalAlignment.Center
         Label11.BorderVisible = True
@@ -287,7 +287,7 @@ Partial Public Class SACV12RDORSI
         Constant14.SingleValue = -63.41072F
         Constant14.Bounds = New Rectangle(12, 504, 96, 12)
         Multiply9.Bounds = New Rectangle(600, 504, 96, 60)
-        Label12.CornerStyle = CType(0, CornerStyle)
+        Label12.CornerStyle = CornerStyle.Square
         Label12.Text = "12"
         Label12.Alignment = HorizontalAlignment.Center
         Label12.BorderVisible = True
@@ -296,7 +296,7 @@ Partial Public Class SACV12RDORSI
         Multiply10.Bounds = New Rectangle(444, 528, 96, 60)
         Constant15.SingleValue = 34.86601F
         Constant15.Bounds = New Rectangle(12, 540, 96, 12)
-        Label13.CornerStyle = CType(0, CornerStyle)
+        Label13.CornerStyle = CornerStyle.Square
         Label13.Text = "13"
         Label13.Alignment = HorizontalAlignment.Center
         Label13.BorderVisible = True
@@ -306,7 +306,7 @@ Partial Public Class SACV12RDORSI
         ' in Add4.
         Constant16.SingleValue = 0.1740067F
         Constant16.Bounds = New Rectangle(12, 576, 96, 12)
-        Label14.CornerStyle = CType(0, CornerStyle)
+        Label14.CornerStyle = CornerStyle.Square
         Label14.Text = "14"
         Label14.Alignment = HorizontalAlignment.Center
         Label14.BorderVisible = True
@@ -316,7 +316,7 @@ Partial Public Class SACV12RDORSI
         Add3.Bounds = New Rectangle(756, 600, 96, 96)
         Constant17.SingleValue = -1.334716F
         Constant17.Bounds = New Rectangle(12, 612, 96, 12)
-        Label15.CornerStyle = CType(0, CornerStyle)
+        Label15.CornerStyle = CornerStyle.Square
         Label15.Text = "15"
         Label15.Alignment = HorizontalAlignment.Center
         Label15.BorderVisible = True
@@ -325,7 +325,7 @@ Partial Public Class SACV12RDORSI
         Multiply12.Bounds = New Rectangle(600, 624, 96, 60)
         Constant18.SingleValue = 2.733446F
         Constant18.Bounds = New Rectangle(12, 648, 96, 12)
-        Label16.CornerStyle = CType(0, CornerStyle)
+        Label16.CornerStyle = CornerStyle.Square
         Label16.Text = "16"
         Label16.Alignment = HorizontalAlignment.Center
         Label16.BorderVisible = True
@@ -335,7 +335,7 @@ Partial Public Class SACV12RDORSI
         Constant19.SingleValue = -1.472098F
         Constant19.Bounds = New Rectangle(12, 684, 96, 12)
         Multiply14.Bounds = New Rectangle(600, 684, 96, 60)
-        Label17.CornerStyle = CType(0, CornerStyle)
+        Label17.CornerStyle = CornerStyle.Square
         Label17.Text = "17"
         Label17.Alignment = HorizontalAlignment.Center
         Label17.BorderVisible = True
@@ -347,7 +347,7 @@ Partial Public Class SACV12RDORSI
         Constant20.SingleValue = -0.003671069F
         Constant20.Bounds = New Rectangle(12, 720, 96, 12)
         Multiply15.Bounds = New Rectangle(444, 720, 96, 60)
-        Label18.CornerStyle = CType(0, CornerStyle)
+        Label18.CornerStyle = CornerStyle.Square
         Label18.Text = "18"
         Label18.Alignment = HorizontalAlignment.Center
         Label18.BorderVisible = True
@@ -358,7 +358,7 @@ Partial Public Class SACV12RDORSI
         Multiply16.Bounds = New Rectangle(600, 744, 96, 60)
         Constant22.SingleValue = 0.02728185F
         Constant22.Bounds = New Rectangle(12, 756, 96, 12)
-        Label19.CornerStyle = CType(0, CornerStyle)
+        Label19.CornerStyle = CornerStyle.Square
         Label19.Text = "19"
         Label19.Alignment = HorizontalAlignment.Center
         Label19.BorderVisible = True
@@ -367,7 +367,7 @@ Partial Public Class SACV12RDORSI
         Multiply17.Bounds = New Rectangle(444, 780, 96, 60)
         Constant23.SingleValue = -0.05427514F
         Constant23.Bounds = New Rectangle(12, 792, 96, 12)
-        Label20.CornerStyle = CType(0, CornerStyle)
+        Label20.CornerStyle = CornerStyle.Square
         Label20.Text = "20"
         Label20.Alignment = HorizontalAlignment.Center
         Label20.BorderVisible = True
@@ -376,7 +376,7 @@ Partial Public Class SACV12RDORSI
         Power4.Bounds = New Rectangle(264, 816, 108, 60)
         Constant24.SingleValue = 0.02872472F
         Constant24.Bounds = New Rectangle(12, 828, 96, 12)
-        Label21.CornerStyle = CType(0, CornerStyle)
+        Label21.CornerStyle = CornerStyle.Square
         Label21.Text = "21"
         Label21.Alignment = HorizontalAlignment.Center
         Label21.BorderVisible = True
@@ -391,7 +391,7 @@ Partial Public Class SACV12RDORSI
         Constant26.Bounds = New Rectangle(12, 864, 96, 12)
         Multiply19.Bounds = New Rectangle(600, 864, 96, 60)
         Add4.Bounds = New Rectangle(756, 864, 96, 96)
-        Label22.CornerStyle = CType(0, CornerStyle)
+        Label22.CornerStyle = CornerStyle.Square
         Label22.Text = "22"
         Label22.Alignment = HorizontalAlignment.Center
         Label22.BorderVisible = True
@@ -401,7 +401,7 @@ Partial Public Class SACV12RDORSI
         Constant27.SingleValue = -0.0002558063F
         Constant27.Bounds = New Rectangle(12, 900, 96, 12)
         Multiply20.Bounds = New Rectangle(444, 900, 96, 60)
-        Label23.CornerStyle = CType(0, CornerStyle)
+        Label23.CornerStyle = CornerStyle.Square
         Label23.Text = "23"
         Label23.Alignment = HorizontalAlignment.Center
         Label23.BorderVisible = True
@@ -412,7 +412,7 @@ Partial Public Class SACV12RDORSI
         Multiply21.Bounds = New Rectangle(600, 924, 96, 60)
         Constant29.SingleValue = 0.0004973964F
         Constant29.Bounds = New Rectangle(12, 936, 96, 12)
-        Label24.CornerStyle = CType(0, CornerStyle)
+        Label24.CornerStyle = CornerStyle.Square
         Label24.Text = "24"
         Label24.Alignment = HorizontalAlignment.Center
         Label24.BorderVisible = True
@@ -422,7 +422,7 @@ Partial Public Class SACV12RDORSI
         Constant30.SingleValue = -0.0002592624F
         Constant30.Bounds = New Rectangle(12, 972, 96, 12)
         Power6.Bounds = New Rectangle(276, 972, 108, 60)
-        Label25.CornerStyle = CType(0, CornerStyle)
+        Label25.CornerStyle = CornerStyle.Square
         Label25.Text = "25"
         Label25.Alignment = HorizontalAlignment.Center
         Label25.BorderVisible = True
@@ -435,7 +435,7 @@ Partial Public Class SACV12RDORSI
         Constant31.Bounds = New Rectangle(12, 1008, 96, 12)
         Constant32.SingleValue = 5.0F
         Constant32.Bounds = New Rectangle(156, 1008, 96, 12)
-        Label26.CornerStyle = CType(0, CornerStyle)
+        Label26.CornerStyle = CornerStyle.Square
         Label26.Text = "26"
         Label26.Alignment = HorizontalAlignment.Center
         Label26.BorderVisible = True
@@ -445,7 +445,7 @@ Partial Public Class SACV12RDORSI
         Power7.Bounds = New Rectangle(276, 1032, 108, 60)
         Constant33.SingleValue = 8.908613E-07F
         Constant33.Bounds = New Rectangle(12, 1044, 96, 12)
-        Label27.CornerStyle = CType(0, CornerStyle)
+        Label27.CornerStyle = CornerStyle.Square
         Label27.Text = "27"
         Label27.Alignment = HorizontalAlignment.Center
         Label27.BorderVisible = True
@@ -456,7 +456,7 @@ Partial Public Class SACV12RDORSI
         Constant35.SingleValue = -1.700264E-06F
         Constant35.Bounds = New Rectangle(12, 1080, 96, 12)
         Multiply25.Bounds = New Rectangle(444, 1080, 96, 60)
-        Label28.CornerStyle = CType(0, CornerStyle)
+        Label28.CornerStyle = CornerStyle.Square
         Label28.Text = "28"
         Label28.Alignment = HorizontalAlignment.Center
         Label28.BorderVisible = True
