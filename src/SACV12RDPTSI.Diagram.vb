@@ -166,7 +166,7 @@ Partial Public Class SACV12RDPTSI
         ' when the input is 248.84 and s = 2 at 995.36. Every velocity-dependent term uses
         ' this scaled root, never the raw pressure, so changing this constant rescales all 21
         ' terms that contain s.
-        _Block002.SingleValue = CType(248.84, Single)
+        _Block002.SingleValue = 248.84
         _Block002.Bounds = New Rectangle(252, 48, 96, 12)
         ' The square root s fans out to nine consumers. Seven are the s-term multipliers, one
         ' per damper row D^0 to D^6. The other two are the Power blocks _Block021 and
@@ -181,55 +181,55 @@ Partial Public Class SACV12RDPTSI
         _Block004.Text = "1"
         _Block004.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block004.BorderVisible = True
-        _Block004.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block004.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block004.Bounds = New Rectangle(12, 120, 48, 26)
         ' Coefficient 1 is the constant term. With VP = 0 and D = 0 every other term is zero,
         ' so the output is 2.380929 / 2.11888 ≈ 1.124.
-        _Block005.SingleValue = CType(2.380929, Single)
+        _Block005.SingleValue = 2.380929
         _Block005.Bounds = New Rectangle(12, 144, 96, 12)
         _Block006.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block006.Text = "2"
         _Block006.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block006.BorderVisible = True
-        _Block006.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block006.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block006.Bounds = New Rectangle(12, 156, 48, 26)
         _Block007.Bounds = New Rectangle(444, 168, 96, 60)
         ' Coefficient 2 multiplies s, coefficient 3 multiplies s^2 (via _Block021), and
         ' coefficient 4 multiplies s^3 (via _Block033). Worked example: VP = 248.84 and D = 0
         ' give s = 1, so the sum is 2.380929 − 16.65776 + 32.48442 − 12.12455 = 6.083039. The
         ' output is then 6.083039 / 2.11888 ≈ 2.871.
-        _Block008.SingleValue = CType(-16.65776, Single)
+        _Block008.SingleValue = -16.65776
         _Block008.Bounds = New Rectangle(12, 180, 96, 12)
         _Block009.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block009.Text = "3"
         _Block009.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block009.BorderVisible = True
-        _Block009.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block009.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block009.Bounds = New Rectangle(12, 192, 48, 26)
         _Block010.Bounds = New Rectangle(648, 204, 96, 84)
-        _Block011.SingleValue = CType(32.48442, Single)
+        _Block011.SingleValue = 32.48442
         _Block011.Bounds = New Rectangle(12, 216, 96, 12)
         _Block012.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block012.Text = "4"
         _Block012.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block012.BorderVisible = True
-        _Block012.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block012.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block012.Bounds = New Rectangle(12, 228, 48, 26)
         _Block013.Bounds = New Rectangle(444, 228, 96, 60)
-        _Block014.SingleValue = CType(-12.12455, Single)
+        _Block014.SingleValue = -12.12455
         _Block014.Bounds = New Rectangle(12, 252, 96, 12)
         _Block015.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block015.Text = "5"
         _Block015.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block015.BorderVisible = True
-        _Block015.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block015.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block015.Bounds = New Rectangle(12, 264, 48, 26)
         ' Coefficients 5 to 8 form the D^1 row. Coefficient 5 multiplies D directly through
         ' _Block023. For 6 to 8, the damper position is multiplied by s, s^2 or s^3 first
         ' (_Block031, _Block037, _Block042) and the coefficient is applied afterwards. The
         ' higher rows use the opposite order: coefficient times D^p first, then the power of
         ' s. The product is the same either way.
-        _Block016.SingleValue = CType(0.004961982, Single)
+        _Block016.SingleValue = 0.004961982
         _Block016.Bounds = New Rectangle(12, 288, 96, 12)
         _Block017.Bounds = New Rectangle(444, 288, 96, 60)
         _Block018.Bounds = New Rectangle(780, 288, 96, 96)
@@ -237,169 +237,169 @@ Partial Public Class SACV12RDPTSI
         _Block019.Text = "6"
         _Block019.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block019.BorderVisible = True
-        _Block019.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block019.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block019.Bounds = New Rectangle(12, 300, 48, 26)
-        _Block020.SingleValue = CType(4.93837, Single)
+        _Block020.SingleValue = 4.93837
         _Block020.Bounds = New Rectangle(12, 324, 96, 12)
         _Block021.Bounds = New Rectangle(252, 324, 108, 60)
         _Block022.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block022.Text = "7"
         _Block022.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block022.BorderVisible = True
-        _Block022.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block022.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block022.Bounds = New Rectangle(12, 336, 48, 26)
         _Block023.Bounds = New Rectangle(444, 348, 96, 60)
-        _Block024.SingleValue = CType(5.899531, Single)
+        _Block024.SingleValue = 5.899531
         _Block024.Bounds = New Rectangle(12, 360, 96, 12)
         ' These constants are the exponents 2 and 3 for the powers of s. Each Power block is
         ' shared by the multiplier of that s column in every damper row. Changing one exponent
         ' therefore shifts a whole column of seven terms, not one.
-        _Block025.SingleValue = CType(2, Single)
+        _Block025.SingleValue = 2
         _Block025.Bounds = New Rectangle(132, 360, 96, 12)
         _Block026.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block026.Text = "8"
         _Block026.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block026.BorderVisible = True
-        _Block026.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block026.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block026.Bounds = New Rectangle(12, 372, 48, 26)
         _Block027.Bounds = New Rectangle(600, 384, 96, 60)
-        _Block028.SingleValue = CType(-5.741876, Single)
+        _Block028.SingleValue = -5.741876
         _Block028.Bounds = New Rectangle(12, 396, 96, 12)
-        _Block029.SingleValue = CType(3, Single)
+        _Block029.SingleValue = 3
         _Block029.Bounds = New Rectangle(132, 396, 96, 12)
         _Block030.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block030.Text = "9"
         _Block030.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block030.BorderVisible = True
-        _Block030.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block030.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block030.Bounds = New Rectangle(12, 408, 48, 26)
         _Block031.Bounds = New Rectangle(444, 408, 96, 60)
         ' Coefficients 9 to 12 form the D^2 row. _Block058 squares the damper position, and
         ' each coefficient is multiplied by D^2 before the matching power of s is applied.
-        _Block032.SingleValue = CType(-0.07017589, Single)
+        _Block032.SingleValue = -0.07017589
         _Block032.Bounds = New Rectangle(12, 432, 96, 12)
         _Block033.Bounds = New Rectangle(240, 432, 108, 60)
         _Block034.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block034.Text = "10"
         _Block034.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block034.BorderVisible = True
-        _Block034.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block034.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block034.Bounds = New Rectangle(12, 444, 48, 26)
         _Block035.Bounds = New Rectangle(600, 444, 96, 60)
-        _Block036.SingleValue = CType(0.2670155, Single)
+        _Block036.SingleValue = 0.2670155
         _Block036.Bounds = New Rectangle(12, 468, 96, 12)
         _Block037.Bounds = New Rectangle(444, 468, 96, 60)
         _Block038.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block038.Text = "11"
         _Block038.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block038.BorderVisible = True
-        _Block038.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block038.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block038.Bounds = New Rectangle(12, 480, 48, 26)
-        _Block039.SingleValue = CType(-1.909047, Single)
+        _Block039.SingleValue = -1.909047
         _Block039.Bounds = New Rectangle(12, 504, 96, 12)
         _Block040.Bounds = New Rectangle(600, 504, 96, 60)
         _Block041.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block041.Text = "12"
         _Block041.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block041.BorderVisible = True
-        _Block041.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block041.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block041.Bounds = New Rectangle(12, 516, 48, 26)
         _Block042.Bounds = New Rectangle(444, 528, 96, 60)
-        _Block043.SingleValue = CType(1.29145, Single)
+        _Block043.SingleValue = 1.29145
         _Block043.Bounds = New Rectangle(12, 540, 96, 12)
         _Block044.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block044.Text = "13"
         _Block044.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block044.BorderVisible = True
-        _Block044.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block044.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block044.Bounds = New Rectangle(12, 552, 48, 26)
         ' Coefficients 13 to 16 form the D^3 row, built on _Block069.
-        _Block045.SingleValue = CType(0.005649658, Single)
+        _Block045.SingleValue = 0.005649658
         _Block045.Bounds = New Rectangle(12, 576, 96, 12)
         _Block046.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block046.Text = "14"
         _Block046.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block046.BorderVisible = True
-        _Block046.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block046.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block046.Bounds = New Rectangle(12, 588, 48, 26)
         _Block047.Bounds = New Rectangle(444, 600, 96, 60)
         _Block048.Bounds = New Rectangle(756, 600, 96, 96)
-        _Block049.SingleValue = CType(-0.02626923, Single)
+        _Block049.SingleValue = -0.02626923
         _Block049.Bounds = New Rectangle(12, 612, 96, 12)
         _Block050.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block050.Text = "15"
         _Block050.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block050.BorderVisible = True
-        _Block050.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block050.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block050.Bounds = New Rectangle(12, 624, 48, 26)
         _Block051.Bounds = New Rectangle(600, 624, 96, 60)
-        _Block052.SingleValue = CType(0.1288241, Single)
+        _Block052.SingleValue = 0.1288241
         _Block052.Bounds = New Rectangle(12, 648, 96, 12)
         _Block053.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block053.Text = "16"
         _Block053.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block053.BorderVisible = True
-        _Block053.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block053.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block053.Bounds = New Rectangle(12, 660, 48, 26)
         _Block054.Bounds = New Rectangle(444, 660, 96, 60)
-        _Block055.SingleValue = CType(-0.078756, Single)
+        _Block055.SingleValue = -0.078756
         _Block055.Bounds = New Rectangle(12, 684, 96, 12)
         _Block056.Bounds = New Rectangle(600, 684, 96, 60)
         _Block057.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block057.Text = "17"
         _Block057.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block057.BorderVisible = True
-        _Block057.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block057.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block057.Bounds = New Rectangle(12, 696, 48, 26)
         _Block058.Bounds = New Rectangle(252, 696, 108, 60)
         ' Coefficients 17 to 20 form the D^4 row, built on _Block078.
-        _Block059.SingleValue = CType(-0.000159971, Single)
+        _Block059.SingleValue = -0.000159971
         _Block059.Bounds = New Rectangle(12, 720, 96, 12)
         _Block060.Bounds = New Rectangle(444, 720, 96, 60)
         _Block061.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block061.Text = "18"
         _Block061.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block061.BorderVisible = True
-        _Block061.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block061.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block061.Bounds = New Rectangle(12, 732, 48, 26)
         ' Exponents 2 to 6 raise the damper position for rows D^2 to D^6. Each of these Power
         ' blocks feeds exactly the four multipliers of its row, so one exponent change moves
         ' all four terms of that row together. Single stores these small integers exactly.
-        _Block062.SingleValue = CType(2, Single)
+        _Block062.SingleValue = 2
         _Block062.Bounds = New Rectangle(132, 732, 96, 12)
         _Block063.Bounds = New Rectangle(600, 744, 96, 60)
-        _Block064.SingleValue = CType(0.001056268, Single)
+        _Block064.SingleValue = 0.001056268
         _Block064.Bounds = New Rectangle(12, 756, 96, 12)
         _Block065.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block065.Text = "19"
         _Block065.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block065.BorderVisible = True
-        _Block065.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block065.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block065.Bounds = New Rectangle(12, 768, 48, 26)
         _Block066.Bounds = New Rectangle(444, 780, 96, 60)
-        _Block067.SingleValue = CType(-0.003447913, Single)
+        _Block067.SingleValue = -0.003447913
         _Block067.Bounds = New Rectangle(12, 792, 96, 12)
         _Block068.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block068.Text = "20"
         _Block068.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block068.BorderVisible = True
-        _Block068.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block068.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block068.Bounds = New Rectangle(12, 804, 48, 26)
         _Block069.Bounds = New Rectangle(264, 816, 108, 60)
-        _Block070.SingleValue = CType(0.00200346, Single)
+        _Block070.SingleValue = 0.00200346
         _Block070.Bounds = New Rectangle(12, 828, 96, 12)
         _Block071.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block071.Text = "21"
         _Block071.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block071.BorderVisible = True
-        _Block071.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block071.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block071.Bounds = New Rectangle(12, 840, 48, 26)
         _Block072.Bounds = New Rectangle(444, 840, 96, 60)
-        _Block073.SingleValue = CType(3, Single)
+        _Block073.SingleValue = 3
         _Block073.Bounds = New Rectangle(144, 852, 96, 12)
         ' Coefficients 21 to 24 form the D^5 row, built on _Block088. They are labelled before
         ' 25 to 28 but are summed last, in _Block119.
-        _Block074.SingleValue = CType(1.880683E-06, Single)
+        _Block074.SingleValue = 1.880683E-06
         _Block074.Bounds = New Rectangle(12, 864, 96, 12)
         _Block075.Bounds = New Rectangle(600, 864, 96, 60)
         _Block076.Bounds = New Rectangle(756, 864, 96, 96)
@@ -407,38 +407,38 @@ Partial Public Class SACV12RDPTSI
         _Block077.Text = "22"
         _Block077.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block077.BorderVisible = True
-        _Block077.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block077.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block077.Bounds = New Rectangle(12, 876, 48, 26)
         _Block078.Bounds = New Rectangle(264, 876, 108, 60)
-        _Block079.SingleValue = CType(-1.413711E-05, Single)
+        _Block079.SingleValue = -1.413711E-05
         _Block079.Bounds = New Rectangle(12, 900, 96, 12)
         _Block080.Bounds = New Rectangle(444, 900, 96, 60)
         _Block081.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block081.Text = "23"
         _Block081.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block081.BorderVisible = True
-        _Block081.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block081.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block081.Bounds = New Rectangle(12, 912, 48, 26)
-        _Block082.SingleValue = CType(4, Single)
+        _Block082.SingleValue = 4
         _Block082.Bounds = New Rectangle(156, 912, 96, 12)
         _Block083.Bounds = New Rectangle(600, 924, 96, 60)
-        _Block084.SingleValue = CType(3.940074E-05, Single)
+        _Block084.SingleValue = 3.940074E-05
         _Block084.Bounds = New Rectangle(12, 936, 96, 12)
         _Block085.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block085.Text = "24"
         _Block085.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block085.BorderVisible = True
-        _Block085.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block085.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block085.Bounds = New Rectangle(12, 948, 48, 26)
         _Block086.Bounds = New Rectangle(444, 960, 96, 60)
-        _Block087.SingleValue = CType(-2.229167E-05, Single)
+        _Block087.SingleValue = -2.229167E-05
         _Block087.Bounds = New Rectangle(12, 972, 96, 12)
         _Block088.Bounds = New Rectangle(276, 972, 108, 60)
         _Block089.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block089.Text = "25"
         _Block089.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block089.BorderVisible = True
-        _Block089.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block089.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block089.Bounds = New Rectangle(12, 984, 48, 26)
         _Block090.Bounds = New Rectangle(600, 984, 96, 60)
         ' Coefficients 25 to 28 form the D^6 row through _Block095. The high rows produce
@@ -448,39 +448,39 @@ Partial Public Class SACV12RDPTSI
         ' stored digit of a high-row coefficient visibly moves the result. Single keeps only
         ' about seven significant digits, so each value is already at the limit of what it can
         ' hold.
-        _Block091.SingleValue = CType(-7.761317E-09, Single)
+        _Block091.SingleValue = -7.761317E-09
         _Block091.Bounds = New Rectangle(12, 1008, 96, 12)
-        _Block092.SingleValue = CType(5, Single)
+        _Block092.SingleValue = 5
         _Block092.Bounds = New Rectangle(156, 1008, 96, 12)
         _Block093.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block093.Text = "26"
         _Block093.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block093.BorderVisible = True
-        _Block093.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block093.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block093.Bounds = New Rectangle(12, 1020, 48, 26)
         _Block094.Bounds = New Rectangle(444, 1020, 96, 60)
         _Block095.Bounds = New Rectangle(276, 1032, 108, 60)
-        _Block096.SingleValue = CType(6.161329E-08, Single)
+        _Block096.SingleValue = 6.161329E-08
         _Block096.Bounds = New Rectangle(12, 1044, 96, 12)
         _Block097.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block097.Text = "27"
         _Block097.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block097.BorderVisible = True
-        _Block097.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block097.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block097.Bounds = New Rectangle(12, 1056, 48, 26)
-        _Block098.SingleValue = CType(6, Single)
+        _Block098.SingleValue = 6
         _Block098.Bounds = New Rectangle(156, 1068, 96, 12)
-        _Block099.SingleValue = CType(-1.601369E-07, Single)
+        _Block099.SingleValue = -1.601369E-07
         _Block099.Bounds = New Rectangle(12, 1080, 96, 12)
         _Block100.Bounds = New Rectangle(444, 1080, 96, 60)
         _Block101.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         _Block101.Text = "28"
         _Block101.Alignment = System.Windows.Forms.HorizontalAlignment.Center
         _Block101.BorderVisible = True
-        _Block101.[Font] = New Font("Arial", CType(16, Single), System.Drawing.FontStyle.Regular)
+        _Block101.Font = New Font("Arial", 16, System.Drawing.FontStyle.Regular)
         _Block101.Bounds = New Rectangle(12, 1092, 48, 26)
         _Block102.Bounds = New Rectangle(600, 1104, 96, 60)
-        _Block103.SingleValue = CType(8.925582E-08, Single)
+        _Block103.SingleValue = 8.925582E-08
         _Block103.Bounds = New Rectangle(12, 1116, 96, 12)
         _Block104.Bounds = New Rectangle(780, 1128, 96, 96)
         _Block105.Bounds = New Rectangle(444, 1140, 96, 60)
@@ -507,7 +507,7 @@ Partial Public Class SACV12RDPTSI
         _Block126.Bounds = New Rectangle(444, 1512, 96, 60)
         ' This constant is the overall divisor applied after the floor. It must stay non-zero
         ' for the final Divide to produce a figure.
-        _Block127.SingleValue = CType(2.11888, Single)
+        _Block127.SingleValue = 2.11888
         _Block127.Bounds = New Rectangle(840, 1512, 96, 12)
         _Block128.Bounds = New Rectangle(960, 1584, 96, 72)
         _Block129.Bounds = New Rectangle(804, 1644, 120, 60)
