@@ -53,7 +53,7 @@ Partial Public Class SACV10x15RectPTSI
     Public Sub New()
         CreateBlocks()
         ' Shrink default width because it's easier to re-stretch than to shrink
-        CType(Me, Block).Width = 156
+        Width = 156
     End Sub
 
     ''' <summary>

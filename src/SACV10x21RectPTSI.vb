@@ -30,9 +30,8 @@ Partial Public Class SACV10x21RectPTSI
 
     Public Overrides ReadOnly Property Color() As System.Drawing.Color
         Get
-            ' Each channel is 169, which gives an opaque neutral gray with alpha 255. The
-            ' Byte-to-Integer casts do not change the values.
-            Return System.Drawing.Color.FromArgb(CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer), CType(CType(169, Byte), Integer))
+            ' Each channel is 169, which gives an opaque neutral gray with alpha 255.
+            Return System.Drawing.Color.FromArgb(169, 169, 169)
         End Get
     End Property
 
