@@ -14,13 +14,13 @@ Partial Public Class SACV10x21RectPTIMP
   ''' 8 carry D^1, 22 is D^5 * s, and 25 to 28 carry D^6.
   ''' </summary>
   Public Sub CreateBlocks()
-    ' The page is 1100 by 1700. The lowest shape (significantDigit at y 1680, height 12) ends at
+    ' The page is 1100 by 1700. The lowest shape (floorConstant at y 1680, height 12) ends at
     ' 1692, and the rightmost (outputSelect at x 960, width 96) ends at 1056, so every shape falls
     ' inside the page.
     PageSize = New Size(1100, 1700)
 
     'Create Blocks
-    Dim pOne As New SquareRoot
+    Dim vpRoot As New SquareRoot
     ' Each TextShape only labels the constant placed under it with its number. None is linked, so
     ' they take no part in the calculation.
     Dim pTextOne As New TextShape
@@ -40,19 +40,19 @@ Partial Public Class SACV10x21RectPTIMP
     Dim sumTwo As New Add
     Dim pTextSix As New TextShape
     Dim pConstSix As New InternalConstantNumeric
-    Dim vpSquared As New Power
+    Dim vpRootSquared As New Power
     Dim pTextSeven As New TextShape
     Dim termFive As New Multiply
     Dim pConstSeven As New InternalConstantNumeric
-    Dim vpSquaredExponent As New InternalConstantNumeric
+    Dim vpRootSquaredExponent As New InternalConstantNumeric
     Dim pTextEight As New TextShape
     Dim termSix As New Multiply
     Dim pConstEight As New InternalConstantNumeric
-    Dim vpCubedExponent As New InternalConstantNumeric
+    Dim vpRootCubedExponent As New InternalConstantNumeric
     Dim pTextNine As New TextShape
     Dim termSixA As New Multiply
     Dim pConstNine As New InternalConstantNumeric
-    Dim vpCubed As New Power
+    Dim vpRootCubed As New Power
     Dim pTextTen As New TextShape
     Dim termSeven As New Multiply
     Dim pConstTen As New InternalConstantNumeric
@@ -145,11 +145,11 @@ Partial Public Class SACV10x21RectPTIMP
     Dim termTwentyThreeA As New Multiply
     Dim termTwentyFour As New Multiply
     Dim termTwentyFourA As New Multiply
-    ' outputSelect, selectCubeRoot and significantDigit together form the lower clamp on the
+    ' outputSelect, belowFloor and floorConstant together form the lower clamp on the
     ' result. Their wiring is at the end of the links.
     Dim outputSelect As New Multiplexer
-    Dim selectCubeRoot As New LessThan
-    Dim significantDigit As New InternalConstantNumeric
+    Dim belowFloor As New LessThan
+    Dim floorConstant As New InternalConstantNumeric
 
     'Input and Output Ports
     CreateExportedInput("Velocity Pressure", PortType.Numeric, New Point(60, 12))
@@ -162,7 +162,7 @@ Partial Public Class SACV10x21RectPTIMP
     CreateExportedOutput("Airflow Calculation", PortType.Numeric, New Point(996, 1380))
 
     'Layout and Values
-    pOne.Bounds = New Rectangle(576, 84, 96, 48)
+    vpRoot.Bounds = New Rectangle(576, 84, 96, 48)
 
     ' Labels sit at x 12 with height 26, and each constant sits 24 px below its label, so label N
     ' and constant N form a pair. Pairs step 36 px down the page: label "1" is at y 120, constant
@@ -230,7 +230,7 @@ Partial Public Class SACV10x21RectPTIMP
     pTextSix.Bounds = New Rectangle(12, 300, 48, 26)
     pConstSix.SingleValue = 56.5605F
     pConstSix.Bounds = New Rectangle(12, 324, 96, 12)
-    vpSquared.Bounds = New Rectangle(252, 324, 108, 60)
+    vpRootSquared.Bounds = New Rectangle(252, 324, 108, 60)
 
     pTextSeven.CornerStyle = CornerStyle.Square
     pTextSeven.Text = "7"
@@ -241,11 +241,11 @@ Partial Public Class SACV10x21RectPTIMP
     termFive.Bounds = New Rectangle(444, 348, 96, 60)
     pConstSeven.SingleValue = -193.5352F
     pConstSeven.Bounds = New Rectangle(12, 360, 96, 12)
-    ' vpSquared and vpCubed raise the square root, not the velocity pressure. For a velocity
-    ' pressure of 4, s is 2, vpSquared gives 4 and vpCubed gives 8. The coefficients are therefore
-    ' paired with powers of s, not with powers of the pressure.
-    vpSquaredExponent.SingleValue = 2.0F
-    vpSquaredExponent.Bounds = New Rectangle(132, 360, 96, 12)
+    ' vpRootSquared and vpRootCubed raise the square root, not the velocity pressure. For a
+    ' velocity pressure of 4, s is 2, vpRootSquared gives 4 and vpRootCubed gives 8. The
+    ' coefficients are therefore paired with powers of s, not with powers of the pressure.
+    vpRootSquaredExponent.SingleValue = 2.0F
+    vpRootSquaredExponent.Bounds = New Rectangle(132, 360, 96, 12)
 
     pTextEight.CornerStyle = CornerStyle.Square
     pTextEight.Text = "8"
@@ -256,8 +256,8 @@ Partial Public Class SACV10x21RectPTIMP
     termSix.Bounds = New Rectangle(600, 384, 96, 60)
     pConstEight.SingleValue = 106.3506F
     pConstEight.Bounds = New Rectangle(12, 396, 96, 12)
-    vpCubedExponent.SingleValue = 3.0F
-    vpCubedExponent.Bounds = New Rectangle(132, 396, 96, 12)
+    vpRootCubedExponent.SingleValue = 3.0F
+    vpRootCubedExponent.Bounds = New Rectangle(132, 396, 96, 12)
 
     pTextNine.CornerStyle = CornerStyle.Square
     pTextNine.Text = "9"
@@ -268,7 +268,7 @@ Partial Public Class SACV10x21RectPTIMP
     termSixA.Bounds = New Rectangle(444, 408, 96, 60)
     pConstNine.SingleValue = 0.8016402F
     pConstNine.Bounds = New Rectangle(12, 432, 96, 12)
-    vpCubed.Bounds = New Rectangle(240, 432, 108, 60)
+    vpRootCubed.Bounds = New Rectangle(240, 432, 108, 60)
 
     pTextTen.CornerStyle = CornerStyle.Square
     pTextTen.Text = "10"
@@ -508,13 +508,13 @@ Partial Public Class SACV10x21RectPTIMP
     termTwentyFour.Bounds = New Rectangle(600, 1464, 96, 60)
     termTwentyFourA.Bounds = New Rectangle(444, 1512, 96, 60)
     outputSelect.Bounds = New Rectangle(960, 1524, 96, 72)
-    selectCubeRoot.Bounds = New Rectangle(816, 1596, 120, 60)
-    ' Only the position of significantDigit is set in this method, so it holds the constant's
+    belowFloor.Bounds = New Rectangle(816, 1596, 120, 60)
+    ' Only the position of floorConstant is set in this method, so it holds the constant's
     ' default value. That value is the floor of the output and is also the comparison threshold.
-    significantDigit.Bounds = New Rectangle(636, 1680, 96, 12)
+    floorConstant.Bounds = New Rectangle(636, 1680, 96, 12)
 
     'Add Shapes
-    Shapes.Add(pOne)
+    Shapes.Add(vpRoot)
     Shapes.Add(pTextOne)
     Shapes.Add(pConstOne)
     Shapes.Add(pTextTwo)
@@ -532,19 +532,19 @@ Partial Public Class SACV10x21RectPTIMP
     Shapes.Add(sumTwo)
     Shapes.Add(pTextSix)
     Shapes.Add(pConstSix)
-    Shapes.Add(vpSquared)
+    Shapes.Add(vpRootSquared)
     Shapes.Add(pTextSeven)
     Shapes.Add(termFive)
     Shapes.Add(pConstSeven)
-    Shapes.Add(vpSquaredExponent)
+    Shapes.Add(vpRootSquaredExponent)
     Shapes.Add(pTextEight)
     Shapes.Add(termSix)
     Shapes.Add(pConstEight)
-    Shapes.Add(vpCubedExponent)
+    Shapes.Add(vpRootCubedExponent)
     Shapes.Add(pTextNine)
     Shapes.Add(termSixA)
     Shapes.Add(pConstNine)
-    Shapes.Add(vpCubed)
+    Shapes.Add(vpRootCubed)
     Shapes.Add(pTextTen)
     Shapes.Add(termSeven)
     Shapes.Add(pConstTen)
@@ -638,22 +638,22 @@ Partial Public Class SACV10x21RectPTIMP
     Shapes.Add(termTwentyFour)
     Shapes.Add(termTwentyFourA)
     Shapes.Add(outputSelect)
-    Shapes.Add(selectCubeRoot)
-    Shapes.Add(significantDigit)
+    Shapes.Add(belowFloor)
+    Shapes.Add(floorConstant)
 
     'Create Links
-    Block.CreateLink(pOne.OutputPorts("Output"), termTwo.InputPorts("Input2"))
+    Block.CreateLink(vpRoot.OutputPorts("Output"), termTwo.InputPorts("Input2"))
     ' The square root s fans out to two places. It feeds the s^1 multiply of each of the seven D
     ' rows (termTwo, termSixA, termTen, termFourteen, termEighteen, termTwentyTwo, termTwentySix).
     ' It also feeds both Power blocks, so s^2 and s^3 are always powers of the root.
-    Block.CreateLink(pOne.OutputPorts("Output"), vpSquared.InputPorts("Input"))
-    Block.CreateLink(pOne.OutputPorts("Output"), vpCubed.InputPorts("Input"))
-    Block.CreateLink(pOne.OutputPorts("Output"), termSixA.InputPorts("Input2"))
-    Block.CreateLink(pOne.OutputPorts("Output"), termTen.InputPorts("Input2"))
-    Block.CreateLink(pOne.OutputPorts("Output"), termFourteen.InputPorts("Input2"))
-    Block.CreateLink(pOne.OutputPorts("Output"), termEighteen.InputPorts("Input2"))
-    Block.CreateLink(pOne.OutputPorts("Output"), termTwentyTwo.InputPorts("Input2"))
-    Block.CreateLink(pOne.OutputPorts("Output"), termTwentySix.InputPorts("Input2"))
+    Block.CreateLink(vpRoot.OutputPorts("Output"), vpRootSquared.InputPorts("Input"))
+    Block.CreateLink(vpRoot.OutputPorts("Output"), vpRootCubed.InputPorts("Input"))
+    Block.CreateLink(vpRoot.OutputPorts("Output"), termSixA.InputPorts("Input2"))
+    Block.CreateLink(vpRoot.OutputPorts("Output"), termTen.InputPorts("Input2"))
+    Block.CreateLink(vpRoot.OutputPorts("Output"), termFourteen.InputPorts("Input2"))
+    Block.CreateLink(vpRoot.OutputPorts("Output"), termEighteen.InputPorts("Input2"))
+    Block.CreateLink(vpRoot.OutputPorts("Output"), termTwentyTwo.InputPorts("Input2"))
+    Block.CreateLink(vpRoot.OutputPorts("Output"), termTwentySix.InputPorts("Input2"))
     ' sumOne gathers the D^0 row: c1 on Input1, c2*s on Input2, c3*s^2 on Input3 and c4*s^3 on
     ' Input4.
     Block.CreateLink(pConstOne.OutputPorts("Output"), sumOne.InputPorts("Input1"))
@@ -672,34 +672,34 @@ Partial Public Class SACV10x21RectPTIMP
     Block.CreateLink(termFour.OutputPorts("Output"), sumOne.InputPorts("Input4"))
     Block.CreateLink(sumTwo.OutputPorts("Output"), sumThree.InputPorts("Input1"))
     Block.CreateLink(pConstSix.OutputPorts("Output"), termSix.InputPorts("Input2"))
-    ' vpSquared supplies the s^2 factor for each of the seven rows, one block per row: termThree,
+    ' vpRootSquared supplies the s^2 factor for each of the seven rows, one block per row: termThree,
     ' termSevenA, termEleven, termFifteen, termNineteen, termTwentyThree and termTwentySeven.
-    Block.CreateLink(vpSquared.OutputPorts("Output"), termThree.InputPorts("Input2"))
-    Block.CreateLink(vpSquared.OutputPorts("Output"), termSevenA.InputPorts("Input2"))
-    Block.CreateLink(vpSquared.OutputPorts("Output"), termEleven.InputPorts("Input2"))
-    Block.CreateLink(vpSquared.OutputPorts("Output"), termFifteen.InputPorts("Input2"))
-    Block.CreateLink(vpSquared.OutputPorts("Output"), termNineteen.InputPorts("Input2"))
-    Block.CreateLink(vpSquared.OutputPorts("Output"), termTwentyThree.InputPorts("Input2"))
-    Block.CreateLink(vpSquared.OutputPorts("Output"), termTwentySeven.InputPorts("Input2"))
+    Block.CreateLink(vpRootSquared.OutputPorts("Output"), termThree.InputPorts("Input2"))
+    Block.CreateLink(vpRootSquared.OutputPorts("Output"), termSevenA.InputPorts("Input2"))
+    Block.CreateLink(vpRootSquared.OutputPorts("Output"), termEleven.InputPorts("Input2"))
+    Block.CreateLink(vpRootSquared.OutputPorts("Output"), termFifteen.InputPorts("Input2"))
+    Block.CreateLink(vpRootSquared.OutputPorts("Output"), termNineteen.InputPorts("Input2"))
+    Block.CreateLink(vpRootSquared.OutputPorts("Output"), termTwentyThree.InputPorts("Input2"))
+    Block.CreateLink(vpRootSquared.OutputPorts("Output"), termTwentySeven.InputPorts("Input2"))
     Block.CreateLink(termFive.OutputPorts("Output"), sumTwo.InputPorts("Input2"))
     Block.CreateLink(pConstSeven.OutputPorts("Output"), termSeven.InputPorts("Input2"))
     ' Each Power block gets its exponent only from the constant linked to its Exponent port. The
     ' exponents are 2 and 3 for s, and 2 to 6 for D.
-    Block.CreateLink(vpSquaredExponent.OutputPorts("Output"), vpSquared.InputPorts("Exponent"))
+    Block.CreateLink(vpRootSquaredExponent.OutputPorts("Output"), vpRootSquared.InputPorts("Exponent"))
     Block.CreateLink(termSix.OutputPorts("Output"), sumTwo.InputPorts("Input3"))
     Block.CreateLink(pConstEight.OutputPorts("Output"), termEight.InputPorts("Input2"))
-    Block.CreateLink(vpCubedExponent.OutputPorts("Output"), vpCubed.InputPorts("Exponent"))
+    Block.CreateLink(vpRootCubedExponent.OutputPorts("Output"), vpRootCubed.InputPorts("Exponent"))
     Block.CreateLink(termSixA.OutputPorts("Output"), termSix.InputPorts("Input1"))
     Block.CreateLink(pConstNine.OutputPorts("Output"), termNine.InputPorts("Input1"))
-    ' vpCubed supplies the s^3 factor for each of the seven rows in the same pattern. termFour is
+    ' vpRootCubed supplies the s^3 factor for each of the seven rows in the same pattern. termFour is
     ' the D^0 entry.
-    Block.CreateLink(vpCubed.OutputPorts("Output"), termFour.InputPorts("Input2"))
-    Block.CreateLink(vpCubed.OutputPorts("Output"), termEightA.InputPorts("Input2"))
-    Block.CreateLink(vpCubed.OutputPorts("Output"), termTwelve.InputPorts("Input2"))
-    Block.CreateLink(vpCubed.OutputPorts("Output"), termSixteen.InputPorts("Input2"))
-    Block.CreateLink(vpCubed.OutputPorts("Output"), termTwenty.InputPorts("Input2"))
-    Block.CreateLink(vpCubed.OutputPorts("Output"), termTwentyFour.InputPorts("Input2"))
-    Block.CreateLink(vpCubed.OutputPorts("Output"), termTwentyEight.InputPorts("Input2"))
+    Block.CreateLink(vpRootCubed.OutputPorts("Output"), termFour.InputPorts("Input2"))
+    Block.CreateLink(vpRootCubed.OutputPorts("Output"), termEightA.InputPorts("Input2"))
+    Block.CreateLink(vpRootCubed.OutputPorts("Output"), termTwelve.InputPorts("Input2"))
+    Block.CreateLink(vpRootCubed.OutputPorts("Output"), termSixteen.InputPorts("Input2"))
+    Block.CreateLink(vpRootCubed.OutputPorts("Output"), termTwenty.InputPorts("Input2"))
+    Block.CreateLink(vpRootCubed.OutputPorts("Output"), termTwentyFour.InputPorts("Input2"))
+    Block.CreateLink(vpRootCubed.OutputPorts("Output"), termTwentyEight.InputPorts("Input2"))
     Block.CreateLink(termSeven.OutputPorts("Output"), sumTwo.InputPorts("Input4"))
     ' From the D^2 row onward, each "A" multiply forms the coefficient times the D power. Its
     ' partner then multiplies by s, s^2 or s^3. termNine, termThirteen, termSeventeen,
@@ -791,7 +791,7 @@ Partial Public Class SACV10x21RectPTIMP
     Block.CreateLink(termTwentyTwo.OutputPorts("Output"), sumSeven.InputPorts("Input3"))
     ' The final total goes to Input1 of the LessThan and the floor constant to Input2. The
     ' comparison is true only when the total is strictly below the floor.
-    Block.CreateLink(sumSeven.OutputPorts("Output"), selectCubeRoot.InputPorts("Input1"))
+    Block.CreateLink(sumSeven.OutputPorts("Output"), belowFloor.InputPorts("Input1"))
     ' The total is on Input0 of the multiplexer and the floor is on Input1, with the LessThan
     ' result on Select. A total below the floor is replaced by the floor, and a total equal to or
     ' above it passes through. Swapping Input0 and Input1 would invert the clamp and output the
@@ -805,13 +805,13 @@ Partial Public Class SACV10x21RectPTIMP
     Block.CreateLink(termTwentyFourA.OutputPorts("Output"), termTwentyFour.InputPorts("Input1"))
     ' This is the only link to the exported output, so the clamp cannot be bypassed.
     Block.CreateLink(outputSelect.OutputPorts("Output"), OutputPorts("Airflow Calculation"))
-    Block.CreateLink(selectCubeRoot.OutputPorts("Output"), outputSelect.InputPorts("Select"))
-    Block.CreateLink(significantDigit.OutputPorts("Output"), selectCubeRoot.InputPorts("Input2"))
-    Block.CreateLink(significantDigit.OutputPorts("Output"), outputSelect.InputPorts("Input1"))
+    Block.CreateLink(belowFloor.OutputPorts("Output"), outputSelect.InputPorts("Select"))
+    Block.CreateLink(floorConstant.OutputPorts("Output"), belowFloor.InputPorts("Input2"))
+    Block.CreateLink(floorConstant.OutputPorts("Output"), outputSelect.InputPorts("Input1"))
 
-    ' The velocity pressure reaches the polynomial only through pOne. No other block reads it, so
+    ' The velocity pressure reaches the polynomial only through vpRoot. No other block reads it, so
     ' every fitted term depends on its square root.
-    Block.CreateLink(InputPorts("Velocity Pressure"), pOne.InputPorts("Input"))
+    Block.CreateLink(InputPorts("Velocity Pressure"), vpRoot.InputPorts("Input"))
 
     ' Damper position goes straight into the four D^1 multiplies and into each Power block for D.
     Block.CreateLink(InputPorts("Damper Position"), termFive.InputPorts("Input1"))
