@@ -12,104 +12,104 @@ Partial Public Class SACV12RDPTIMP
         Me.PageSize = New System.Drawing.Size(1100, 1700)
 
         Dim SquareRoot1 As New Distech.Gpl.Model.Shapes.Blocks.SquareRoot
-        Dim SquareRoot1Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label1 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Constant1 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant1Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label2 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply1 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant2 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant2Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label3 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Add1 As New Distech.Gpl.Model.Shapes.Blocks.Add
         Dim Constant3 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant3Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label4 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply8 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant11 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant11Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label5 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Constant13 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Multiply10 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Add3 As New Distech.Gpl.Model.Shapes.Blocks.Add
-        Dim Constant13Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label6 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Constant14 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Exponent4 As New Distech.Gpl.Model.Shapes.Blocks.Power
-        Dim Constant14Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label7 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply20 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant18 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Constant15 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant15Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label8 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply21 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant19 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Constant21 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant16Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label9 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply22 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant20 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Exponent5 As New Distech.Gpl.Model.Shapes.Blocks.Power
-        Dim Constant17Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label10 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply23 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant22 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Multiply24 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
-        Dim Constant18Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label11 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Constant23 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Multiply25 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
-        Dim Constant19Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label12 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply26 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant24 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant24Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label13 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Constant25 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant25Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label14 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply27 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Add5 As New Distech.Gpl.Model.Shapes.Blocks.Add
         Dim Constant26 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant26Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label15 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply28 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant27 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant27Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label16 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply29 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant28 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Multiply30 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
-        Dim Constant28Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label17 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Exponent6 As New Distech.Gpl.Model.Shapes.Blocks.Power
         Dim Constant29 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Multiply31 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
-        Dim Constant29Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label18 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Constant30 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Multiply32 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant31 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant31Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label19 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply33 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant32 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant32Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label20 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Exponent7 As New Distech.Gpl.Model.Shapes.Blocks.Power
         Dim Constant33 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant33Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label21 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply34 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant34 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Constant35 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Multiply36 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Add6 As New Distech.Gpl.Model.Shapes.Blocks.Add
-        Dim Constant22Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label22 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Exponent8 As New Distech.Gpl.Model.Shapes.Blocks.Power
         Dim Constant36 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Multiply37 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
-        Dim Constant23Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label23 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Constant37 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Multiply38 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant38 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant38Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label24 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply39 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant39 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Exponent9 As New Distech.Gpl.Model.Shapes.Blocks.Power
-        Dim Constant39Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label25 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply40 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant40 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Constant41 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant41Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label26 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply41 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Exponent10 As New Distech.Gpl.Model.Shapes.Blocks.Power
         Dim Constant42 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
-        Dim Constant42Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label27 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Constant43 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Constant44 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Multiply42 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
-        Dim Constant44Label As New Distech.Gpl.Model.Shapes.TextShape
+        Dim Label28 As New Distech.Gpl.Model.Shapes.TextShape
         Dim Multiply43 As New Distech.Gpl.Model.Shapes.Blocks.Multiply
         Dim Constant45 As New Distech.Gpl.Model.Shapes.Blocks.InternalConstantNumeric
         Dim Add8 As New Distech.Gpl.Model.Shapes.Blocks.Add
@@ -150,80 +150,79 @@ Partial Public Class SACV12RDPTIMP
         ' coefficient products for s, the s^2 and s^3 power blocks, and one final multiply in each
         ' D^1 to D^6 row.
         SquareRoot1.Bounds = New System.Drawing.Rectangle(576, 84, 96, 48)
-        SquareRoot1Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label1.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
         ' The numbered labels are passive text with no ports. Their numbers 1 to 28 run down the
         ' left column in the same order as the 28 coefficients, from Constant1 at the top to
-        ' Constant45 at the bottom. The label shape names don't match the constants they sit
-        ' beside, so go by position and text, not by name.
-        SquareRoot1Label.Text = "1"
-        SquareRoot1Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        SquareRoot1Label.BorderVisible = True
-        SquareRoot1Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        SquareRoot1Label.Bounds = New System.Drawing.Rectangle(12, 120, 48, 26)
+        ' Constant45 at the bottom. Each label is named after its number.
+        Label1.Text = "1"
+        Label1.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label1.BorderVisible = True
+        Label1.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label1.Bounds = New System.Drawing.Rectangle(12, 120, 48, 26)
         ' Constant term of the fit, applied with no s or D factor. With D = 0 and s = 0 the whole
         ' sum is -8.451221, which falls below the floor.
         Constant1.SingleValue = -8.451221F
         Constant1.Bounds = New System.Drawing.Rectangle(12, 144, 96, 12)
-        Constant1Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant1Label.Text = "2"
-        Constant1Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant1Label.BorderVisible = True
-        Constant1Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant1Label.Bounds = New System.Drawing.Rectangle(12, 156, 48, 26)
+        Label2.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label2.Text = "2"
+        Label2.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label2.BorderVisible = True
+        Label2.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label2.Bounds = New System.Drawing.Rectangle(12, 156, 48, 26)
         Multiply1.Bounds = New System.Drawing.Rectangle(444, 168, 96, 60)
         ' Coefficient of s alone (the D^0 row). It reaches Add1 through Multiply1.
         Constant2.SingleValue = 126.3723F
         Constant2.Bounds = New System.Drawing.Rectangle(12, 180, 96, 12)
-        Constant2Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant2Label.Text = "3"
-        Constant2Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant2Label.BorderVisible = True
-        Constant2Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant2Label.Bounds = New System.Drawing.Rectangle(12, 192, 48, 26)
+        Label3.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label3.Text = "3"
+        Label3.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label3.BorderVisible = True
+        Label3.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label3.Bounds = New System.Drawing.Rectangle(12, 192, 48, 26)
         Add1.Bounds = New System.Drawing.Rectangle(648, 204, 96, 84)
         ' Coefficient of s^2 alone. Here s^2 comes from raising the square root to the power 2,
         ' not from the raw Velocity Pressure input.
         Constant3.SingleValue = -300.8087F
         Constant3.Bounds = New System.Drawing.Rectangle(12, 216, 96, 12)
-        Constant3Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant3Label.Text = "4"
-        Constant3Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant3Label.BorderVisible = True
-        Constant3Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant3Label.Bounds = New System.Drawing.Rectangle(12, 228, 48, 26)
+        Label4.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label4.Text = "4"
+        Label4.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label4.BorderVisible = True
+        Label4.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label4.Bounds = New System.Drawing.Rectangle(12, 228, 48, 26)
         Multiply8.Bounds = New System.Drawing.Rectangle(444, 228, 96, 60)
         ' Coefficient of s^3 alone. At D = 0 and Velocity Pressure = 4 (s = 2), the D^0 row gives
         ' -8.451221 + 252.7446 - 1203.2348 + 1281.4848 ≈ 322.54.
         Constant11.SingleValue = 160.1856F
         Constant11.Bounds = New System.Drawing.Rectangle(12, 252, 96, 12)
-        Constant11Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant11Label.Text = "5"
-        Constant11Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant11Label.BorderVisible = True
-        Constant11Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant11Label.Bounds = New System.Drawing.Rectangle(12, 264, 48, 26)
+        Label5.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label5.Text = "5"
+        Label5.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label5.BorderVisible = True
+        Label5.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label5.Bounds = New System.Drawing.Rectangle(12, 264, 48, 26)
         ' This and the next three constants form the D^1 row. They are the coefficients of D, D·s,
         ' D·s^2 and D·s^3. D enters this row directly, without a power block.
         Constant13.SingleValue = 6.209862F
         Constant13.Bounds = New System.Drawing.Rectangle(12, 288, 96, 12)
         Multiply10.Bounds = New System.Drawing.Rectangle(444, 288, 96, 60)
         Add3.Bounds = New System.Drawing.Rectangle(780, 288, 96, 96)
-        Constant13Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant13Label.Text = "6"
-        Constant13Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant13Label.BorderVisible = True
-        Constant13Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant13Label.Bounds = New System.Drawing.Rectangle(12, 300, 48, 26)
+        Label6.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label6.Text = "6"
+        Label6.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label6.BorderVisible = True
+        Label6.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label6.Bounds = New System.Drawing.Rectangle(12, 300, 48, 26)
         ' Coefficient of D·s. Multiply22 forms D·s, and Multiply21 scales it.
         Constant14.SingleValue = -58.76953F
         Constant14.Bounds = New System.Drawing.Rectangle(12, 324, 96, 12)
         Exponent4.Bounds = New System.Drawing.Rectangle(252, 324, 108, 60)
-        Constant14Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant14Label.Text = "7"
-        Constant14Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant14Label.BorderVisible = True
-        Constant14Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant14Label.Bounds = New System.Drawing.Rectangle(12, 336, 48, 26)
+        Label7.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label7.Text = "7"
+        Label7.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label7.BorderVisible = True
+        Label7.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label7.Bounds = New System.Drawing.Rectangle(12, 336, 48, 26)
         Multiply20.Bounds = New System.Drawing.Rectangle(444, 348, 96, 60)
         ' Coefficient of D·s^2. Multiply24 forms D·s^2, and Multiply23 scales it.
         Constant18.SingleValue = 147.9796F
@@ -232,12 +231,12 @@ Partial Public Class SACV12RDPTIMP
         ' block, so changing the value changes the s^2 factor in all seven D rows at once.
         Constant15.SingleValue = 2.0F
         Constant15.Bounds = New System.Drawing.Rectangle(132, 360, 96, 12)
-        Constant15Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant15Label.Text = "8"
-        Constant15Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant15Label.BorderVisible = True
-        Constant15Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant15Label.Bounds = New System.Drawing.Rectangle(12, 372, 48, 26)
+        Label8.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label8.Text = "8"
+        Label8.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label8.BorderVisible = True
+        Label8.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label8.Bounds = New System.Drawing.Rectangle(12, 372, 48, 26)
         Multiply21.Bounds = New System.Drawing.Rectangle(600, 384, 96, 60)
         ' Coefficient of D·s^3. Multiply26 forms D·s^3, and Multiply25 scales it.
         Constant19.SingleValue = -77.83308F
@@ -246,12 +245,12 @@ Partial Public Class SACV12RDPTIMP
         ' same way as the s^2 block.
         Constant21.SingleValue = 3.0F
         Constant21.Bounds = New System.Drawing.Rectangle(132, 396, 96, 12)
-        Constant16Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant16Label.Text = "9"
-        Constant16Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant16Label.BorderVisible = True
-        Constant16Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant16Label.Bounds = New System.Drawing.Rectangle(12, 408, 48, 26)
+        Label9.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label9.Text = "9"
+        Label9.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label9.BorderVisible = True
+        Label9.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label9.Bounds = New System.Drawing.Rectangle(12, 408, 48, 26)
         Multiply22.Bounds = New System.Drawing.Rectangle(444, 408, 96, 60)
         ' Start of the D^2 row. This constant and the next three are the coefficients of D^2,
         ' D^2·s, D^2·s^2 and D^2·s^3. In this row and every row after it, the coefficient is
@@ -259,89 +258,89 @@ Partial Public Class SACV12RDPTIMP
         Constant20.SingleValue = -0.7422762F
         Constant20.Bounds = New System.Drawing.Rectangle(12, 432, 96, 12)
         Exponent5.Bounds = New System.Drawing.Rectangle(240, 432, 108, 60)
-        Constant17Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant17Label.Text = "10"
-        Constant17Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant17Label.BorderVisible = True
-        Constant17Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant17Label.Bounds = New System.Drawing.Rectangle(12, 444, 48, 26)
+        Label10.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label10.Text = "10"
+        Label10.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label10.BorderVisible = True
+        Label10.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label10.Bounds = New System.Drawing.Rectangle(12, 444, 48, 26)
         Multiply23.Bounds = New System.Drawing.Rectangle(600, 444, 96, 60)
         Constant22.SingleValue = 6.822975F
         Constant22.Bounds = New System.Drawing.Rectangle(12, 468, 96, 12)
         Multiply24.Bounds = New System.Drawing.Rectangle(444, 468, 96, 60)
-        Constant18Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant18Label.Text = "11"
-        Constant18Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant18Label.BorderVisible = True
-        Constant18Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant18Label.Bounds = New System.Drawing.Rectangle(12, 480, 48, 26)
+        Label11.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label11.Text = "11"
+        Label11.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label11.BorderVisible = True
+        Label11.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label11.Bounds = New System.Drawing.Rectangle(12, 480, 48, 26)
         Constant23.SingleValue = -15.94064F
         Constant23.Bounds = New System.Drawing.Rectangle(12, 504, 96, 12)
         Multiply25.Bounds = New System.Drawing.Rectangle(600, 504, 96, 60)
-        Constant19Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant19Label.Text = "12"
-        Constant19Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant19Label.BorderVisible = True
-        Constant19Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant19Label.Bounds = New System.Drawing.Rectangle(12, 516, 48, 26)
+        Label12.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label12.Text = "12"
+        Label12.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label12.BorderVisible = True
+        Label12.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label12.Bounds = New System.Drawing.Rectangle(12, 516, 48, 26)
         Multiply26.Bounds = New System.Drawing.Rectangle(444, 528, 96, 60)
         Constant24.SingleValue = 8.256169F
         Constant24.Bounds = New System.Drawing.Rectangle(12, 540, 96, 12)
-        Constant24Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant24Label.Text = "13"
-        Constant24Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant24Label.BorderVisible = True
-        Constant24Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant24Label.Bounds = New System.Drawing.Rectangle(12, 552, 48, 26)
+        Label13.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label13.Text = "13"
+        Label13.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label13.BorderVisible = True
+        Label13.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label13.Bounds = New System.Drawing.Rectangle(12, 552, 48, 26)
         Constant25.SingleValue = 0.03299104F
         Constant25.Bounds = New System.Drawing.Rectangle(12, 576, 96, 12)
-        Constant25Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant25Label.Text = "14"
-        Constant25Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant25Label.BorderVisible = True
-        Constant25Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant25Label.Bounds = New System.Drawing.Rectangle(12, 588, 48, 26)
+        Label14.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label14.Text = "14"
+        Label14.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label14.BorderVisible = True
+        Label14.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label14.Bounds = New System.Drawing.Rectangle(12, 588, 48, 26)
         Multiply27.Bounds = New System.Drawing.Rectangle(444, 600, 96, 60)
         Add5.Bounds = New System.Drawing.Rectangle(756, 600, 96, 96)
         ' Start of the D^3 row, with coefficients for D^3, D^3·s, D^3·s^2 and D^3·s^3.
         Constant26.SingleValue = -0.2833009F
         Constant26.Bounds = New System.Drawing.Rectangle(12, 612, 96, 12)
-        Constant26Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant26Label.Text = "15"
-        Constant26Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant26Label.BorderVisible = True
-        Constant26Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant26Label.Bounds = New System.Drawing.Rectangle(12, 624, 48, 26)
+        Label15.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label15.Text = "15"
+        Label15.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label15.BorderVisible = True
+        Label15.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label15.Bounds = New System.Drawing.Rectangle(12, 624, 48, 26)
         Multiply28.Bounds = New System.Drawing.Rectangle(600, 624, 96, 60)
         Constant27.SingleValue = 0.6558998F
         Constant27.Bounds = New System.Drawing.Rectangle(12, 648, 96, 12)
-        Constant27Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant27Label.Text = "16"
-        Constant27Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant27Label.BorderVisible = True
-        Constant27Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant27Label.Bounds = New System.Drawing.Rectangle(12, 660, 48, 26)
+        Label16.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label16.Text = "16"
+        Label16.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label16.BorderVisible = True
+        Label16.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label16.Bounds = New System.Drawing.Rectangle(12, 660, 48, 26)
         Multiply29.Bounds = New System.Drawing.Rectangle(444, 660, 96, 60)
         Constant28.SingleValue = -0.3338391F
         Constant28.Bounds = New System.Drawing.Rectangle(12, 684, 96, 12)
         Multiply30.Bounds = New System.Drawing.Rectangle(600, 684, 96, 60)
-        Constant28Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant28Label.Text = "17"
-        Constant28Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant28Label.BorderVisible = True
-        Constant28Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant28Label.Bounds = New System.Drawing.Rectangle(12, 696, 48, 26)
+        Label17.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label17.Text = "17"
+        Label17.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label17.BorderVisible = True
+        Label17.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label17.Bounds = New System.Drawing.Rectangle(12, 696, 48, 26)
         Exponent6.Bounds = New System.Drawing.Rectangle(252, 696, 108, 60)
         ' Start of the D^4 row, with coefficients for D^4, D^4·s, D^4·s^2 and D^4·s^3.
         Constant29.SingleValue = -0.000657564F
         Constant29.Bounds = New System.Drawing.Rectangle(12, 720, 96, 12)
         Multiply31.Bounds = New System.Drawing.Rectangle(444, 720, 96, 60)
-        Constant29Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant29Label.Text = "18"
-        Constant29Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant29Label.BorderVisible = True
-        Constant29Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant29Label.Bounds = New System.Drawing.Rectangle(12, 732, 48, 26)
+        Label18.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label18.Text = "18"
+        Label18.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label18.BorderVisible = True
+        Label18.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label18.Bounds = New System.Drawing.Rectangle(12, 732, 48, 26)
         ' Exponent 2 for Exponent6, which yields D^2. The exponent constants in this column have
         ' no labels and are not coefficients.
         Constant30.SingleValue = 2.0F
@@ -349,30 +348,30 @@ Partial Public Class SACV12RDPTIMP
         Multiply32.Bounds = New System.Drawing.Rectangle(600, 744, 96, 60)
         Constant31.SingleValue = 0.005515734F
         Constant31.Bounds = New System.Drawing.Rectangle(12, 756, 96, 12)
-        Constant31Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant31Label.Text = "19"
-        Constant31Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant31Label.BorderVisible = True
-        Constant31Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant31Label.Bounds = New System.Drawing.Rectangle(12, 768, 48, 26)
+        Label19.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label19.Text = "19"
+        Label19.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label19.BorderVisible = True
+        Label19.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label19.Bounds = New System.Drawing.Rectangle(12, 768, 48, 26)
         Multiply33.Bounds = New System.Drawing.Rectangle(444, 780, 96, 60)
         Constant32.SingleValue = -0.01215476F
         Constant32.Bounds = New System.Drawing.Rectangle(12, 792, 96, 12)
-        Constant32Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant32Label.Text = "20"
-        Constant32Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant32Label.BorderVisible = True
-        Constant32Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant32Label.Bounds = New System.Drawing.Rectangle(12, 804, 48, 26)
+        Label20.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label20.Text = "20"
+        Label20.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label20.BorderVisible = True
+        Label20.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label20.Bounds = New System.Drawing.Rectangle(12, 804, 48, 26)
         Exponent7.Bounds = New System.Drawing.Rectangle(264, 816, 108, 60)
         Constant33.SingleValue = 0.006063054F
         Constant33.Bounds = New System.Drawing.Rectangle(12, 828, 96, 12)
-        Constant33Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant33Label.Text = "21"
-        Constant33Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant33Label.BorderVisible = True
-        Constant33Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant33Label.Bounds = New System.Drawing.Rectangle(12, 840, 48, 26)
+        Label21.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label21.Text = "21"
+        Label21.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label21.BorderVisible = True
+        Label21.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label21.Bounds = New System.Drawing.Rectangle(12, 840, 48, 26)
         Multiply34.Bounds = New System.Drawing.Rectangle(444, 840, 96, 60)
         ' Exponent 3 for Exponent7, which yields D^3.
         Constant34.SingleValue = 3.0F
@@ -384,44 +383,44 @@ Partial Public Class SACV12RDPTIMP
         Constant35.Bounds = New System.Drawing.Rectangle(12, 864, 96, 12)
         Multiply36.Bounds = New System.Drawing.Rectangle(600, 864, 96, 60)
         Add6.Bounds = New System.Drawing.Rectangle(756, 864, 96, 96)
-        Constant22Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant22Label.Text = "22"
-        Constant22Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant22Label.BorderVisible = True
-        Constant22Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant22Label.Bounds = New System.Drawing.Rectangle(12, 876, 48, 26)
+        Label22.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label22.Text = "22"
+        Label22.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label22.BorderVisible = True
+        Label22.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label22.Bounds = New System.Drawing.Rectangle(12, 876, 48, 26)
         Exponent8.Bounds = New System.Drawing.Rectangle(264, 876, 108, 60)
         Constant36.SingleValue = -4.81263E-05F
         Constant36.Bounds = New System.Drawing.Rectangle(12, 900, 96, 12)
         Multiply37.Bounds = New System.Drawing.Rectangle(444, 900, 96, 60)
-        Constant23Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant23Label.Text = "23"
-        Constant23Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant23Label.BorderVisible = True
-        Constant23Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant23Label.Bounds = New System.Drawing.Rectangle(12, 912, 48, 26)
+        Label23.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label23.Text = "23"
+        Label23.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label23.BorderVisible = True
+        Label23.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label23.Bounds = New System.Drawing.Rectangle(12, 912, 48, 26)
         ' Exponent 4 for Exponent8, which yields D^4.
         Constant37.SingleValue = 4.0F
         Constant37.Bounds = New System.Drawing.Rectangle(156, 912, 96, 12)
         Multiply38.Bounds = New System.Drawing.Rectangle(600, 924, 96, 60)
         Constant38.SingleValue = 0.0001016445F
         Constant38.Bounds = New System.Drawing.Rectangle(12, 936, 96, 12)
-        Constant38Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant38Label.Text = "24"
-        Constant38Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant38Label.BorderVisible = True
-        Constant38Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant38Label.Bounds = New System.Drawing.Rectangle(12, 948, 48, 26)
+        Label24.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label24.Text = "24"
+        Label24.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label24.BorderVisible = True
+        Label24.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label24.Bounds = New System.Drawing.Rectangle(12, 948, 48, 26)
         Multiply39.Bounds = New System.Drawing.Rectangle(444, 960, 96, 60)
         Constant39.SingleValue = -4.955569E-05F
         Constant39.Bounds = New System.Drawing.Rectangle(12, 972, 96, 12)
         Exponent9.Bounds = New System.Drawing.Rectangle(276, 972, 108, 60)
-        Constant39Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant39Label.Text = "25"
-        Constant39Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant39Label.BorderVisible = True
-        Constant39Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant39Label.Bounds = New System.Drawing.Rectangle(12, 984, 48, 26)
+        Label25.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label25.Text = "25"
+        Label25.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label25.BorderVisible = True
+        Label25.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label25.Bounds = New System.Drawing.Rectangle(12, 984, 48, 26)
         Multiply40.Bounds = New System.Drawing.Rectangle(600, 984, 96, 60)
         ' Start of the D^6 row. The coefficients are tiny because D^6 grows fast. At D = 100, D^6
         ' = 1E12, and this term alone is -1.948579E-08 × 1E12 ≈ -19486. The fit therefore depends
@@ -431,22 +430,22 @@ Partial Public Class SACV12RDPTIMP
         ' Exponent 5 for Exponent9, which yields D^5.
         Constant41.SingleValue = 5.0F
         Constant41.Bounds = New System.Drawing.Rectangle(156, 1008, 96, 12)
-        Constant41Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant41Label.Text = "26"
-        Constant41Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant41Label.BorderVisible = True
-        Constant41Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant41Label.Bounds = New System.Drawing.Rectangle(12, 1020, 48, 26)
+        Label26.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label26.Text = "26"
+        Label26.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label26.BorderVisible = True
+        Label26.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label26.Bounds = New System.Drawing.Rectangle(12, 1020, 48, 26)
         Multiply41.Bounds = New System.Drawing.Rectangle(444, 1020, 96, 60)
         Exponent10.Bounds = New System.Drawing.Rectangle(276, 1032, 108, 60)
         Constant42.SingleValue = 1.517061E-07F
         Constant42.Bounds = New System.Drawing.Rectangle(12, 1044, 96, 12)
-        Constant42Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant42Label.Text = "27"
-        Constant42Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant42Label.BorderVisible = True
-        Constant42Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant42Label.Bounds = New System.Drawing.Rectangle(12, 1056, 48, 26)
+        Label27.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label27.Text = "27"
+        Label27.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label27.BorderVisible = True
+        Label27.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label27.Bounds = New System.Drawing.Rectangle(12, 1056, 48, 26)
         ' Exponent 6 for Exponent10, which yields D^6.
         Constant43.SingleValue = 6.0F
         Constant43.Bounds = New System.Drawing.Rectangle(156, 1068, 96, 12)
@@ -455,12 +454,12 @@ Partial Public Class SACV12RDPTIMP
         Constant44.SingleValue = -3.097613E-07F
         Constant44.Bounds = New System.Drawing.Rectangle(12, 1080, 96, 12)
         Multiply42.Bounds = New System.Drawing.Rectangle(444, 1080, 96, 60)
-        Constant44Label.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
-        Constant44Label.Text = "28"
-        Constant44Label.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Constant44Label.BorderVisible = True
-        Constant44Label.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
-        Constant44Label.Bounds = New System.Drawing.Rectangle(12, 1092, 48, 26)
+        Label28.CornerStyle = Distech.Gpl.Model.Shapes.CornerStyle.Square
+        Label28.Text = "28"
+        Label28.Alignment = System.Windows.Forms.HorizontalAlignment.Center
+        Label28.BorderVisible = True
+        Label28.Font = New System.Drawing.Font("Arial", 16, System.Drawing.FontStyle.Regular)
+        Label28.Bounds = New System.Drawing.Rectangle(12, 1092, 48, 26)
         Multiply43.Bounds = New System.Drawing.Rectangle(600, 1104, 96, 60)
         Constant45.SingleValue = 1.470846E-07F
         Constant45.Bounds = New System.Drawing.Rectangle(12, 1116, 96, 12)
@@ -500,104 +499,104 @@ Partial Public Class SACV12RDPTIMP
         ' Every block declared above is added here. The labels are included for display and take
         ' no part in the calculation.
         Shapes.Add(SquareRoot1)
-        Shapes.Add(SquareRoot1Label)
+        Shapes.Add(Label1)
         Shapes.Add(Constant1)
-        Shapes.Add(Constant1Label)
+        Shapes.Add(Label2)
         Shapes.Add(Multiply1)
         Shapes.Add(Constant2)
-        Shapes.Add(Constant2Label)
+        Shapes.Add(Label3)
         Shapes.Add(Add1)
         Shapes.Add(Constant3)
-        Shapes.Add(Constant3Label)
+        Shapes.Add(Label4)
         Shapes.Add(Multiply8)
         Shapes.Add(Constant11)
-        Shapes.Add(Constant11Label)
+        Shapes.Add(Label5)
         Shapes.Add(Constant13)
         Shapes.Add(Multiply10)
         Shapes.Add(Add3)
-        Shapes.Add(Constant13Label)
+        Shapes.Add(Label6)
         Shapes.Add(Constant14)
         Shapes.Add(Exponent4)
-        Shapes.Add(Constant14Label)
+        Shapes.Add(Label7)
         Shapes.Add(Multiply20)
         Shapes.Add(Constant18)
         Shapes.Add(Constant15)
-        Shapes.Add(Constant15Label)
+        Shapes.Add(Label8)
         Shapes.Add(Multiply21)
         Shapes.Add(Constant19)
         Shapes.Add(Constant21)
-        Shapes.Add(Constant16Label)
+        Shapes.Add(Label9)
         Shapes.Add(Multiply22)
         Shapes.Add(Constant20)
         Shapes.Add(Exponent5)
-        Shapes.Add(Constant17Label)
+        Shapes.Add(Label10)
         Shapes.Add(Multiply23)
         Shapes.Add(Constant22)
         Shapes.Add(Multiply24)
-        Shapes.Add(Constant18Label)
+        Shapes.Add(Label11)
         Shapes.Add(Constant23)
         Shapes.Add(Multiply25)
-        Shapes.Add(Constant19Label)
+        Shapes.Add(Label12)
         Shapes.Add(Multiply26)
         Shapes.Add(Constant24)
-        Shapes.Add(Constant24Label)
+        Shapes.Add(Label13)
         Shapes.Add(Constant25)
-        Shapes.Add(Constant25Label)
+        Shapes.Add(Label14)
         Shapes.Add(Multiply27)
         Shapes.Add(Add5)
         Shapes.Add(Constant26)
-        Shapes.Add(Constant26Label)
+        Shapes.Add(Label15)
         Shapes.Add(Multiply28)
         Shapes.Add(Constant27)
-        Shapes.Add(Constant27Label)
+        Shapes.Add(Label16)
         Shapes.Add(Multiply29)
         Shapes.Add(Constant28)
         Shapes.Add(Multiply30)
-        Shapes.Add(Constant28Label)
+        Shapes.Add(Label17)
         Shapes.Add(Exponent6)
         Shapes.Add(Constant29)
         Shapes.Add(Multiply31)
-        Shapes.Add(Constant29Label)
+        Shapes.Add(Label18)
         Shapes.Add(Constant30)
         Shapes.Add(Multiply32)
         Shapes.Add(Constant31)
-        Shapes.Add(Constant31Label)
+        Shapes.Add(Label19)
         Shapes.Add(Multiply33)
         Shapes.Add(Constant32)
-        Shapes.Add(Constant32Label)
+        Shapes.Add(Label20)
         Shapes.Add(Exponent7)
         Shapes.Add(Constant33)
-        Shapes.Add(Constant33Label)
+        Shapes.Add(Label21)
         Shapes.Add(Multiply34)
         Shapes.Add(Constant34)
         Shapes.Add(Constant35)
         Shapes.Add(Multiply36)
         Shapes.Add(Add6)
-        Shapes.Add(Constant22Label)
+        Shapes.Add(Label22)
         Shapes.Add(Exponent8)
         Shapes.Add(Constant36)
         Shapes.Add(Multiply37)
-        Shapes.Add(Constant23Label)
+        Shapes.Add(Label23)
         Shapes.Add(Constant37)
         Shapes.Add(Multiply38)
         Shapes.Add(Constant38)
-        Shapes.Add(Constant38Label)
+        Shapes.Add(Label24)
         Shapes.Add(Multiply39)
         Shapes.Add(Constant39)
         Shapes.Add(Exponent9)
-        Shapes.Add(Constant39Label)
+        Shapes.Add(Label25)
         Shapes.Add(Multiply40)
         Shapes.Add(Constant40)
         Shapes.Add(Constant41)
-        Shapes.Add(Constant41Label)
+        Shapes.Add(Label26)
         Shapes.Add(Multiply41)
         Shapes.Add(Exponent10)
         Shapes.Add(Constant42)
-        Shapes.Add(Constant42Label)
+        Shapes.Add(Label27)
         Shapes.Add(Constant43)
         Shapes.Add(Constant44)
         Shapes.Add(Multiply42)
-        Shapes.Add(Constant44Label)
+        Shapes.Add(Label28)
         Shapes.Add(Multiply43)
         Shapes.Add(Constant45)
         Shapes.Add(Add8)
