@@ -151,7 +151,7 @@ Partial Public Class SACV16RDPTSI
         Dim multiplexer1 As Blocks.Multiplexer = New Blocks.Multiplexer()
         ' Compares the fitted sum against outDeadband. The result drives the multiplexer's Select
         ' input.
-        Dim output_deadband As Blocks.LessThan = New Blocks.LessThan()
+        Dim belowDeadband As Blocks.LessThan = New Blocks.LessThan()
         ' The floor constant is used twice, as the comparison threshold and as the value passed
         ' on. Nothing in this method sets its SingleValue, so the floor is whatever value the
         ' block holds.
@@ -764,8 +764,8 @@ Partial Public Class SACV16RDPTSI
         'multiplexer1 Settings
         multiplexer1.Bounds = New Rectangle(960, 1524, 96, 72)
 
-        'output_deadband Settings
-        output_deadband.Bounds = New Rectangle(816, 1596, 120, 60)
+        'belowDeadband Settings
+        belowDeadband.Bounds = New Rectangle(816, 1596, 120, 60)
 
         'outDeadband Settings
         outDeadband.Bounds = New Rectangle(636, 1680, 96, 12)
@@ -898,7 +898,7 @@ Partial Public Class SACV16RDPTSI
         Shapes.Add(multiply56)
         Shapes.Add(multiply57)
         Shapes.Add(multiplexer1)
-        Shapes.Add(output_deadband)
+        Shapes.Add(belowDeadband)
         Shapes.Add(outDeadband)
         'end settings
         Block.CreateLink(divide.OutputPorts("Output"), squareRoot.InputPorts("Input"))
@@ -1052,7 +1052,7 @@ Partial Public Class SACV16RDPTSI
         Block.CreateLink(multiply23.OutputPorts("Output"), add6.InputPorts("Input3"))
         ' The LessThan is true only when the full sum is strictly below outDeadband. When the sum
         ' equals it, the sum itself is passed on, which gives the same value either way.
-        Block.CreateLink(add6.OutputPorts("Output"), output_deadband.InputPorts("Input1"))
+        Block.CreateLink(add6.OutputPorts("Output"), belowDeadband.InputPorts("Input1"))
         ' When Select is false, the multiplexer passes the fitted sum unchanged.
         Block.CreateLink(add6.OutputPorts("Output"), multiplexer1.InputPorts("Input0"))
         Block.CreateLink(multiply32.OutputPorts("Output"), multiply22.InputPorts("Input1"))
@@ -1066,8 +1066,8 @@ Partial Public Class SACV16RDPTSI
         Block.CreateLink(multiplexer1.OutputPorts("Output"), divide1.InputPorts("Input1"))
         ' The comparison result chooses between Input0 (the sum) and Input1 (outDeadband).
         ' Together these make the output max(sum, outDeadband) / 2.11888.
-        Block.CreateLink(output_deadband.OutputPorts("Output"), multiplexer1.InputPorts("Select"))
-        Block.CreateLink(outDeadband.OutputPorts("Output"), output_deadband.InputPorts("Input2"))
+        Block.CreateLink(belowDeadband.OutputPorts("Output"), multiplexer1.InputPorts("Select"))
+        Block.CreateLink(outDeadband.OutputPorts("Output"), belowDeadband.InputPorts("Input2"))
         ' The threshold and the replacement come from the same block, so the value passed on when
         ' the sum is low is exactly the threshold. Changing one changes both.
         Block.CreateLink(outDeadband.OutputPorts("Output"), multiplexer1.InputPorts("Input1"))
