@@ -1,7 +1,7 @@
 Imports Distech.Gpl.Model.Shapes
 Imports Distech.Gpl.Model.Shapes.Blocks
 ''' <summary>
-''' SACV12R-DOR3I Smart Air Control Valve
+''' SACV 12RD OR SI Smart Air Control Valve
 ''' </summary>
 Partial Public Class SACV12RDORSI
 	Inherits CompositeBlock
