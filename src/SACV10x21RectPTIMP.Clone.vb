@@ -5,9 +5,9 @@ Partial Public Class SACV10x21RectPTIMP
 
     Public Overrides Function Clone() As Distech.Gpl.Model.Shapes.Shape
         ' Created as this concrete type so the copy stays an SACV10x21RectPTIMP.
-        Dim sh As New SACV10x21RectPTIMP
-        CopyShapeProperties(sh)
-        Return sh
+        Dim clonedShape As New SACV10x21RectPTIMP
+        CopyShapeProperties(clonedShape)
+        Return clonedShape
     End Function
 
 End Class

@@ -21,10 +21,10 @@ Partial Public Class SACV16RDORIMP
     ''' CompositeBlock.
     ''' </summary>
     Public Overrides Function Clone() As Shape
-        Dim c As New SACV16RDORIMP
+        Dim clonedShape As New SACV16RDORIMP
         ' The new instance starts fresh; settings reach it only through this call.
-        Me.CopyShapeProperties(c)
-        Return c
+        Me.CopyShapeProperties(clonedShape)
+        Return clonedShape
     End Function
 
 #End Region

@@ -9,8 +9,8 @@ Partial Public Class SACV16RDORSI
 	''' Builds the copy as a new SACV16RDORSI, so it keeps this exact block type.
 	''' </summary>
 	Public Overrides Function Clone() As Shape
-		Dim clo As New SACV16RDORSI
-		CopyShapeProperties(clo)
-		Return clo
+		Dim clonedShape As New SACV16RDORSI
+		CopyShapeProperties(clonedShape)
+		Return clonedShape
 	End Function
 End Class
